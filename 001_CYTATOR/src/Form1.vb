@@ -49,9 +49,9 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub Lang_RowChange(ByVal sender As Object, ByVal e As EventArgs) Handles Lang.RowChange
-        ' Only the first two characters of the selected text are stored. Then the file is saved,
-        ' re-read and the captions are reapplied.
-        DilX.Elements("Dil").Elements("Lang").Value = Microsoft.VisualBasic.Left(Lang.Text, 2)
+        ' The selected language name is stored. Then the file is saved, re-read and the captions
+        ' are reapplied.
+        DilX.Elements("Dil").Elements("Lang").Value = Lang.Text
         DilX.Save(My.Application.Info.DirectoryPath & "\XML\Dil.xml")
         DilX = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Dil.xml")
         Dil_Ayarla()
@@ -59,7 +59,7 @@ Partial Public Class Form1
     Private Sub Lang_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lang.TextChanged
         ' This repeats the RowChange steps, so every text change, typed characters included,
         ' rewrites Dil.xml.
-        DilX.Elements("Dil").Elements("Lang").Value = Microsoft.VisualBasic.Left(Lang.Text, 2)
+        DilX.Elements("Dil").Elements("Lang").Value = Lang.Text
         DilX.Save(My.Application.Info.DirectoryPath & "\XML\Dil.xml")
         DilX = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Dil.xml")
         Dil_Ayarla()
