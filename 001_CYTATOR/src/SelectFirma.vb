@@ -6,11 +6,17 @@ Public Class SelectFirma
     Inherits Form
 
     Public SecimYap As String
+    ' Each screen, under the SecimYap value it reads.
+    Private ReadOnly Ekranlar As New Dictionary(Of String, Func(Of Form))
     Friend WithEvents Liste As ListBox
     Friend WithEvents Tamam As Button
 
     Public Sub New()
         InitializeComponent()
+        ' Ekranlar.Add("<SecimYap>", Function() My.Forms.<screen>), one line a screen.
+        For Each ad In Ekranlar.Keys
+            Liste.Items.Add(ad)
+        Next
     End Sub
 
     Private Sub InitializeComponent()
@@ -41,7 +47,6 @@ Public Class SelectFirma
     Private Sub Tamam_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tamam.Click
         If Liste.SelectedItem Is Nothing Then Return
         SecimYap = Liste.SelectedItem.ToString()
-        Select Case SecimYap
-        End Select
+        Ekranlar(SecimYap)().ShowDialog()
     End Sub
 End Class
