@@ -4,6 +4,7 @@ Partial Public NotInheritable Class Excell
     Dim DbSources As XElement
 
     Public Sub Dil_Ayarla()
+        DbSources = veri_dosya
         ' The language setting is lowercased and used as the element name under each section, so
         ' its value must match those element names. The (n) indexes are zero-based, so (1) is the
         ' second <text> entry.

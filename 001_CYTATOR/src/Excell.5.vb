@@ -5,7 +5,7 @@ Partial Public NotInheritable Class Excell
 #Region "Sablon Sec aciliyor"
     Private Sub Btn_SablonSec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim ofd As New OpenFileDialog()
-        ofd.Filter = Lang.Elements("DialogTexts").Elements(LCase(Lang.Elements("Settings").Elements("Language").Value.ToString)).Elements("Text")(1).Value & "FILTER_SUFFIX"
+        ofd.Filter = Lang.Elements("DialogTexts").Elements(LCase(Lang.Elements("Settings").Elements("Language").Value.ToString)).Elements("Text")(1).Value & "|" & DosyaIslemleri.XlsDeseni
         ofd.Title = Lang.Elements("DialogTexts").Elements(LCase(Lang.Elements("Settings").Elements("Language").Value.ToString)).Elements("Text")(1).Value
         ofd.InitialDirectory = Lang.Elements("Paths").Elements(LCase(Lang.Elements("Settings").Elements("Language").Value.ToString)).Elements("Path")(1).Value.ToString
 

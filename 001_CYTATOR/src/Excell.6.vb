@@ -909,7 +909,7 @@ Partial Public Class Excell
             chart.ChartArea.AxisY.AutoMinor = True
             chart.ChartArea.AxisY.AutoOrigin = True
             chart.BackColor = Color.White
-            chartMain.Legend.Visible = False
+            chart.Legend.Visible = False
             chart.ChartArea.Margins.SetMargins(0, 0, 0, 0)
             ' The chart is drawn at this fixed pixel size before being saved as JPEG. The picture
             ' shape below sets how large it shows in the sheet.

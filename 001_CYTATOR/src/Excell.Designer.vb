@@ -42,6 +42,69 @@ Partial Class Excell
         Me.ChartChart_excel = New C1.Win.C1Chart.C1Chart()
         Me.btn_ExtChart = New C1.Win.C1Input.C1Button()
         Me.cPalNavigation1 = New CYTATOR.palBasic()
+        Me.tabIsler = New System.Windows.Forms.TabControl()
+        Me.tpAyar = New System.Windows.Forms.TabPage()
+        Me.flpAyar = New System.Windows.Forms.FlowLayoutPanel()
+        Me.Yil = New C1.Win.C1List.C1Combo()
+        Me.ay = New C1.Win.C1List.C1Combo()
+        Me.saat_baslangic = New C1.Win.C1List.C1Combo()
+        Me.btnKaydet = New C1.Win.C1Input.C1Button()
+        Me.btn_Guncelle = New C1.Win.C1Input.C1Button()
+        Me.btnSil = New C1.Win.C1Input.C1Button()
+        Me.tpRapor = New System.Windows.Forms.TabPage()
+        Me.flpRapor = New System.Windows.Forms.FlowLayoutPanel()
+        Me.lblHeader = New C1.Win.C1Input.C1Label()
+        Me.lblFromDate = New C1.Win.C1Input.C1Label()
+        Me.lblTotal = New C1.Win.C1Input.C1Label()
+        Me.lblRaisedBy = New C1.Win.C1Input.C1Label()
+        Me.lblRaisedDate = New C1.Win.C1Input.C1Label()
+        Me.lblApprovedBy = New C1.Win.C1Input.C1Label()
+        Me.lblApproveDate = New C1.Win.C1Input.C1Label()
+        Me.lblBudgetApproved = New C1.Win.C1Input.C1Label()
+        Me.lblProjectedSales = New C1.Win.C1Input.C1Label()
+        Me.lblProjectedGP = New C1.Win.C1Input.C1Label()
+        Me.lblTotalIncrment = New C1.Win.C1Input.C1Label()
+        Me.lblBalance = New C1.Win.C1Input.C1Label()
+        Me.lblVariance = New C1.Win.C1Input.C1Label()
+        Me.btnApprove = New C1.Win.C1Input.C1Button()
+        Me.btnC1CrossTabObjects = New C1.Win.C1Input.C1Button()
+        Me.btnJRXTDs = New C1.Win.C1Input.C1Button()
+        Me.txtFolder = New C1.Win.C1Input.C1TextBox()
+        Me.txtPeriod = New C1.Win.C1Input.C1TextBox()
+        Me.gridReport = New C1.Win.C1FlexGrid.C1FlexGrid()
+        Me.pnlBicim = New System.Windows.Forms.FlowLayoutPanel()
+        Me.rbXls = New System.Windows.Forms.RadioButton()
+        Me.rbXlsx = New System.Windows.Forms.RadioButton()
+        Me.pnlGrafikTuru = New System.Windows.Forms.FlowLayoutPanel()
+        Me.rbChartBar = New System.Windows.Forms.RadioButton()
+        Me.rbChartLine = New System.Windows.Forms.RadioButton()
+        Me.colorChart = New CYTATOR.palBasic()
+        Me.chkOpenFile = New System.Windows.Forms.CheckBox()
+        Me.pnlIlerleme = New C1.Win.C1InputPanel.C1InputPanel()
+        Me.pb1 = New C1.Win.C1InputPanel.InputProgressBar()
+        Me.pb2 = New C1.Win.C1InputPanel.InputProgressBar()
+        Me.btnReportOnExcel = New C1.Win.C1Input.C1Button()
+        Me.btnReportOnPDF = New C1.Win.C1Input.C1Button()
+        Me.btnClose = New C1.Win.C1Input.C1Button()
+        Me.tpSablon = New System.Windows.Forms.TabPage()
+        Me.flpSablon = New System.Windows.Forms.FlowLayoutPanel()
+        Me.Btn_SablonSec = New C1.Win.C1Input.C1Button()
+        Me.TB_dosyaAdi = New C1.Win.C1Input.C1TextBox()
+        Me.Btn_KlasorSec = New C1.Win.C1Input.C1Button()
+        Me.TB_KlasorYolu = New C1.Win.C1Input.C1TextBox()
+        Me.c1fgSablon = New C1.Win.C1FlexGrid.C1FlexGrid()
+        Me.c1fgKayit = New C1.Win.C1FlexGrid.C1FlexGrid()
+        Me.btn_XLUret = New C1.Win.C1Input.C1Button()
+        Me.btn_yeni = New C1.Win.C1Input.C1Button()
+        Me.btn_sil = New C1.Win.C1Input.C1Button()
+        Me.tpGrafik = New System.Windows.Forms.TabPage()
+        Me.mnuGrafik = New System.Windows.Forms.MenuStrip()
+        Me.GPL = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Type2dRadioMnu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Type3dRadioMnu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ViewCodeMnu = New System.Windows.Forms.ToolStripMenuItem()
+        Me.c1ChartSheet = New C1.Win.C1Chart.C1Chart()
+        Me.TxtDataSeries = New CYTATOR.palBasic()
         CType(Me.C1Label26, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txt_FTPhost, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.C1Label4, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -442,11 +505,196 @@ Partial Class Excell
         Me.cPalNavigation1.Size = New System.Drawing.Size(374, 52)
         Me.cPalNavigation1.TabIndex = 46
         '
+        'tabIsler: the jobs of Excell.3 to Excell.7, one page per group
+        '
+        Me.tabIsler.Controls.Add(Me.tpAyar)
+        Me.tabIsler.Controls.Add(Me.tpRapor)
+        Me.tabIsler.Controls.Add(Me.tpSablon)
+        Me.tabIsler.Controls.Add(Me.tpGrafik)
+        Me.tabIsler.Location = New System.Drawing.Point(0, 432)
+        Me.tabIsler.Name = "tabIsler"
+        Me.tabIsler.SelectedIndex = 0
+        Me.tabIsler.Size = New System.Drawing.Size(892, 300)
+        Me.tabIsler.TabIndex = 48
+        '
+        'tpAyar
+        '
+        Me.tpAyar.Controls.Add(Me.flpAyar)
+        Me.tpAyar.Name = "tpAyar"
+        Me.tpAyar.Text = "Ayarlar"
+        Me.flpAyar.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.flpAyar.Name = "flpAyar"
+        Me.flpAyar.Controls.AddRange(New System.Windows.Forms.Control() {Me.Yil, Me.ay, Me.saat_baslangic, Me.btnKaydet, Me.btn_Guncelle, Me.btnSil})
+        Me.Yil.Name = "Yil"
+        Me.Yil.Size = New System.Drawing.Size(160, 21)
+        Me.ay.Name = "ay"
+        Me.ay.Size = New System.Drawing.Size(80, 21)
+        Me.saat_baslangic.Name = "saat_baslangic"
+        Me.saat_baslangic.Size = New System.Drawing.Size(60, 21)
+        Me.btnKaydet.Name = "btnKaydet"
+        Me.btnKaydet.Text = "Kaydet"
+        Me.btn_Guncelle.Name = "btn_Guncelle"
+        Me.btn_Guncelle.Text = "Güncelle"
+        Me.btnSil.Name = "btnSil"
+        Me.btnSil.Text = "Sil"
+        '
+        'tpRapor
+        '
+        Me.tpRapor.Controls.Add(Me.flpRapor)
+        Me.tpRapor.Name = "tpRapor"
+        Me.tpRapor.Text = "Rapor"
+        Me.flpRapor.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.flpRapor.Name = "flpRapor"
+        Me.flpRapor.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblHeader, Me.lblFromDate, Me.lblTotal, Me.lblRaisedBy, Me.lblRaisedDate, Me.lblApprovedBy, Me.lblApproveDate, Me.lblBudgetApproved, Me.lblProjectedSales, Me.lblProjectedGP, Me.lblTotalIncrment, Me.lblBalance, Me.lblVariance, Me.btnApprove, Me.btnC1CrossTabObjects, Me.btnJRXTDs, Me.txtFolder, Me.txtPeriod, Me.pnlBicim, Me.pnlGrafikTuru, Me.colorChart, Me.chkOpenFile, Me.gridReport, Me.pnlIlerleme, Me.btnReportOnExcel, Me.btnReportOnPDF, Me.btnClose})
+        For Each lbl As C1.Win.C1Input.C1Label In New C1.Win.C1Input.C1Label() {Me.lblHeader, Me.lblFromDate, Me.lblTotal, Me.lblRaisedBy, Me.lblRaisedDate, Me.lblApprovedBy, Me.lblApproveDate, Me.lblBudgetApproved, Me.lblProjectedSales, Me.lblProjectedGP, Me.lblTotalIncrment, Me.lblBalance, Me.lblVariance}
+            lbl.AutoSize = True
+        Next
+        Me.btnApprove.Name = "btnApprove"
+        Me.btnC1CrossTabObjects.Name = "btnC1CrossTabObjects"
+        Me.btnJRXTDs.Name = "btnJRXTDs"
+        Me.txtFolder.Name = "txtFolder"
+        Me.txtFolder.Size = New System.Drawing.Size(300, 20)
+        Me.txtPeriod.Name = "txtPeriod"
+        Me.txtPeriod.Size = New System.Drawing.Size(100, 20)
+        Me.pnlBicim.AutoSize = True
+        Me.pnlBicim.Controls.AddRange(New System.Windows.Forms.Control() {Me.rbXls, Me.rbXlsx})
+        Me.pnlBicim.Name = "pnlBicim"
+        Me.rbXls.AutoSize = True
+        Me.rbXls.Checked = True
+        Me.rbXls.Name = "rbXls"
+        Me.rbXls.Text = "XLS"
+        Me.rbXlsx.AutoSize = True
+        Me.rbXlsx.Name = "rbXlsx"
+        Me.rbXlsx.Text = "XLSX"
+        Me.pnlGrafikTuru.AutoSize = True
+        Me.pnlGrafikTuru.Controls.AddRange(New System.Windows.Forms.Control() {Me.rbChartBar, Me.rbChartLine})
+        Me.pnlGrafikTuru.Name = "pnlGrafikTuru"
+        Me.rbChartBar.AutoSize = True
+        Me.rbChartBar.Checked = True
+        Me.rbChartBar.Name = "rbChartBar"
+        Me.rbChartBar.Text = "Çubuk"
+        Me.rbChartLine.AutoSize = True
+        Me.rbChartLine.Name = "rbChartLine"
+        Me.rbChartLine.Text = "Çizgi"
+        Me.colorChart.Color1 = System.Drawing.Color.White
+        Me.colorChart.Color2 = System.Drawing.Color.RoyalBlue
+        Me.colorChart.Name = "colorChart"
+        Me.colorChart.Size = New System.Drawing.Size(60, 23)
+        Me.chkOpenFile.AutoSize = True
+        Me.chkOpenFile.Name = "chkOpenFile"
+        Me.chkOpenFile.Text = "Dosyayı aç"
+        Me.gridReport.ColumnInfo = "1,0,0,0,0,200,Columns:"
+        Me.gridReport.Name = "gridReport"
+        Me.gridReport.Rows.Count = 1
+        Me.gridReport.Rows.Fixed = 0
+        Me.gridReport.SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.Row
+        Me.gridReport.Size = New System.Drawing.Size(204, 80)
+        Me.pnlIlerleme.Items.Add(Me.pb1)
+        Me.pnlIlerleme.Items.Add(Me.pb2)
+        Me.pnlIlerleme.Name = "pnlIlerleme"
+        Me.pnlIlerleme.Size = New System.Drawing.Size(320, 30)
+        Me.pb1.Name = "pb1"
+        Me.pb1.Width = 150
+        Me.pb2.Name = "pb2"
+        Me.pb2.Width = 150
+        Me.btnReportOnExcel.Name = "btnReportOnExcel"
+        Me.btnReportOnExcel.Text = "Excel"
+        Me.btnReportOnPDF.Name = "btnReportOnPDF"
+        Me.btnReportOnPDF.Text = "PDF"
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Text = "Kapat"
+        '
+        'tpSablon
+        '
+        Me.tpSablon.Controls.Add(Me.flpSablon)
+        Me.tpSablon.Name = "tpSablon"
+        Me.tpSablon.Text = "Şablonlar"
+        Me.flpSablon.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.flpSablon.Name = "flpSablon"
+        Me.flpSablon.Controls.AddRange(New System.Windows.Forms.Control() {Me.Btn_SablonSec, Me.TB_dosyaAdi, Me.Btn_KlasorSec, Me.TB_KlasorYolu, Me.c1fgSablon, Me.c1fgKayit, Me.btn_XLUret, Me.btn_yeni, Me.btn_sil})
+        Me.Btn_SablonSec.Name = "Btn_SablonSec"
+        Me.Btn_SablonSec.Text = "Şablon Seç"
+        Me.TB_dosyaAdi.Name = "TB_dosyaAdi"
+        Me.TB_dosyaAdi.Size = New System.Drawing.Size(300, 20)
+        Me.Btn_KlasorSec.Name = "Btn_KlasorSec"
+        Me.Btn_KlasorSec.Text = "Klasör Seç"
+        Me.TB_KlasorYolu.Name = "TB_KlasorYolu"
+        Me.TB_KlasorYolu.Size = New System.Drawing.Size(300, 20)
+        Me.flpSablon.SetFlowBreak(Me.TB_KlasorYolu, True)
+        Me.c1fgSablon.AllowEditing = False
+        Me.c1fgSablon.ColumnInfo = "1,0,0,0,0,120,Columns:"
+        Me.c1fgSablon.Name = "c1fgSablon"
+        Me.c1fgSablon.Rows.Count = 0
+        Me.c1fgSablon.Rows.Fixed = 0
+        Me.c1fgSablon.SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.Row
+        Me.c1fgSablon.Size = New System.Drawing.Size(140, 200)
+        Me.c1fgKayit.AllowEditing = False
+        Me.c1fgKayit.ColumnInfo = "1,0,0,0,0,200,Columns:"
+        Me.c1fgKayit.Name = "c1fgKayit"
+        Me.c1fgKayit.Rows.Count = 0
+        Me.c1fgKayit.Rows.Fixed = 0
+        Me.c1fgKayit.SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.Row
+        Me.c1fgKayit.Size = New System.Drawing.Size(220, 200)
+        Me.btn_XLUret.Name = "btn_XLUret"
+        Me.btn_XLUret.Text = "Excel Üret"
+        Me.btn_yeni.Name = "btn_yeni"
+        Me.btn_yeni.Text = "Yeni"
+        Me.btn_sil.Name = "btn_sil"
+        Me.btn_sil.Text = "Sil"
+        '
+        'tpGrafik
+        '
+        Me.tpGrafik.Controls.Add(Me.c1ChartSheet)
+        Me.tpGrafik.Controls.Add(Me.TxtDataSeries)
+        Me.tpGrafik.Controls.Add(Me.mnuGrafik)
+        Me.tpGrafik.Name = "tpGrafik"
+        Me.tpGrafik.Text = "Grafik"
+        Me.mnuGrafik.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.GPL, Me.Type2dRadioMnu, Me.Type3dRadioMnu, Me.ViewCodeMnu})
+        Me.mnuGrafik.Name = "mnuGrafik"
+        Me.GPL.Name = "GPL"
+        Me.GPL.Text = "Grafik"
+        Me.Type2dRadioMnu.Checked = True
+        Me.Type2dRadioMnu.CheckOnClick = True
+        Me.Type2dRadioMnu.Name = "Type2dRadioMnu"
+        Me.Type2dRadioMnu.Text = "Çubuk"
+        Me.Type3dRadioMnu.CheckOnClick = True
+        Me.Type3dRadioMnu.Name = "Type3dRadioMnu"
+        Me.Type3dRadioMnu.Text = "Çizgi"
+        Me.ViewCodeMnu.Name = "ViewCodeMnu"
+        Me.ViewCodeMnu.Text = "Kodu Göster"
+        Me.TxtDataSeries.Color1 = System.Drawing.Color.White
+        Me.TxtDataSeries.Color2 = System.Drawing.Color.SeaGreen
+        Me.TxtDataSeries.Location = New System.Drawing.Point(620, 30)
+        Me.TxtDataSeries.Name = "TxtDataSeries"
+        Me.TxtDataSeries.Size = New System.Drawing.Size(60, 23)
+        Me.c1ChartSheet.Location = New System.Drawing.Point(3, 30)
+        Me.c1ChartSheet.Name = "c1ChartSheet"
+        Me.c1ChartSheet.Size = New System.Drawing.Size(600, 235)
+        '
+        'The same controls under the names that Excell.vb and Excell.2.vb read
+        '
+        Me.SplitContainer1 = Me.sp_ComboCode
+        Me.C1FlexGrid1 = Me.cFlexGrid1
+        '
+        'Handlers of Excell.3, Excell.5 and Excell.7
+        '
+        AddHandler Me.Yil.SelectedIndexChanged, AddressOf Me.Yil_SelectedIndexChanged
+        AddHandler Me.ay.SelectedIndexChanged, AddressOf Me.ay_SelectedIndexChanged
+        AddHandler Me.Btn_SablonSec.Click, AddressOf Me.Btn_SablonSec_Click
+        AddHandler Me.Btn_KlasorSec.Click, AddressOf Me.Btn_KlasorSec_Click
+        AddHandler Me.c1fgSablon.SelChange, AddressOf Me.c1fgSablon_SelChange
+        AddHandler Me.c1fgSablon.RowColChange, AddressOf Me.c1fgSablon_RowColChange
+        AddHandler Me.btn_yeni.Click, AddressOf Me.Btn_yeni_Click
+        AddHandler Me.btn_sil.Click, AddressOf Me.Btn_Sil_Click
+        AddHandler Me.GPL.Click, AddressOf Me.GPL_Click
+        AddHandler Me.ViewCodeMnu.Click, AddressOf Me.ViewCodeMnu_Click
+        '
         'Excell
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(892, 432)
+        Me.ClientSize = New System.Drawing.Size(892, 732)
+        Me.Controls.Add(Me.tabIsler)
         Me.Controls.Add(Me.btn_ExtChart)
         Me.Controls.Add(Me.cPalNavigation1)
         Me.Controls.Add(Me.ChartChart_excel)
@@ -497,4 +745,95 @@ Partial Class Excell
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents C1Label26 As C1.Win.C1Input.C1Label
+    Friend WithEvents txt_FTPhost As C1.Win.C1Input.C1TextBox
+    Friend WithEvents btn_Dir As C1.Win.C1Input.C1Button
+    Friend WithEvents btn_RunExcel As C1.Win.C1Input.C1Button
+    Friend WithEvents txt_Path As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Label36 As C1.Win.C1Input.C1Label
+    Friend WithEvents sp_ComboCode As System.Windows.Forms.SplitContainer
+    Friend WithEvents btn_CodeTOEx As C1.Win.C1Input.C1Button
+    Friend WithEvents C1item As C1.Win.C1List.C1Combo
+    Friend WithEvents cFlexGrid1 As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents cFlexGrid_Chart As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents btn_Add2Flex As C1.Win.C1Input.C1Button
+    Friend WithEvents InputGroupHeader11 As C1.Win.C1InputPanel.InputGroupHeader
+    Friend WithEvents radBtn_Regular As C1.Win.C1InputPanel.InputRadioButton
+    Friend WithEvents radBtn_PowerShell As C1.Win.C1InputPanel.InputRadioButton
+    Friend WithEvents chkBtn_AutoSAVE As C1.Win.C1InputPanel.InputCheckBox
+    Friend WithEvents c1InputPanel_ProBar As C1.Win.C1InputPanel.C1InputPanel
+    Friend WithEvents InputLabel4 As C1.Win.C1InputPanel.InputLabel
+    Friend WithEvents ProBar_ExcelAllCount As C1.Win.C1InputPanel.InputProgressBar
+    Friend WithEvents InputLabel3 As C1.Win.C1InputPanel.InputLabel
+    Friend WithEvents ProBar_ExcelOneCount As C1.Win.C1InputPanel.InputProgressBar
+    Friend WithEvents c1InputPanel_ExType As C1.Win.C1InputPanel.C1InputPanel
+    Friend WithEvents radBtn_2003XLS As C1.Win.C1InputPanel.InputRadioButton
+    Friend WithEvents radBtn_2007XLSX As C1.Win.C1InputPanel.InputRadioButton
+    Friend WithEvents btn_ExportExcel As C1.Win.C1Input.C1Button
+    Friend WithEvents ChartChart_excel As C1.Win.C1Chart.C1Chart
+    Friend WithEvents btn_ExtChart As C1.Win.C1Input.C1Button
+    Friend WithEvents cPalNavigation1 As palBasic
+    Friend WithEvents tabIsler As System.Windows.Forms.TabControl
+    Friend WithEvents tpAyar As System.Windows.Forms.TabPage
+    Friend WithEvents flpAyar As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Yil As C1.Win.C1List.C1Combo
+    Friend WithEvents ay As C1.Win.C1List.C1Combo
+    Friend WithEvents saat_baslangic As C1.Win.C1List.C1Combo
+    Friend WithEvents btnKaydet As C1.Win.C1Input.C1Button
+    Friend WithEvents btn_Guncelle As C1.Win.C1Input.C1Button
+    Friend WithEvents btnSil As C1.Win.C1Input.C1Button
+    Friend WithEvents tpRapor As System.Windows.Forms.TabPage
+    Friend WithEvents flpRapor As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents lblHeader As C1.Win.C1Input.C1Label
+    Friend WithEvents lblFromDate As C1.Win.C1Input.C1Label
+    Friend WithEvents lblTotal As C1.Win.C1Input.C1Label
+    Friend WithEvents lblRaisedBy As C1.Win.C1Input.C1Label
+    Friend WithEvents lblRaisedDate As C1.Win.C1Input.C1Label
+    Friend WithEvents lblApprovedBy As C1.Win.C1Input.C1Label
+    Friend WithEvents lblApproveDate As C1.Win.C1Input.C1Label
+    Friend WithEvents lblBudgetApproved As C1.Win.C1Input.C1Label
+    Friend WithEvents lblProjectedSales As C1.Win.C1Input.C1Label
+    Friend WithEvents lblProjectedGP As C1.Win.C1Input.C1Label
+    Friend WithEvents lblTotalIncrment As C1.Win.C1Input.C1Label
+    Friend WithEvents lblBalance As C1.Win.C1Input.C1Label
+    Friend WithEvents lblVariance As C1.Win.C1Input.C1Label
+    Friend WithEvents btnApprove As C1.Win.C1Input.C1Button
+    Friend WithEvents btnC1CrossTabObjects As C1.Win.C1Input.C1Button
+    Friend WithEvents btnJRXTDs As C1.Win.C1Input.C1Button
+    Friend WithEvents txtFolder As C1.Win.C1Input.C1TextBox
+    Friend WithEvents txtPeriod As C1.Win.C1Input.C1TextBox
+    Friend WithEvents gridReport As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents pnlBicim As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents rbXls As System.Windows.Forms.RadioButton
+    Friend WithEvents rbXlsx As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlGrafikTuru As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents rbChartBar As System.Windows.Forms.RadioButton
+    Friend WithEvents rbChartLine As System.Windows.Forms.RadioButton
+    Friend WithEvents colorChart As palBasic
+    Friend WithEvents chkOpenFile As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlIlerleme As C1.Win.C1InputPanel.C1InputPanel
+    Friend WithEvents pb1 As C1.Win.C1InputPanel.InputProgressBar
+    Friend WithEvents pb2 As C1.Win.C1InputPanel.InputProgressBar
+    Friend WithEvents btnReportOnExcel As C1.Win.C1Input.C1Button
+    Friend WithEvents btnReportOnPDF As C1.Win.C1Input.C1Button
+    Friend WithEvents btnClose As C1.Win.C1Input.C1Button
+    Friend WithEvents tpSablon As System.Windows.Forms.TabPage
+    Friend WithEvents flpSablon As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Btn_SablonSec As C1.Win.C1Input.C1Button
+    Friend WithEvents TB_dosyaAdi As C1.Win.C1Input.C1TextBox
+    Friend WithEvents Btn_KlasorSec As C1.Win.C1Input.C1Button
+    Friend WithEvents TB_KlasorYolu As C1.Win.C1Input.C1TextBox
+    Friend WithEvents c1fgSablon As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents c1fgKayit As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents btn_XLUret As C1.Win.C1Input.C1Button
+    Friend WithEvents btn_yeni As C1.Win.C1Input.C1Button
+    Friend WithEvents btn_sil As C1.Win.C1Input.C1Button
+    Friend WithEvents tpGrafik As System.Windows.Forms.TabPage
+    Friend WithEvents mnuGrafik As System.Windows.Forms.MenuStrip
+    Friend WithEvents GPL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Type2dRadioMnu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Type3dRadioMnu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewCodeMnu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents c1ChartSheet As C1.Win.C1Chart.C1Chart
+    Friend WithEvents TxtDataSeries As palBasic
 End Class

@@ -31,7 +31,7 @@ Partial Public Class Excell
     Friend WithEvents Exc_Lbl2 As C1.Win.C1Input.C1Label
     Friend WithEvents Exc_Btn2 As C1.Win.C1Input.C1Button
     Friend WithEvents Exc_Load2 As C1.Win.C1Input.C1TextBox
-    Friend WithEvents Lang As C1.Win.C1List.C1Combo
+    Friend Lang As XElement
     Friend WithEvents C1Label1 As C1.Win.C1Input.C1Label
     Friend WithEvents Exc_Lbl3 As C1.Win.C1Input.C1Label
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
@@ -88,5 +88,11 @@ Partial Public Class Excell
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' The documents the template, report and chart jobs read, from files beside the program.
+        Lang = XElement.Load(My.Application.Info.DirectoryPath & "\Dil.xml")
+        xmlLang = XElement.Load(My.Application.Info.DirectoryPath & "\XML\RaporDil.xml")
+        xmlParameter = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Hesaplar.xml")
+        PLSheet = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Grafik.xml")
+        SheetLayout = PLSheet
     End Sub
 End Class

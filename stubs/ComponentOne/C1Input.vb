@@ -27,6 +27,7 @@ Namespace C1.Win.C1Input
         Implements ISupportInitialize
 
         Public Property TextDetached As Boolean
+        Public Property VisualStyleBaseStyle As VisualStyle
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -19,6 +19,7 @@ Namespace C1.Win.C1List
         System = 1
         Office2007Blue = 2
         Office2007Silver = 3
+        Office2007Black = 4
     End Enum
 
     Public Class RowDividerStyle
@@ -34,6 +35,7 @@ Namespace C1.Win.C1List
         Public Property AddItemSeparator As Char = ";"c
         Public Property Caption As String = ""
         Public Property CaptionHeight As Integer
+        Public Property CaptionVisible As Boolean = True
         Public Property CharacterCasing As CharacterCasing
         Public Property ColumnCaptionHeight As Integer
         Public Property ColumnFooterHeight As Integer
