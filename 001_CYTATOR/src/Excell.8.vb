@@ -76,6 +76,12 @@ Partial Public Class Excell
         DosyalariGetir(directory)
     End Sub
 
+    ' New and delete stay off until a report row is picked, as update and delete do in Load.
+    Private Sub c1fgKayit_SelChange(ByVal sender As Object, ByVal e As EventArgs) Handles c1fgKayit.SelChange
+        btn_yeni.Enabled = True
+        btn_sil.Enabled = True
+    End Sub
+
     ''' <summary>
     ''' Today's report of the selected template: a copy of the template workbook named by its
     ''' six-letter code and today's date (ddMMyy), beside it.

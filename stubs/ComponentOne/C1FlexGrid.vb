@@ -258,7 +258,7 @@ Namespace C1.Win.C1FlexGrid
         End Property
 
         ''' <summary>Moves the cursor to a cell, as a click on it does, and raises the events.</summary>
-        Public Sub [Select](ByVal row As Integer, ByVal col As Integer)
+        Public Overloads Sub [Select](ByVal row As Integer, ByVal col As Integer)
             If row = _row AndAlso col = _col Then Return
             _row = row
             _col = col
@@ -376,6 +376,42 @@ Namespace C1.Win.C1FlexGrid
             [Select](r, c)
         End Sub
 
+        ' Editing: a double click or F2 opens a text box over the current cell; Enter or leaving it
+        ' writes the text into the cell, Escape drops it.
+        Private editor As TextBox
+
+        Protected Overrides Sub OnDoubleClick(ByVal e As EventArgs)
+            MyBase.OnDoubleClick(e)
+            StartEditing()
+        End Sub
+
+        Private Sub StartEditing()
+            If Not AllowEditing OrElse _row < Rows.Fixed OrElse _col < Cols.Fixed Then Return
+            Dim x As Integer = AutoScrollPosition.X
+            For c As Integer = 0 To _col - 1
+                x += ColWidth(c)
+            Next
+            editor = New TextBox With {.Bounds = New Rectangle(x, AutoScrollPosition.Y + _row * Rows.DefaultSize, ColWidth(_col), Rows.DefaultSize),
+                                       .Text = CStr(Item(_row, _col))}
+            AddHandler editor.KeyDown, Sub(s, k)
+                                           If k.KeyCode = Keys.Enter Then EndEditing(True)
+                                           If k.KeyCode = Keys.Escape Then EndEditing(False)
+                                       End Sub
+            AddHandler editor.Leave, Sub(s, k) EndEditing(True)
+            Controls.Add(editor)
+            editor.Focus()
+        End Sub
+
+        Private Sub EndEditing(ByVal keep As Boolean)
+            If editor Is Nothing Then Return
+            Dim ed As TextBox = editor
+            editor = Nothing
+            If keep Then Item(_row, _col) = ed.Text
+            Controls.Remove(ed)
+            ed.Dispose()
+            Focus()
+        End Sub
+
         Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
             Return keyData = Keys.Up OrElse keyData = Keys.Down OrElse MyBase.IsInputKey(keyData)
         End Function
@@ -385,6 +421,7 @@ Namespace C1.Win.C1FlexGrid
             Dim c As Integer = Math.Max(_col, Cols.Fixed)
             If e.KeyCode = Keys.Down AndAlso _row < Rows.Count - 1 Then [Select](Math.Max(_row + 1, Rows.Fixed), c)
             If e.KeyCode = Keys.Up AndAlso _row > Rows.Fixed Then [Select](_row - 1, c)
+            If e.KeyCode = Keys.F2 Then StartEditing()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
