@@ -431,9 +431,9 @@ Partial Public Class Excell
         ' and have the same length.
         For sheetIdx = 0 To xmlParameter.Elements("lines").Elements("line").Count - 1
             ' Progress runs from 15 toward 95 over all accounts, in fifths per account. For
-            ' example, with 4 accounts, sheetIdx 2 and step 1, the value is 15 + 20 * 2 * 1/5 =
-            ' 23. Account 0 therefore stays at 15 through all of its steps.
-            Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * sheetIdx * 1 / 5))
+            ' example, with 4 accounts, sheetIdx 2 and step 1, the value is 15 + 20 * (2 + 1/5) =
+            ' 59.
+            Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 1 / 5)))
             book.Sheets.Add(xmlParameter.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value.ToString & "_" & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(3).Value)
             comma = 1
             indexclm = 0
@@ -560,7 +560,7 @@ Partial Public Class Excell
             ' comma + 41.
             sheet(comma + 41, 4).Value = sumPeriod
 
-            Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * sheetIdx * 2 / 5))
+            Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 2 / 5)))
             book.Sheets.Add(xmlParameter.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value.ToString & "_" & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(1).Value)
             sumCol = 0
             sheet = book.Sheets(book.Sheets.Count - 1)
@@ -638,7 +638,7 @@ Partial Public Class Excell
                 Next
             Next
 
-            Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * sheetIdx * 3 / 5))
+            Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 3 / 5)))
             book.Sheets.Add(xmlParameter.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value.ToString & "_" & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(6).Value)
             comma = 1
             ' New grids are made for every account so that top entries from one account never mix
@@ -809,7 +809,7 @@ Partial Public Class Excell
                 sheet(gi, 5).Value = grids(gi - 7)(1, 2)
             Next
 
-            Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * sheetIdx * 4 / 5))
+            Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 4 / 5)))
             book.Sheets.Add(xmlParameter.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value.ToString & "_" & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(28).Value)
             comma = 1
             indexclm = 0
@@ -921,7 +921,7 @@ Partial Public Class Excell
             imgMk = Image.FromStream(ms)
             imgChart = New XLPictureShape(imgMk, 7, 1, 10725, 7877)
             sheet(comma + 5, 1).Value = imgChart
-            Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * sheetIdx * 5 / 5))
+            Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 5 / 5)))
         Next
 
         Call pgsBarCustom(95)

@@ -210,7 +210,7 @@ Namespace C1.Win.C1Chart
             If yMax <= yMin Then yMax = yMin + 1
             If xMax <= xMin Then xMax = xMin + 1
             Dim m As Margins = ChartArea.Margins
-            Dim plot As New Rectangle(bounds.Left + m.Left + 50, bounds.Top + m.Top + 10, bounds.Width - m.Left - m.Right - 60, bounds.Height - m.Top - m.Bottom - 45)
+            Dim plot As New Rectangle(bounds.Left + m.Left + 50, bounds.Top + m.Top + 20, bounds.Width - m.Left - m.Right - 60, bounds.Height - m.Top - m.Bottom - 55)
             If plot.Width < 10 OrElse plot.Height < 10 Then Return
             Dim px = Function(v As Double) CSng(plot.Left + (v - xMin) / (xMax - xMin) * plot.Width)
             Dim py = Function(v As Double) CSng(plot.Bottom - (v - yMin) / (yMax - yMin) * plot.Height)
