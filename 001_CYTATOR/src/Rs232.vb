@@ -109,6 +109,8 @@ Public Class Rs232
         sp.WriteTimeout = mTimeout
         sp.ReadBufferSize = BufferSize
         sp.Encoding = Kodlama
+        sp.DtrEnable = mDtr
+        sp.RtsEnable = mRts
         Kanal(Sub() sp.Open())
         mPort = sp
     End Sub

@@ -19,10 +19,9 @@ Public NotInheritable Class SeriCihaz
         File.Delete(LogDosyasi)
         Dim yanitDosyasi = Path.Combine(klasor, "yanitlar.txt")
         File.WriteAllLines(yanitDosyasi, yanitlar)
-        Betik("stop", no.ToString())
         Betik("start", no & " " & LogDosyasi & " " & yanitDosyasi)
         eskiPortAdi = CYTATOR.My.MySettings.Default.PortAdi
-        CYTATOR.My.MySettings.Default.PortAdi = "/dev/ttyUSB{0}"
+        CYTATOR.My.MySettings.Default("PortAdi") = "/dev/ttyUSB{0}"
     End Sub
 
     ''' <summary>Every byte the device has received so far.</summary>
@@ -48,7 +47,7 @@ Public NotInheritable Class SeriCihaz
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        CYTATOR.My.MySettings.Default.PortAdi = eskiPortAdi
+        CYTATOR.My.MySettings.Default("PortAdi") = eskiPortAdi
         Betik("stop", no.ToString())
     End Sub
 

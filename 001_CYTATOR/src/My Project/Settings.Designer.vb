@@ -41,16 +41,13 @@ Namespace My
         End Property
 
         'Port name of a serial port number: COM{0} on Windows, /dev/ttyUSB{0} for a device on Linux.
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("COM{0}")>  _
-        Public Property PortAdi() As String
+        Public ReadOnly Property PortAdi() As String
             Get
                 Return CType(Me("PortAdi"),String)
             End Get
-            Set
-                Me("PortAdi") = value
-            End Set
         End Property
     End Class
 End Namespace
