@@ -2,7 +2,7 @@ Imports System.IO.Ports
 
 ''' <summary>
 ''' Serial port of the field devices, over System.IO.Ports.SerialPort. Port is the port number;
-''' the setting PortAdi (Windows: COM{0}) turns it into the port name. Failures of the channel
+''' the setting PortAdi in CYTATOR.exe.config (Windows: COM{0}) turns it into the port name. Failures of the channel
 ''' raise CIOChannelException; a Read that gets no data within Timeout raises IOTimeoutException.
 ''' </summary>
 Public Class Rs232
@@ -103,16 +103,18 @@ Public Class Rs232
 
     Public Sub Open()
         Close()
-        Dim ad As String = String.Format(My.Settings.PortAdi, Port)
-        Dim sp As New SerialPort(ad, BaudRate, CType(Parity, IO.Ports.Parity), DataBit, CType(StopBit, StopBits))
-        sp.ReadTimeout = mTimeout
-        sp.WriteTimeout = mTimeout
-        sp.ReadBufferSize = BufferSize
-        sp.Encoding = Kodlama
-        sp.DtrEnable = mDtr
-        sp.RtsEnable = mRts
-        Kanal(Sub() sp.Open())
-        mPort = sp
+        Kanal(Sub()
+                  Dim ad As String = String.Format(My.Settings.PortAdi, Port)
+                  Dim sp As New SerialPort(ad, BaudRate, CType(Parity, IO.Ports.Parity), DataBit, CType(StopBit, StopBits))
+                  sp.ReadTimeout = mTimeout
+                  sp.WriteTimeout = mTimeout
+                  sp.ReadBufferSize = BufferSize
+                  sp.Encoding = Kodlama
+                  sp.DtrEnable = mDtr
+                  sp.RtsEnable = mRts
+                  sp.Open()
+                  mPort = sp
+              End Sub)
     End Sub
 
     ''' <summary>Closes the port; does nothing when it is not open.</summary>
