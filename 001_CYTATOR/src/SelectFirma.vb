@@ -14,6 +14,7 @@ Public Class SelectFirma
     Public Sub New()
         InitializeComponent()
         ' Ekranlar.Add("<SecimYap>", Function() My.Forms.<screen>), one line a screen.
+        Ekranlar.Add("Modem", Function() My.Forms.Modem)
         For Each ad In Ekranlar.Keys
             Liste.Items.Add(ad)
         Next
