@@ -7,8 +7,11 @@ Imports System.Xml
 Imports System.Linq
 Public NotInheritable Class Excell_GunTop
     Dim __xmlDoc As XElement
+    Dim DayPara As XElement
+    Dim ws As String = " "
     Private Sub Excell_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         __xmlDoc = XElement.Load(My.Application.Info.DirectoryPath & "\myLangXml.Xml")
+        DayPara = XElement.Load(My.Application.Info.DirectoryPath & "\XML\DayPara.xml")
         Call Dil_Ayarla()
         ' Printing stays disabled until Exc_Btn2 has built and generated the page.
         Exc_Btn1.Enabled = False
@@ -55,7 +58,7 @@ Public NotInheritable Class Excell_GunTop
                             GnTop = (GnTop + Replace(DayPara.Element("tarih").Elements("yil")(i3).Elements("ay")(i2).Elements("gun")(i1).Elements("degerler")(tikla).Value, ".", ",", 1, -1))
                         Next
                         Exc_DayFlx(i, 0) = i
-                        Exc_DayFlx(i, 1) = i1 & "." & i2 & "." & DayPara.<tarih>.<yil>(i3).Value
+                        Exc_DayFlx(i, 1) = i1 & "." & i2 & "." & DayPara.<tarih>.<yil>(i3).Nodes.OfType(Of XText).First.Value
                         Exc_DayFlx(i, 2) = GnTop
                         i = i + 1
                         ' The total is reset so that each row holds one day's sum only.
@@ -102,7 +105,7 @@ sonra:
 
         Dim bmp As New Bitmap(My.Resources.akim)
 
-        If __xmlDoc.Elements("dayParaGun").Elements(LCase(My.Forms.Giris.TxtLang.Text.ToString)).ElementAt(12).ToString = DayPara.<DD>.<FAVM>(0).Attributes(0).Value Then
+        If __xmlDoc.Elements("dayParaGun").Elements(LCase(My.Forms.Giris.TxtLang.Text.ToString)).ElementAt(12).ToString = DayPara.<DD>.<FAVM>(0).Attributes()(0).Value Then
             bmp = My.Resources.akim
         End If
 

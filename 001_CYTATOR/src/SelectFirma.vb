@@ -14,6 +14,7 @@ Public Class SelectFirma
     Public Sub New()
         InitializeComponent()
         ' Ekranlar.Add("<SecimYap>", Function() My.Forms.<screen>), one line a screen.
+        Ekranlar.Add("Excell_GunTop", Function() My.Forms.Excell_GunTop)
         For Each ad In Ekranlar.Keys
             Liste.Items.Add(ad)
         Next
