@@ -16,6 +16,8 @@ Partial Public Class Form1
         For i = 0 To DilX.Elements("Dil").Elements("LANG").Count - 1
             Lang.AddItem(DilX.Elements("Dil").Elements("LANG").ElementAtOrDefault(i).Value)
         Next
+        ' The stored choice shows in the combo, where the other screens read the language.
+        Lang.Text = DilX.Elements("Dil").Elements("Lang").Value
         Dil_Ayarla()
     End Sub
     Sub Dil_Ayarla()

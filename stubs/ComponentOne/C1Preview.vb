@@ -198,7 +198,8 @@ Namespace C1.C1Preview
         End Function
 
         Friend Function MakeFormat() As StringFormat
-            Dim sf As New StringFormat()
+            ' The text is laid out in its cell but not clipped to it (Mono's printer surface clips in the wrong units).
+            Dim sf As New StringFormat(StringFormatFlags.NoClip)
             sf.Alignment = CType(Style.TextAlignHorz, StringAlignment)
             sf.LineAlignment = CType(Style.TextAlignVert, StringAlignment)
             Return sf

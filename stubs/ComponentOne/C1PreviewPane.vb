@@ -87,15 +87,19 @@ Namespace C1.Win.C1Preview
         Public Function Print() As Boolean
             If _document Is Nothing OrElse _document.PageCount = 0 Then Return False
             Using pd As New PrintDocument()
-                If Not pd.PrinterSettings.IsValid Then Return False
+                If PrinterSettings.InstalledPrinters.Count = 0 OrElse Not pd.PrinterSettings.IsValid Then Return False
                 pd.DocumentName = If(_document.DocumentInfo.Creator, "")
                 pd.DefaultPageSettings.Landscape = _document.Settings.Landscape
-                Dim paper = pd.PrinterSettings.PaperSizes.Cast(Of PaperSize)().FirstOrDefault(Function(p) p.Kind = _document.Settings.PaperKind)
-                If paper IsNot Nothing Then pd.DefaultPageSettings.PaperSize = paper
+                If pd.PrinterSettings.PaperSizes IsNot Nothing Then
+                    Dim paper = pd.PrinterSettings.PaperSizes.Cast(Of PaperSize)().FirstOrDefault(Function(p) p.Kind = _document.Settings.PaperKind)
+                    If paper IsNot Nothing Then pd.DefaultPageSettings.PaperSize = paper
+                End If
                 Dim index = 0
                 AddHandler pd.PrintPage,
                     Sub(s, pe)
-                        pe.Graphics.PageUnit = GraphicsUnit.Display
+                        ' Hundredths of an inch as 0.72 point: Mono places printed text right in points only.
+                        pe.Graphics.PageUnit = GraphicsUnit.Point
+                        pe.Graphics.ScaleTransform(0.72F, 0.72F)
                         _document.DrawPage(pe.Graphics, index)
                         index += 1
                         pe.HasMorePages = index < _document.PageCount
