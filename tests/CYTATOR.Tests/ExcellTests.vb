@@ -125,6 +125,34 @@ Public Class ExcellTests
         Assert.True(File.Exists(Path.Combine(klasor, bugun)))
     End Sub
 
+    ''' <summary>Walks the folder dialog's tree down to the folder and confirms it.</summary>
+    Private Shared Sub KlasorSec(ByVal d As Form, ByVal yol As String)
+        Dim agac = Kontroller(d).OfType(Of TreeView)().First()
+        Dim dugum As TreeNode = agac.Nodes(0)
+        dugum.Expand()
+        dugum = dugum.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text.StartsWith("HDD"))
+        For Each parca In yol.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
+            dugum.Expand()
+            dugum = dugum.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = parca)
+        Next
+        agac.SelectedNode = dugum
+        Kontroller(d).OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Klasor_secimi_klasoru_saklar_ve_gizli_yoldan_okunan_basliklarda_durur()
+        File.WriteAllText(Path.Combine(klasor, "ABCDEF.xlsx"), "sablon")
+        Dim f = Ac()
+        f.tabIsler.SelectedTab = f.tpSablon
+        DiyalogAcilinca(Sub(d) KlasorSec(d, klasor))
+        ' Dil_Ayarla reads the captions that the load reads through a hidden path after its stop.
+        Dim hata = Assert.Throws(Of NullReferenceException)(Sub() f.Btn_KlasorSec.PerformClick())
+        Assert.Contains("Dil_Ayarla", hata.StackTrace)
+        Assert.Equal(klasor, f.TB_KlasorYolu.Text)
+        Assert.Equal(klasor, XElement.Load(dilDosyasi).Element("Paths").Element("tr").Elements("Path")(1).Value)
+        Assert.Equal(0, f.c1fgSablon.Rows.Count)
+    End Sub
+
     <Theory>
     <InlineData(False, ".xls")>
     <InlineData(True, ".xlsx")>
