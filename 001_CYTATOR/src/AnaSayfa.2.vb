@@ -21,6 +21,7 @@ Partial Public NotInheritable Class AnaSayfa
 
     Public Sub New()
         InitializeComponent()
+        ds = dilkont : dil = dilkont
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>

@@ -12,13 +12,15 @@ Partial Public NotInheritable Class AnaSayfa
     Dim _element As XElement
 
     Dim ds As DilSecimi
-    Friend PortBuffer() As String
-    Friend PortBuffer10() As String
+    Friend PortBuffer(2047) As String
+    Friend PortBuffer10(2047) As String
     Dim portbuf As String
     Dim SecimYap As String
     Dim portnumara As Integer
+    Dim portno As Integer
+    Dim CFG, SeriPort, Rs232Tb As Rs232
     Private Sub AnaSayfa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        _element = XElement.Load(My.Application.Info.DirectoryPath & "Dil.xml")
+        _element = XElement.Load(My.Application.Info.DirectoryPath & "\Dil.xml")
 
         ' "\Temp" is rooted at the current drive, not the application folder, so the folder this
         ' creates depends on the drive the process runs from.
@@ -66,7 +68,7 @@ Partial Public NotInheritable Class AnaSayfa
         Temizle2btn.Enabled = False
         ManuelisimEntry.Enabled = False
 
-        SecimYap = My.Forms.Bilgi.SecimYap
+        SecimYap = My.Forms.SelectFirma.SecimYap
         If SecimYap = "DataLogger" Then
             Table_Para.SelectedTab = ANLIK2_btn
 
@@ -229,6 +231,7 @@ Partial Public NotInheritable Class AnaSayfa
     ''' </summary>
     Sub portkur()
         CFG = New Rs232
+        SerialPort = CFG : SeriPort = CFG : Rs232Tb = CFG
         Dim count As Integer = 0
         If SecimYap = "DataLogger" Then PortNoBul10() Else PortNoBul()
         If CFG.IsOpen = True Then CFG.Close()
@@ -286,6 +289,17 @@ Partial Public NotInheritable Class AnaSayfa
             Dim msg As MsgBoxResult
             msg = MsgBox(ds.Msg2, MsgBoxStyle.Exclamation)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The port number is the number the chosen port's name ends in ("COM3" gives 3).
+    ''' </summary>
+    Sub PortNoBul()
+        portno = Val(System.Text.RegularExpressions.Regex.Match(CB6.Text, "\d+$").Value)
+    End Sub
+
+    Sub PortNoBul10()
+        portno = Val(System.Text.RegularExpressions.Regex.Match(Combo1param.Text, "\d+$").Value)
     End Sub
 
     Private Sub Portverisi()

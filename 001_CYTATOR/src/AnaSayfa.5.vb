@@ -4,6 +4,36 @@ Imports System.Threading
 Partial Public NotInheritable Class AnaSayfa
     Inherits System.Windows.Forms.Form
 
+    Dim TXSN As String
+    Dim GelenVeri() As Integer
+    Dim metalkodhata As Boolean
+    Dim IslemModu As Integer
+    Dim SayacKodu As String
+    Dim KayitVarmi As Boolean
+    Dim DurumKayit As String
+    Dim KullaniciXml As XElement
+    Dim SayacOzelliklerSarjFaturaYukSabit As String
+    Dim gkadi As String
+
+    Private Sub BtnSayacOku_Click(sender As System.Object, e As System.EventArgs)
+        TmrVeriAl.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Reads what the meter sent: TXSN gets the text, GelenVeri the value of each byte, at least
+    ''' seven entries (zero where nothing came).
+    ''' </summary>
+    Private Sub SeriVeriAl()
+        Dim n As Integer = SeriPort.InBufferCount
+        SeriPort.Read(n)
+        TXSN = SeriPort.InputStreamString
+        Dim gelen As Byte() = SeriPort.InputStream
+        ReDim GelenVeri(Math.Max(gelen.Length, 7) - 1)
+        For k As Integer = 0 To gelen.Length - 1
+            GelenVeri(k) = gelen(k)
+        Next
+    End Sub
+
     ''' <summary>
     ''' Handles one serial read: runs the error-code checks on the raw dump, then either unlocks
     ''' manual entry or parses a dump that starts with "U". The fields are read in a fixed
@@ -26,7 +56,7 @@ Partial Public NotInheritable Class AnaSayfa
         ' Fixed byte values at positions 0, 1, 5 and 6 of GelenVeri select this display; the
         ' check runs on every read, before TXSN is looked at.
         If CDbl(GelenVeri(0)) = 65 And CDbl(GelenVeri(1)) = 84 And CDbl(GelenVeri(5)) = 79 And CDbl(GelenVeri(6)) = 75 Then
-            Yazi31.Text = Yazi62
+            Yazi31.Text = ds.Yazi62
             lblMesaj59.Visible = True
             sndkControl.Visible = True
             Label69.Visible = True
@@ -37,42 +67,42 @@ Partial Public NotInheritable Class AnaSayfa
         '-------------------------------HATA KODLARI------------------------------------
 
         If TSS = "55144940777" Then
-            MsgBox(Msg24, MsgBoxStyle.Information)
+            MsgBox(ds.Msg24, MsgBoxStyle.Information)
         End If
         ' Uses the trimmed TSS, unlike the checks below on raw TXSN. Characters 3-4 equal to
         ' "54" also match codes such as "5554441077", so both reactions can fire on one read.
         If Mid(TSS, 3, 2) = "54" Then
-            Yazi31.Text = Yazi71
+            Yazi31.Text = ds.Yazi71
             sayacokunantimer.Enabled = True '#-SAYAC KOMUT SEÇİMİ
         End If
 
         '---------------------------Kesinti ZAMANI YANMIYORSA HATA MESAJI----------------------
         If Mid(TXSN, 1, 10) = "5554441077" Then
-            MsgBox(Msg22, MsgBoxStyle.Information)
+            MsgBox(ds.Msg22, MsgBoxStyle.Information)
         End If
 
         '--------------------------Girilen Metal Sayaç Kodu Uyumsuzsa Hata Mesajı---------------------------
         If Mid(TXSN, 1, 8) = "55541170" Then
             If metalkodhata = True Then
-                MsgBox(Msg12, MsgBoxStyle.Information)
+                MsgBox(ds.Msg12, MsgBoxStyle.Information)
                 ' The flag is cleared after one use, so the next mismatch shows Msg8 unless
                 ' something sets it again.
                 metalkodhata = False
             Else
-                MsgBox(Msg8, MsgBoxStyle.Information)
+                MsgBox(ds.Msg8, MsgBoxStyle.Information)
             End If
         End If
 
         '----------------------CEPTEN OKUTULAN SAYAÇTA METAL KODUNDA HATA VARSA----------------------------
         If Mid(TXSN, 1, 4) = "5557" Then
-            MsgBox(Msg16, MsgBoxStyle.Information)
+            MsgBox(ds.Msg16, MsgBoxStyle.Information)
         End If
 
         '----------------------CEPTEN OKUTULAN SAYAÇ SINIFI----------------------------
         If Mid(TXSN, 1, 3) = "555" Then
             ' Every code starting "555" lands here too, so the "5557", "5558", "55541170" and
             ' "5554441077" messages are always followed by this one.
-            MsgBox(Msg21, MsgBoxStyle.Information)
+            MsgBox(ds.Msg21, MsgBoxStyle.Information)
         End If
         '----------------------CEPTEN OKUTULAN SAYAÇ DEMONTAJ LİSTESİNDE ----------------------------
         If Mid(TXSN, 1, 4) = "5558" Then
@@ -106,10 +136,10 @@ Partial Public NotInheritable Class AnaSayfa
             TxtKesOkuPenceresi.Visible = True
             YKullaniciAdi.Visible = True
             KKullaniciAdi.Text = "TAHSİL KAÇAK DEMONTAJ"
-            TxtPulKatsayi.Text = Yazi62
+            TxtPulKatsayi.Text = ds.Yazi62
             IslemModu = 2
             TextBox7.Text = CStr(48)
-            MsgBox(Msg6, MsgBoxStyle.Exclamation)
+            MsgBox(ds.Msg6, MsgBoxStyle.Exclamation)
         Else
             ' Only a dump starting with "U" is parsed. "U" also ends variable-length fields,
             ' and a run of "U" marks an empty fixed field.
@@ -129,7 +159,7 @@ Partial Public NotInheritable Class AnaSayfa
                 Next
 
                 If TXOK = True Then
-                    MsgBox(Msg23, MsgBoxStyle.Exclamation)
+                    MsgBox(ds.Msg23, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
 
@@ -165,8 +195,8 @@ Partial Public NotInheritable Class AnaSayfa
                 ' This character must be a digit; CDbl throws on anything else, and no Try
                 ' covers this part. A digit other than 1 or 2 leaves TxtPulKatsayi with its
                 ' previous text.
-                If CDbl(Mid(TXSN, i, 1)) = 1 Then TxtPulKatsayi.Text = Yazi72
-                If CDbl(Mid(TXSN, i, 1)) = 2 Then TxtPulKatsayi.Text = Yazi62
+                If CDbl(Mid(TXSN, i, 1)) = 1 Then TxtPulKatsayi.Text = ds.Yazi72
+                If CDbl(Mid(TXSN, i, 1)) = 2 Then TxtPulKatsayi.Text = ds.Yazi62
 
                 i = i + 1
                 TXTAlgoMod.Text = Mid(TXSN, i, 2)
@@ -609,7 +639,7 @@ Partial Public NotInheritable Class AnaSayfa
                 If Not KayitVarmi Then
                     ' Runs even when parsing threw, because the Try above swallows the
                     ' exception.
-                    MsgBox(Msg11, MsgBoxStyle.Information)
+                    MsgBox(ds.Msg11, MsgBoxStyle.Information)
                 End If
 
                 ' The meter list is kept only for this customer name, compared as the exact
@@ -705,14 +735,14 @@ Yaz:
 
             ' These checks run for any non-"5558" dump, parsed or not.
             If Mid(TXSN, 1, 3) = "KD1" Then
-                MsgBox(Msg9, MsgBoxStyle.Information)
+                MsgBox(ds.Msg9, MsgBoxStyle.Information)
             End If
 
             If Mid(TXSN, 1, 6) = "KD0001" Then
                 ' Started before the modal message box, so the timer already ticks while the
                 ' box is open.
                 TmrBekle.Enabled = True
-                MsgBox(Msg10, MsgBoxStyle.Exclamation)
+                MsgBox(ds.Msg10, MsgBoxStyle.Exclamation)
             End If
         End If
 

@@ -53,7 +53,7 @@ Partial Public NotInheritable Class AnaSayfa
     Friend WithEvents PLVOku As System.Windows.Forms.Button
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents EskiSifre As System.Windows.Forms.TextBox
-    Friend WithEvents PortNo As System.Windows.Forms.ComboBox
+    Friend WithEvents PortNoSecim As System.Windows.Forms.ComboBox
     Friend WithEvents DosyaAc As System.Windows.Forms.Button
     Friend WithEvents Yardim As System.Windows.Forms.Button
     Friend WithEvents Sifregir As System.Windows.Forms.Button
@@ -228,7 +228,7 @@ Partial Public NotInheritable Class AnaSayfa
     Dim Gsonuc As String
     Dim bolum As Integer
     Dim responce As String
-    Dim kaynak As String
+    Dim kaynakMetni As String
     Dim Gelen_Veri As String
     Dim Gelen_Data As String
     Private cDataGridViewPrinter As cDataGridViewPrinter

@@ -14,6 +14,8 @@ Public Class SelectFirma
     Public Sub New()
         InitializeComponent()
         ' Ekranlar.Add("<SecimYap>", Function() My.Forms.<screen>), one line a screen.
+        Ekranlar.Add("DataLogger", Function() My.Forms.AnaSayfa)
+        Ekranlar.Add("Radar", Function() My.Forms.AnaSayfa)
         For Each ad In Ekranlar.Keys
             Liste.Items.Add(ad)
         Next
