@@ -16,6 +16,7 @@ Public Class SelectFirma
         ' Ekranlar.Add("<SecimYap>", Function() My.Forms.<screen>), one line a screen.
         Ekranlar.Add("DataLogger", Function() My.Forms.AnaSayfa)
         Ekranlar.Add("Radar", Function() My.Forms.AnaSayfa)
+        Ekranlar.Add("Modem", Function() My.Forms.Modem)
         For Each ad In Ekranlar.Keys
             Liste.Items.Add(ad)
         Next
