@@ -320,6 +320,7 @@ Partial Class AnaSayfa
         Me.TmrCevap = New System.Windows.Forms.Timer(Me.components)
         Me.TmrBekle = New System.Windows.Forms.Timer(Me.components)
         Me.ErrorProviderTb = New System.Windows.Forms.ErrorProvider(Me.components)
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Table_Para = New System.Windows.Forms.TabControl()
         Me.ANLIK2_btn = New System.Windows.Forms.TabPage()
         Dim sayfaRadar As New System.Windows.Forms.TabPage()
@@ -372,6 +373,7 @@ Partial Class AnaSayfa
         Me.PictureBox1params = New System.Windows.Forms.PictureBox()
         Me.RADARLOG = New System.Windows.Forms.Panel()
         Me.KonYeri = New System.Windows.Forms.DataGridView()
+        Me.ZamanAralik = New System.Windows.Forms.ComboBox()
         Me.Combo1param = New System.Windows.Forms.ComboBox()
         Me.portkurtxt = New System.Windows.Forms.TextBox()
         Me.portnotxt = New System.Windows.Forms.TextBox()
@@ -764,6 +766,10 @@ Partial Class AnaSayfa
         Me.KonYeri.Size = New System.Drawing.Size(900, 200)
         akis_sayfaRadar.Controls.Add(Me.KonYeri)
         akis_sayfaRadar.SetFlowBreak(Me.KonYeri, True)
+        Me.ZamanAralik.Name = "ZamanAralik"
+        Me.ZamanAralik.Width = 120
+        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "ZamanAralik", .AutoSize = True})
+        akis_sayfaRadar.Controls.Add(Me.ZamanAralik)
         Me.Combo1param.Name = "Combo1param"
         Me.Combo1param.Width = 120
         akis_ANLIK2_btn.Controls.Add(New System.Windows.Forms.Label With {.Text = "Combo1param", .AutoSize = True})
@@ -1100,14 +1106,20 @@ Partial Class AnaSayfa
         akis_sayfaProgram.Controls.Add(Me.cdbxGrupIsmi)
         Me.cmbxMesajTuru.Name = "cmbxMesajTuru"
         Me.cmbxMesajTuru.Width = 120
+        Me.cmbxMesajTuru.Items.Add("1")
+        Me.cmbxMesajTuru.Items.Add("2")
         akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxMesajTuru", .AutoSize = True})
         akis_sayfaProgram.Controls.Add(Me.cmbxMesajTuru)
         Me.cmbxKisiKurum.Name = "cmbxKisiKurum"
         Me.cmbxKisiKurum.Width = 120
+        Me.cmbxKisiKurum.Items.Add("Kişi")
+        Me.cmbxKisiKurum.Items.Add("Kurum")
         akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxKisiKurum", .AutoSize = True})
         akis_sayfaProgram.Controls.Add(Me.cmbxKisiKurum)
         Me.cmbxFaz.Name = "cmbxFaz"
         Me.cmbxFaz.Width = 120
+        Me.cmbxFaz.Items.Add("Tek Faz")
+        Me.cmbxFaz.Items.Add("Üç Faz")
         akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxFaz", .AutoSize = True})
         akis_sayfaProgram.Controls.Add(Me.cmbxFaz)
         Me.cmbxPort.Name = "cmbxPort"
