@@ -40,6 +40,14 @@ Public NotInheritable Class AnaSayfaYardim
         MyProject.Forms.SelectFirma = Nothing
     End Sub
 
+    ''' <summary>Types the text into the box, one character message (WM_CHAR) a character.</summary>
+    Public Shared Sub Yaz(ByVal kutu As TextBox, ByVal metin As String)
+        Dim wndProc = GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each c In metin
+            wndProc.Invoke(kutu, {Message.Create(kutu.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+        Next
+    End Sub
+
     ''' <summary>The line settings of the device's port, as stty reads them.</summary>
     Public Shared Function Ayarlar() As String
         Return Kabuk("stty -F " & PortAdi & " -a")
