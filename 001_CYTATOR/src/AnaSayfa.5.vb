@@ -301,7 +301,7 @@ Partial Public NotInheritable Class AnaSayfa
                         MultiplierLbl.Text = Mid(yuk, 1, 1) + "." + Mid(yuk, 2, 2) + " kW"
                     Else
                         hescekUD1.Value = 0
-                        MultiplierLbl.Text = CStr(0.0 + " kW")
+                        MultiplierLbl.Text = CStr(0.0) + " kW"
                     End If
                 Catch ex As Exception
 

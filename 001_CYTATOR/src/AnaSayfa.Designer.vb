@@ -334,6 +334,7 @@ Partial Class AnaSayfa
         Dim akis_sayfaSayac As New System.Windows.Forms.FlowLayoutPanel()
         Dim akis_sayfaProgram As New System.Windows.Forms.FlowLayoutPanel()
         Dim akis_sekmeKutu As New System.Windows.Forms.FlowLayoutPanel()
+        Dim cift As System.Windows.Forms.FlowLayoutPanel
         Me.kdiver = New System.Windows.Forms.Label()
         Me.PRTDNME = New System.Windows.Forms.Label()
         Me.CB6 = New System.Windows.Forms.ComboBox()
@@ -623,20 +624,28 @@ Partial Class AnaSayfa
         akis_sayfaRadar.Controls.Add(Me.PRTDNME)
         Me.CB6.Name = "CB6"
         Me.CB6.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "CB6", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.CB6)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "CB6", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.CB6)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.Combo2param.Name = "Combo2param"
         Me.Combo2param.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "Combo2param", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.Combo2param)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Combo2param", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Combo2param)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.Comselect.Name = "Comselect"
         Me.Comselect.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "Comselect", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.Comselect)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Comselect", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Comselect)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.LucBaud.Name = "LucBaud"
         Me.LucBaud.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "LucBaud", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.LucBaud)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "LucBaud", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.LucBaud)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.radpowerbtn.Name = "radpowerbtn"
         Me.radpowerbtn.Text = "radpowerbtn"
         Me.radpowerbtn.AutoSize = True
@@ -651,80 +660,118 @@ Partial Class AnaSayfa
         akis_sayfaRadar.Controls.Add(Me.Pic_btn)
         Me.radsutdep.Name = "radsutdep"
         Me.radsutdep.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "radsutdep", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.radsutdep)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "radsutdep", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.radsutdep)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.radekslimit.Name = "radekslimit"
         Me.radekslimit.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "radekslimit", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.radekslimit)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "radekslimit", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.radekslimit)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.radyuks.Name = "radyuks"
         Me.radyuks.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "radyuks", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.radyuks)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "radyuks", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.radyuks)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.radpass.Name = "radpass"
         Me.radpass.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "radpass", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.radpass)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "radpass", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.radpass)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.radbilgi.Name = "radbilgi"
         Me.radbilgi.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "radbilgi", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.radbilgi)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "radbilgi", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.radbilgi)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.radparlutfen.Name = "radparlutfen"
         Me.radparlutfen.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "radparlutfen", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.radparlutfen)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "radparlutfen", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.radparlutfen)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.txtmodelno.Name = "txtmodelno"
         Me.txtmodelno.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "txtmodelno", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.txtmodelno)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txtmodelno", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txtmodelno)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.txtmarkaadi.Name = "txtmarkaadi"
         Me.txtmarkaadi.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "txtmarkaadi", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.txtmarkaadi)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txtmarkaadi", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txtmarkaadi)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.txtseriid.Name = "txtseriid"
         Me.txtseriid.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "txtseriid", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.txtseriid)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txtseriid", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txtseriid)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.txtaccones.Name = "txtaccones"
         Me.txtaccones.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "txtaccones", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.txtaccones)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txtaccones", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txtaccones)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.txtmfgdate.Name = "txtmfgdate"
         Me.txtmfgdate.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "txtmfgdate", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.txtmfgdate)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txtmfgdate", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txtmfgdate)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.radsutdep10.Name = "radsutdep10"
         Me.radsutdep10.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "radsutdep10", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.radsutdep10)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "radsutdep10", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.radsutdep10)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.radekslimit10.Name = "radekslimit10"
         Me.radekslimit10.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "radekslimit10", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.radekslimit10)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "radekslimit10", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.radekslimit10)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.radyuks10.Name = "radyuks10"
         Me.radyuks10.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "radyuks10", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.radyuks10)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "radyuks10", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.radyuks10)
+        akis_sayfaRadar.Controls.Add(cift)
         Me._BOX1param1.Name = "_BOX1param1"
         Me._BOX1param1.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "_BOX1param1", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me._BOX1param1)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "_BOX1param1", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me._BOX1param1)
+        akis_sayfaRadar.Controls.Add(cift)
         Me._BOX1param2.Name = "_BOX1param2"
         Me._BOX1param2.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "_BOX1param2", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me._BOX1param2)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "_BOX1param2", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me._BOX1param2)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.params1.Name = "params1"
         Me.params1.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "params1", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.params1)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "params1", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.params1)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.params2.Name = "params2"
         Me.params2.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "params2", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.params2)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "params2", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.params2)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.params3.Name = "params3"
         Me.params3.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "params3", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.params3)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "params3", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.params3)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.Label55.Name = "Label55"
         Me.Label55.Text = "Label55"
         Me.Label55.AutoSize = True
@@ -768,24 +815,34 @@ Partial Class AnaSayfa
         akis_sayfaRadar.SetFlowBreak(Me.KonYeri, True)
         Me.ZamanAralik.Name = "ZamanAralik"
         Me.ZamanAralik.Width = 120
-        akis_sayfaRadar.Controls.Add(New System.Windows.Forms.Label With {.Text = "ZamanAralik", .AutoSize = True})
-        akis_sayfaRadar.Controls.Add(Me.ZamanAralik)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "ZamanAralik", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.ZamanAralik)
+        akis_sayfaRadar.Controls.Add(cift)
         Me.Combo1param.Name = "Combo1param"
         Me.Combo1param.Width = 120
-        akis_ANLIK2_btn.Controls.Add(New System.Windows.Forms.Label With {.Text = "Combo1param", .AutoSize = True})
-        akis_ANLIK2_btn.Controls.Add(Me.Combo1param)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Combo1param", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Combo1param)
+        akis_ANLIK2_btn.Controls.Add(cift)
         Me.portkurtxt.Name = "portkurtxt"
         Me.portkurtxt.Width = 120
-        akis_ANLIK2_btn.Controls.Add(New System.Windows.Forms.Label With {.Text = "portkurtxt", .AutoSize = True})
-        akis_ANLIK2_btn.Controls.Add(Me.portkurtxt)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "portkurtxt", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.portkurtxt)
+        akis_ANLIK2_btn.Controls.Add(cift)
         Me.portnotxt.Name = "portnotxt"
         Me.portnotxt.Width = 120
-        akis_ANLIK2_btn.Controls.Add(New System.Windows.Forms.Label With {.Text = "portnotxt", .AutoSize = True})
-        akis_ANLIK2_btn.Controls.Add(Me.portnotxt)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "portnotxt", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.portnotxt)
+        akis_ANLIK2_btn.Controls.Add(cift)
         Me.ManuelisimEntry.Name = "ManuelisimEntry"
         Me.ManuelisimEntry.Width = 120
-        akis_ANLIK2_btn.Controls.Add(New System.Windows.Forms.Label With {.Text = "ManuelisimEntry", .AutoSize = True})
-        akis_ANLIK2_btn.Controls.Add(Me.ManuelisimEntry)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "ManuelisimEntry", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.ManuelisimEntry)
+        akis_ANLIK2_btn.Controls.Add(cift)
         Me.PortkurBTN.Name = "PortkurBTN"
         Me.PortkurBTN.Text = "PortkurBTN"
         Me.PortkurBTN.AutoSize = True
@@ -889,76 +946,108 @@ Partial Class AnaSayfa
         akis_sayfaSayac.Controls.Add(Me.YKullaniciAdi)
         Me.TXSayacNo.Name = "TXSayacNo"
         Me.TXSayacNo.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXSayacNo", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TXSayacNo)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXSayacNo", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TXSayacNo)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TXTCihaz.Name = "TXTCihaz"
         Me.TXTCihaz.Width = 120
         Me.TXTCihaz.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXTCihaz", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TXTCihaz)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXTCihaz", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TXTCihaz)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TXTCMod.Name = "TXTCMod"
         Me.TXTCMod.Width = 120
         Me.TXTCMod.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXTCMod", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TXTCMod)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXTCMod", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TXTCMod)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TXTCMod1.Name = "TXTCMod1"
         Me.TXTCMod1.Width = 120
         Me.TXTCMod1.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXTCMod1", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TXTCMod1)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXTCMod1", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TXTCMod1)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TXTCSeri.Name = "TXTCSeri"
         Me.TXTCSeri.Width = 120
         Me.TXTCSeri.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXTCSeri", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TXTCSeri)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXTCSeri", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TXTCSeri)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TXKartNo.Name = "TXKartNo"
         Me.TXKartNo.Width = 120
         Me.TXKartNo.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXKartNo", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TXKartNo)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXKartNo", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TXKartNo)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TxtPulKatsayi.Name = "TxtPulKatsayi"
         Me.TxtPulKatsayi.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TxtPulKatsayi", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TxtPulKatsayi)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TxtPulKatsayi", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TxtPulKatsayi)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TXTAlgoMod.Name = "TXTAlgoMod"
         Me.TXTAlgoMod.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXTAlgoMod", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TXTAlgoMod)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXTAlgoMod", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TXTAlgoMod)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox15.Name = "TextBox15"
         Me.TextBox15.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox15", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox15)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox15", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox15)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox14.Name = "TextBox14"
         Me.TextBox14.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox14", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox14)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox14", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox14)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox100.Name = "TextBox100"
         Me.TextBox100.Width = 120
         Me.TextBox100.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox100", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox100)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox100", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox100)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TXSol.Name = "TXSol"
         Me.TXSol.Width = 120
         Me.TXSol.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXSol", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TXSol)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TXSol", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TXSol)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Width = 120
         Me.TextBox7.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox7", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox7)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox7", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox7)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox8.Name = "TextBox8"
         Me.TextBox8.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox8", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox8)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox8", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox8)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox9.Name = "TextBox9"
         Me.TextBox9.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox9", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox9)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox9", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox9)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.hescekUD1.Name = "hescekUD1"
         Me.hescekUD1.Maximum = 999
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "hescekUD1", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.hescekUD1)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "hescekUD1", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.hescekUD1)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.MultiplierLbl.Name = "MultiplierLbl"
         Me.MultiplierLbl.AutoSize = True
         akis_sayfaSayac.Controls.Add(Me.MultiplierLbl)
@@ -974,59 +1063,83 @@ Partial Class AnaSayfa
         Me.TextBox98.Name = "TextBox98"
         Me.TextBox98.Width = 120
         Me.TextBox98.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox98", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox98)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox98", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox98)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox96.Name = "TextBox96"
         Me.TextBox96.Width = 120
         Me.TextBox96.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox96", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox96)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox96", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox96)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox23.Name = "TextBox23"
         Me.TextBox23.Width = 120
         Me.TextBox23.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox23", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox23)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox23", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox23)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox19.Name = "TextBox19"
         Me.TextBox19.Width = 120
         Me.TextBox19.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox19", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox19)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox19", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox19)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox29.Name = "TextBox29"
         Me.TextBox29.Width = 120
         Me.TextBox29.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox29", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox29)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox29", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox29)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox31.Name = "TextBox31"
         Me.TextBox31.Width = 120
         Me.TextBox31.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox31", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox31)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox31", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox31)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox25.Name = "TextBox25"
         Me.TextBox25.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox25", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox25)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox25", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox25)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox47.Name = "TextBox47"
         Me.TextBox47.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox47", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox47)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox47", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox47)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox13.Name = "TextBox13"
         Me.TextBox13.Width = 120
         Me.TextBox13.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox13", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox13)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox13", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox13)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox17", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox17)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox17", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox17)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox27.Name = "TextBox27"
         Me.TextBox27.Width = 120
         Me.TextBox27.ReadOnly = True
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox27", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox27)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox27", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox27)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Width = 120
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox2", .AutoSize = True})
-        akis_sayfaSayac.Controls.Add(Me.TextBox2)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBox2", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBox2)
+        akis_sayfaSayac.Controls.Add(cift)
         Me.Checkvana.Name = "Checkvana"
         Me.Checkvana.Text = "Checkvana"
         Me.Checkvana.AutoSize = True
@@ -1061,7 +1174,6 @@ Partial Class AnaSayfa
         Me.TxtKesOkuPenceresi.Name = "TxtKesOkuPenceresi"
         Me.TxtKesOkuPenceresi.Width = 120
         Me.TxtKesOkuPenceresi.Visible = False
-        akis_sayfaSayac.Controls.Add(New System.Windows.Forms.Label With {.Text = "TxtKesOkuPenceresi", .AutoSize = True})
         akis_sayfaSayac.Controls.Add(Me.TxtKesOkuPenceresi)
         Me.SayacGrid.Name = "SayacGrid"
         Me.SayacGrid.Size = New System.Drawing.Size(900, 200)
@@ -1079,57 +1191,79 @@ Partial Class AnaSayfa
         akis_sayfaSayac.SetFlowBreak(Me.SayacGrid, True)
         Me.txbSayacNumarasi.Name = "txbSayacNumarasi"
         Me.txbSayacNumarasi.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbSayacNumarasi", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbSayacNumarasi)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbSayacNumarasi", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbSayacNumarasi)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.pbxOnayIsareti.Name = "pbxOnayIsareti"
         Me.pbxOnayIsareti.Size = New System.Drawing.Size(32, 32)
         akis_sayfaProgram.Controls.Add(Me.pbxOnayIsareti)
         Me.txbTcklLimit.Name = "txbTcklLimit"
         Me.txbTcklLimit.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbTcklLimit", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbTcklLimit)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbTcklLimit", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbTcklLimit)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbAsilLimit.Name = "txbAsilLimit"
         Me.txbAsilLimit.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbAsilLimit", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbAsilLimit)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbAsilLimit", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbAsilLimit)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbIkazLimiti.Name = "txbIkazLimiti"
         Me.txbIkazLimiti.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbIkazLimiti", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbIkazLimiti)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbIkazLimiti", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbIkazLimiti)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbGonderilecekGrm.Name = "txbGonderilecekGrm"
         Me.txbGonderilecekGrm.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbGonderilecekGrm", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbGonderilecekGrm)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbGonderilecekGrm", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbGonderilecekGrm)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.cdbxGrupIsmi.Name = "cdbxGrupIsmi"
         Me.cdbxGrupIsmi.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "cdbxGrupIsmi", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.cdbxGrupIsmi)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "cdbxGrupIsmi", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.cdbxGrupIsmi)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.cmbxMesajTuru.Name = "cmbxMesajTuru"
         Me.cmbxMesajTuru.Width = 120
         Me.cmbxMesajTuru.Items.Add("1")
         Me.cmbxMesajTuru.Items.Add("2")
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxMesajTuru", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.cmbxMesajTuru)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxMesajTuru", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.cmbxMesajTuru)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.cmbxKisiKurum.Name = "cmbxKisiKurum"
         Me.cmbxKisiKurum.Width = 120
         Me.cmbxKisiKurum.Items.Add("Kişi")
         Me.cmbxKisiKurum.Items.Add("Kurum")
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxKisiKurum", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.cmbxKisiKurum)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxKisiKurum", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.cmbxKisiKurum)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.cmbxFaz.Name = "cmbxFaz"
         Me.cmbxFaz.Width = 120
         Me.cmbxFaz.Items.Add("Tek Faz")
         Me.cmbxFaz.Items.Add("Üç Faz")
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxFaz", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.cmbxFaz)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxFaz", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.cmbxFaz)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.cmbxPort.Name = "cmbxPort"
         Me.cmbxPort.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxPort", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.cmbxPort)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxPort", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.cmbxPort)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.cmbxHiz.Name = "cmbxHiz"
         Me.cmbxHiz.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxHiz", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.cmbxHiz)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "cmbxHiz", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.cmbxHiz)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.TbAyarlaveKaydet.Name = "TbAyarlaveKaydet"
         Me.TbAyarlaveKaydet.Text = "TbAyarlaveKaydet"
         Me.TbAyarlaveKaydet.AutoSize = True
@@ -1196,52 +1330,76 @@ Partial Class AnaSayfa
         akis_sayfaProgram.Controls.Add(Me.pbxBaglandi)
         Me.txbMesaj.Name = "txbMesaj"
         Me.txbMesaj.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbMesaj", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbMesaj)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbMesaj", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbMesaj)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbAd.Name = "txbAd"
         Me.txbAd.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbAd", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbAd)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbAd", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbAd)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbSoyad.Name = "txbSoyad"
         Me.txbSoyad.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbSoyad", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbSoyad)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbSoyad", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbSoyad)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbAdres.Name = "txbAdres"
         Me.txbAdres.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbAdres", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbAdres)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbAdres", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbAdres)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbTelefon.Name = "txbTelefon"
         Me.txbTelefon.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbTelefon", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbTelefon)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbTelefon", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbTelefon)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbMail.Name = "txbMail"
         Me.txbMail.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbMail", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbMail)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbMail", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbMail)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbIl.Name = "txbIl"
         Me.txbIl.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbIl", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbIl)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbIl", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbIl)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbIlce.Name = "txbIlce"
         Me.txbIlce.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbIlce", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbIlce)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbIlce", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbIlce)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbNot.Name = "txbNot"
         Me.txbNot.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbNot", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbNot)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbNot", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbNot)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbKurum.Name = "txbKurum"
         Me.txbKurum.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbKurum", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbKurum)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbKurum", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbKurum)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbVergiNo.Name = "txbVergiNo"
         Me.txbVergiNo.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbVergiNo", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbVergiNo)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbVergiNo", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbVergiNo)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.txbAboneNo.Name = "txbAboneNo"
         Me.txbAboneNo.Width = 120
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbAboneNo", .AutoSize = True})
-        akis_sayfaProgram.Controls.Add(Me.txbAboneNo)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbAboneNo", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.txbAboneNo)
+        akis_sayfaProgram.Controls.Add(cift)
         Me.lblKod1.Name = "lblKod1"
         Me.lblKod1.Text = "lblKod1"
         Me.lblKod1.AutoSize = True
@@ -1250,7 +1408,6 @@ Partial Class AnaSayfa
         Me.txbKod1.Name = "txbKod1"
         Me.txbKod1.Width = 120
         Me.txbKod1.Visible = False
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbKod1", .AutoSize = True})
         akis_sayfaProgram.Controls.Add(Me.txbKod1)
         Me.lblKod2.Name = "lblKod2"
         Me.lblKod2.Text = "lblKod2"
@@ -1260,7 +1417,6 @@ Partial Class AnaSayfa
         Me.txbKod2.Name = "txbKod2"
         Me.txbKod2.Width = 120
         Me.txbKod2.Visible = False
-        akis_sayfaProgram.Controls.Add(New System.Windows.Forms.Label With {.Text = "txbKod2", .AutoSize = True})
         akis_sayfaProgram.Controls.Add(Me.txbKod2)
         Me.btnKodGonder.Name = "btnKodGonder"
         Me.btnKodGonder.Text = "btnKodGonder"
@@ -1278,57 +1434,102 @@ Partial Class AnaSayfa
         Me.Kutu1.Name = "Kutu1"
         Me.Kutu1.Width = 120
         Me.Kutu1.ReadOnly = True
-        akis_sekmeKutu.Controls.Add(Me.Kutu1)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu1", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu1)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu2.Name = "Kutu2"
         Me.Kutu2.Width = 120
         Me.Kutu2.ReadOnly = True
-        akis_sekmeKutu.Controls.Add(Me.Kutu2)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu2", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu2)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu3.Name = "Kutu3"
         Me.Kutu3.Width = 120
         Me.Kutu3.ReadOnly = True
-        akis_sekmeKutu.Controls.Add(Me.Kutu3)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu3", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu3)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu4.Name = "Kutu4"
         Me.Kutu4.Width = 120
         Me.Kutu4.ReadOnly = True
-        akis_sekmeKutu.Controls.Add(Me.Kutu4)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu4", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu4)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu5.Name = "Kutu5"
         Me.Kutu5.Width = 120
-        akis_sekmeKutu.Controls.Add(Me.Kutu5)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu5", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu5)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu6.Name = "Kutu6"
         Me.Kutu6.Width = 120
-        akis_sekmeKutu.Controls.Add(Me.Kutu6)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu6", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu6)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu7.Name = "Kutu7"
         Me.Kutu7.Width = 120
-        akis_sekmeKutu.Controls.Add(Me.Kutu7)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu7", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu7)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu8.Name = "Kutu8"
         Me.Kutu8.Width = 120
         Me.Kutu8.Visible = False
         akis_sekmeKutu.Controls.Add(Me.Kutu8)
         Me.Kutu9.Name = "Kutu9"
         Me.Kutu9.Width = 120
-        akis_sekmeKutu.Controls.Add(Me.Kutu9)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu9", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu9)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu10.Name = "Kutu10"
         Me.Kutu10.Width = 120
-        akis_sekmeKutu.Controls.Add(Me.Kutu10)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu10", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu10)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu11.Name = "Kutu11"
         Me.Kutu11.Width = 120
-        akis_sekmeKutu.Controls.Add(Me.Kutu11)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu11", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu11)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu12.Name = "Kutu12"
         Me.Kutu12.Width = 120
-        akis_sekmeKutu.Controls.Add(Me.Kutu12)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu12", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu12)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu13.Name = "Kutu13"
         Me.Kutu13.Width = 120
-        akis_sekmeKutu.Controls.Add(Me.Kutu13)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu13", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu13)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu14.Name = "Kutu14"
         Me.Kutu14.Width = 120
-        akis_sekmeKutu.Controls.Add(Me.Kutu14)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu14", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu14)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu15.Name = "Kutu15"
         Me.Kutu15.Width = 120
-        akis_sekmeKutu.Controls.Add(Me.Kutu15)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu15", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu15)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kutu16.Name = "Kutu16"
         Me.Kutu16.Width = 120
         Me.Kutu16.ReadOnly = True
-        akis_sekmeKutu.Controls.Add(Me.Kutu16)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Kutu16", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Kutu16)
+        akis_sekmeKutu.Controls.Add(cift)
         Me.Kontrol1.Name = "Kontrol1"
         Me.Kontrol1.AutoSize = True
         akis_sekmeKutu.Controls.Add(Me.Kontrol1)
