@@ -1,5 +1,6 @@
 ''' <summary>
-''' Drives modal screens: the handler runs on the UI thread once a form of the given type is shown,
+''' Drives modal screens: the handler runs on the UI thread once a form of the given type is shown
+''' (the one shown last),
 ''' and the form is closed afterwards unless the handler closed it.
 ''' </summary>
 Public Module Ekran
@@ -9,7 +10,7 @@ Public Module Ekran
         Dim baslangic = Environment.TickCount
         AddHandler zamanlayici.Tick,
             Sub()
-                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                Dim f = Application.OpenForms.OfType(Of T)().LastOrDefault(Function(x) x.Visible)
                 If f Is Nothing AndAlso Environment.TickCount - baslangic < sure Then Return
                 zamanlayici.Stop()
                 zamanlayici.Dispose()
