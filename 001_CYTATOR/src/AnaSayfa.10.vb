@@ -8,14 +8,14 @@ Partial Public NotInheritable Class AnaSayfa
 	Inherits System.Windows.Forms.Form
 	Private elem As XElement
 	Private dilsec As DilSecimi
-    Friend Durum() As String
+    Friend Durum(12005), Yazi(12005) As String
     Private OkunanStr As String
     Private i As Integer
     Private bayi As Boolean
 	''' <summary>
 	''' Oku holds readings as strings in six-entry groups, ending with the FFF sentinel.
 	''' </summary>
-	Private Oku() As String
+	Private Oku(1000005) As String
 	Private Son As String
 	Private Bilgi As String
 	Private DosyaYolu As String

@@ -1,5 +1,6 @@
 Partial Public NotInheritable Class AnaSayfa
     Inherits System.Windows.Forms.Form
+    Friend aylar As Integer
 
 
     ''' <summary>
@@ -140,7 +141,7 @@ Partial Public NotInheritable Class AnaSayfa
 
         ' Only the length is checked here. A six-character text clears the label and shows Msg3,
         ' and this line does not change aylar.
-        If Len(iceri_btn_yazi.Text) = 6 Then iceri_btn_yazi.Text = "" : MsgBox(Msg3, MsgBoxStyle.Information)
+        If Len(iceri_btn_yazi.Text) = 6 Then iceri_btn_yazi.Text = "" : MsgBox(dilsec.Msg3, MsgBoxStyle.Information)
 
 
     End Sub

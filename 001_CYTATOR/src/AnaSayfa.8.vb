@@ -1,5 +1,10 @@
 Partial Public NotInheritable Class AnaSayfa
     Inherits System.Windows.Forms.Form
+    Friend FiyatListesiNo As Integer
+
+    Private Function FiyatListesiKutusu() As TextBox
+        Return FiyatListesiKutu
+    End Function
 
     ''' <summary>
     ''' Sets FiyatListesiNo from the name shown in FiyatListesiKutusu by comparing it with 99 stored
@@ -125,7 +130,7 @@ Partial Public NotInheritable Class AnaSayfa
             FiyatListesiKutusu().Text = ""
             ' MsgBox is modal, so Text is already empty while the message is shown, and the method
             ' returns only after the user closes it.
-            MsgBox(Msg3, MsgBoxStyle.Information)
+            MsgBox(dilsec.Msg3, MsgBoxStyle.Information)
         End If
     End Sub
 
