@@ -9,6 +9,7 @@ Partial Public NotInheritable Class AnaSayfa
 	Private elem As XElement
 	Private dilsec As DilSecimi
     Friend Durum(12005), Yazi(12005) As String
+    Private BaglantiAyarOku As Rs232
     Private OkunanStr As String
     Private i As Integer
     Private bayi As Boolean

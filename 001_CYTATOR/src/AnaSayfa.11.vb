@@ -85,6 +85,7 @@ Partial Public NotInheritable Class AnaSayfa
         Rs232Port.Close()  ' RS232 için
         ' The port number comes from satirsay, and the line settings are fixed at 9600 baud, 8
         ' data bits, no parity and 1 stop bit.
+        satirsay = portno
         Rs232Port.Port = satirsay
         Rs232Port.BaudRate = Integer.Parse("9600")
         Rs232Port.DataBit = 8

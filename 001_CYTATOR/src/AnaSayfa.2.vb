@@ -22,6 +22,7 @@ Partial Public NotInheritable Class AnaSayfa
     Public Sub New()
         InitializeComponent()
         ds = dilkont : dil = dilkont
+        dilsec = dilkont : kmt = dilkont
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>

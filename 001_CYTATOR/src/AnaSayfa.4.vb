@@ -21,6 +21,8 @@ Partial Public NotInheritable Class AnaSayfa
     Dim CFG, SeriPort, Rs232Tb As Rs232
     Private Sub AnaSayfa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _element = XElement.Load(My.Application.Info.DirectoryPath & "\Dil.xml")
+        elem = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Logger.xml")
+        _rm = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Rapor.xml")
 
         ' "\Temp" is rooted at the current drive, not the application folder, so the folder this
         ' creates depends on the drive the process runs from.
@@ -232,6 +234,7 @@ Partial Public NotInheritable Class AnaSayfa
     Sub portkur()
         CFG = New Rs232
         SerialPort = CFG : SeriPort = CFG : Rs232Tb = CFG
+        BaglantiAyarOku = CFG
         Dim count As Integer = 0
         If SecimYap = "DataLogger" Then PortNoBul10() Else PortNoBul()
         If CFG.IsOpen = True Then CFG.Close()

@@ -298,6 +298,86 @@ Partial Class AnaSayfa
     Friend WithEvents Kontrol17b As System.Windows.Forms.Label
     Friend WithEvents Kontrol19b As System.Windows.Forms.Label
     ' AnaSayfa.7, .8, .10, .11
+    Friend WithEvents TextBoxDeviceNo As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxOwner As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxPrName As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxHWRev As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxDate As System.Windows.Forms.TextBox
+    Friend WithEvents MaskedTextBoxDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents TextBoxPolesayisi As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxStx As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBoxPort As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxTimeInterval As System.Windows.Forms.ComboBox
+    Friend WithEvents ButtonStart As System.Windows.Forms.Button
+    Friend WithEvents ButtonBaslat As System.Windows.Forms.Button
+    Friend WithEvents ButtonSonlandir As System.Windows.Forms.Button
+    Friend WithEvents ButtonClear As System.Windows.Forms.Button
+    Friend WithEvents ButtonDurak As System.Windows.Forms.Button
+    Friend WithEvents ProgressBarOkuma As System.Windows.Forms.ProgressBar
+    Friend WithEvents LabelSonuc As System.Windows.Forms.Label
+    Friend WithEvents LabelDurum As System.Windows.Forms.Label
+    Friend WithEvents iceri_btn_yazi As System.Windows.Forms.TextBox
+    Friend WithEvents FiyatListesiKutu As System.Windows.Forms.TextBox
+    Friend WithEvents Rs232Port As Rs232
+    Friend WithEvents tinen As System.Windows.Forms.Timer
+    Friend WithEvents TerminalMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents PortAcToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EthernetPortToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeriPortToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PortSeriAlDegistir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EthernetSifreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TahsilKapatToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TahsilSilToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TahsilGirToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UrunListesiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UrunKapatToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RiSekme As System.Windows.Forms.TabControl
+    Friend WithEvents Params As System.Windows.Forms.TabPage
+    Friend WithEvents TahsilListeTab As System.Windows.Forms.TabPage
+    Friend WithEvents RierCikistltab As System.Windows.Forms.TabPage
+    Friend WithEvents PortSecimPaneli As System.Windows.Forms.Panel
+    Friend WithEvents PanelPortSecim As System.Windows.Forms.Panel
+    Friend WithEvents PanelSeriPort As System.Windows.Forms.Panel
+    Friend WithEvents PanelEthernetPort As System.Windows.Forms.Panel
+    Friend WithEvents BtnPortAc As System.Windows.Forms.Button
+    Friend WithEvents btndurumLabel1 As System.Windows.Forms.Label
+    Friend WithEvents toolleftLabel As System.Windows.Forms.ProgressBar
+    Friend WithEvents ParkYeri As System.Windows.Forms.TextBox
+    Friend WithEvents PlakaNo As System.Windows.Forms.TextBox
+    Friend WithEvents TahsilPlakaNo As System.Windows.Forms.TextBox
+    Friend WithEvents Parkucretlabel As System.Windows.Forms.Label
+    Friend WithEvents BtnTahsilAc As System.Windows.Forms.Button
+    Friend WithEvents BtnParkEt As System.Windows.Forms.Button
+    Friend WithEvents BtnongoruParkEt As System.Windows.Forms.Button
+    Friend WithEvents btniptalParkEt As System.Windows.Forms.Button
+    Friend WithEvents brnetTahsil As System.Windows.Forms.Button
+    Friend WithEvents gosterParcabtn As System.Windows.Forms.Button
+    Friend WithEvents SayfaOnizlemeBtn As System.Windows.Forms.Button
+    Friend WithEvents BtnYazdir As System.Windows.Forms.Button
+    Friend WithEvents DataGridView As System.Windows.Forms.DataGridView
+    Friend WithEvents STsNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents STsPark As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents STsPlakNo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Ekran3 As System.Windows.Forms.Panel
+    Friend WithEvents KucukParkPuan As System.Windows.Forms.Panel
+    Friend WithEvents DescKartTahsilToplamTable As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents ParkEtUpDw As System.Windows.Forms.NumericUpDown
+    Friend WithEvents DescKartToolStrip3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents RierimizTolstrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents MerkezTableTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SaatlerigirerkenTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SaatlerGirisiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TarihlerGirisiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PlakaCTandemTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PlakaCekiciTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DorsePlakaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DorsePlakaTandemTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PlakalarigirerkenTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DorseTipiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FirmaAdiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SoforAdSoyadTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents NotTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AciklamaTextBox As System.Windows.Forms.TextBox
     Friend WithEvents Kontrol50b As System.Windows.Forms.Label
     Friend WithEvents KontrolTL As System.Windows.Forms.Label
     Friend WithEvents Tablo As System.Windows.Forms.DataGridView
@@ -1564,6 +1644,391 @@ Partial Class AnaSayfa
         AddHandler Me.params_rcvparams_btn.Tick, Sub() Portverisi()
         Me.Controls.Add(Me.Table_Para)
         ' AnaSayfa.7, .8, .10, .11
+        Dim sayfaKayitci As New System.Windows.Forms.TabPage()
+        Dim sayfaSecim As New System.Windows.Forms.TabPage()
+        Dim sayfaTerminal As New System.Windows.Forms.TabPage()
+        Dim akis_sayfaKayitci As New System.Windows.Forms.FlowLayoutPanel()
+        Dim akis_sayfaSecim As New System.Windows.Forms.FlowLayoutPanel()
+        Dim akis_Params As New System.Windows.Forms.FlowLayoutPanel()
+        Dim akis_RierCikistltab As New System.Windows.Forms.FlowLayoutPanel()
+        sayfaKayitci.Text = "Kayıtçı"
+        sayfaSecim.Text = "Ay / Fiyat Listesi"
+        sayfaTerminal.Text = "Park Terminali"
+        Me.Table_Para.TabPages.Add(sayfaKayitci)
+        Me.Table_Para.TabPages.Add(sayfaTerminal)
+        Me.Table_Para.TabPages.Add(sayfaSecim)
+        akis_sayfaKayitci.Dock = System.Windows.Forms.DockStyle.Fill
+        sayfaKayitci.Controls.Add(akis_sayfaKayitci)
+        Me.TextBoxDeviceNo = New System.Windows.Forms.TextBox()
+        Me.TextBoxDeviceNo.Name = "TextBoxDeviceNo"
+        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxDeviceNo", .AutoSize = True})
+        akis_sayfaKayitci.Controls.Add(Me.TextBoxDeviceNo)
+        Me.TextBoxOwner = New System.Windows.Forms.TextBox()
+        Me.TextBoxOwner.Name = "TextBoxOwner"
+        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxOwner", .AutoSize = True})
+        akis_sayfaKayitci.Controls.Add(Me.TextBoxOwner)
+        Me.TextBoxPrName = New System.Windows.Forms.TextBox()
+        Me.TextBoxPrName.Name = "TextBoxPrName"
+        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxPrName", .AutoSize = True})
+        akis_sayfaKayitci.Controls.Add(Me.TextBoxPrName)
+        Me.TextBoxHWRev = New System.Windows.Forms.TextBox()
+        Me.TextBoxHWRev.Name = "TextBoxHWRev"
+        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxHWRev", .AutoSize = True})
+        akis_sayfaKayitci.Controls.Add(Me.TextBoxHWRev)
+        Me.TextBoxDate = New System.Windows.Forms.TextBox()
+        Me.TextBoxDate.Name = "TextBoxDate"
+        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxDate", .AutoSize = True})
+        akis_sayfaKayitci.Controls.Add(Me.TextBoxDate)
+        Me.MaskedTextBoxDate = New System.Windows.Forms.MaskedTextBox()
+        Me.MaskedTextBoxDate.Name = "MaskedTextBoxDate"
+        Me.MaskedTextBoxDate.Mask = "00.00.00"
+        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "MaskedTextBoxDate", .AutoSize = True})
+        akis_sayfaKayitci.Controls.Add(Me.MaskedTextBoxDate)
+        Me.TextBoxPolesayisi = New System.Windows.Forms.TextBox()
+        Me.TextBoxPolesayisi.Name = "TextBoxPolesayisi"
+        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxPolesayisi", .AutoSize = True})
+        akis_sayfaKayitci.Controls.Add(Me.TextBoxPolesayisi)
+        Me.TextBoxStx = New System.Windows.Forms.TextBox()
+        Me.TextBoxStx.Name = "TextBoxStx"
+        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxStx", .AutoSize = True})
+        akis_sayfaKayitci.Controls.Add(Me.TextBoxStx)
+        Me.ComboBoxPort = New System.Windows.Forms.ComboBox()
+        Me.ComboBoxPort.Name = "ComboBoxPort"
+        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "ComboBoxPort", .AutoSize = True})
+        akis_sayfaKayitci.Controls.Add(Me.ComboBoxPort)
+        Me.ComboBoxTimeInterval = New System.Windows.Forms.ComboBox()
+        Me.ComboBoxTimeInterval.Name = "ComboBoxTimeInterval"
+        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "ComboBoxTimeInterval", .AutoSize = True})
+        akis_sayfaKayitci.Controls.Add(Me.ComboBoxTimeInterval)
+        Me.ButtonStart = New System.Windows.Forms.Button()
+        Me.ButtonStart.Name = "ButtonStart"
+        Me.ButtonStart.Text = "Başlat"
+        akis_sayfaKayitci.Controls.Add(Me.ButtonStart)
+        Me.ButtonBaslat = New System.Windows.Forms.Button()
+        Me.ButtonBaslat.Name = "ButtonBaslat"
+        Me.ButtonBaslat.Text = "Oku"
+        akis_sayfaKayitci.Controls.Add(Me.ButtonBaslat)
+        Me.ButtonSonlandir = New System.Windows.Forms.Button()
+        Me.ButtonSonlandir.Name = "ButtonSonlandir"
+        Me.ButtonSonlandir.Text = "Sonlandır"
+        akis_sayfaKayitci.Controls.Add(Me.ButtonSonlandir)
+        Me.ButtonClear = New System.Windows.Forms.Button()
+        Me.ButtonClear.Name = "ButtonClear"
+        Me.ButtonClear.Text = "Temizle"
+        akis_sayfaKayitci.Controls.Add(Me.ButtonClear)
+        Me.ButtonDurak = New System.Windows.Forms.Button()
+        Me.ButtonDurak.Name = "ButtonDurak"
+        Me.ButtonDurak.Text = "Durak"
+        akis_sayfaKayitci.Controls.Add(Me.ButtonDurak)
+        Me.ProgressBarOkuma = New System.Windows.Forms.ProgressBar()
+        Me.ProgressBarOkuma.Name = "ProgressBarOkuma"
+        Me.ProgressBarOkuma.Maximum = 12006
+        akis_sayfaKayitci.Controls.Add(Me.ProgressBarOkuma)
+        Me.LabelSonuc = New System.Windows.Forms.Label()
+        Me.LabelSonuc.Name = "LabelSonuc"
+        Me.LabelSonuc.Text = "Kaydedildi:"
+        Me.LabelSonuc.AutoSize = True
+        Me.LabelSonuc.Visible = False
+        akis_sayfaKayitci.Controls.Add(Me.LabelSonuc)
+        Me.LabelDurum = New System.Windows.Forms.Label()
+        Me.LabelDurum.Name = "LabelDurum"
+        Me.LabelDurum.AutoSize = True
+        Me.LabelDurum.Visible = False
+        akis_sayfaKayitci.Controls.Add(Me.LabelDurum)
+        akis_sayfaSecim.Dock = System.Windows.Forms.DockStyle.Fill
+        sayfaSecim.Controls.Add(akis_sayfaSecim)
+        Me.iceri_btn_yazi = New System.Windows.Forms.TextBox()
+        Me.iceri_btn_yazi.Name = "iceri_btn_yazi"
+        Me.iceri_btn_yazi.Width = 160
+        akis_sayfaSecim.Controls.Add(New System.Windows.Forms.Label With {.Text = "iceri_btn_yazi", .AutoSize = True})
+        akis_sayfaSecim.Controls.Add(Me.iceri_btn_yazi)
+        Me.FiyatListesiKutu = New System.Windows.Forms.TextBox()
+        Me.FiyatListesiKutu.Name = "FiyatListesiKutu"
+        Me.FiyatListesiKutu.Width = 160
+        akis_sayfaSecim.Controls.Add(New System.Windows.Forms.Label With {.Text = "FiyatListesiKutu", .AutoSize = True})
+        akis_sayfaSecim.Controls.Add(Me.FiyatListesiKutu)
+        Me.Rs232Port = New Rs232()
+        Me.tinen = New System.Windows.Forms.Timer(Me.components)
+        Me.TerminalMenu = New System.Windows.Forms.MenuStrip()
+        Me.PortAcToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PortAcToolStripMenuItem.Name = "PortAcToolStripMenuItem"
+        Me.PortAcToolStripMenuItem.Text = "Port Aç"
+        Me.EthernetPortToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EthernetPortToolStripMenuItem.Name = "EthernetPortToolStripMenuItem"
+        Me.EthernetPortToolStripMenuItem.Text = "Ethernet Port"
+        Me.SeriPortToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SeriPortToolStripMenuItem.Name = "SeriPortToolStripMenuItem"
+        Me.SeriPortToolStripMenuItem.Text = "Seri Port"
+        Me.PortSeriAlDegistir = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PortSeriAlDegistir.Name = "PortSeriAlDegistir"
+        Me.PortSeriAlDegistir.Text = "Port Seri Al Değiştir"
+        Me.EthernetSifreToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EthernetSifreToolStripMenuItem.Name = "EthernetSifreToolStripMenuItem"
+        Me.EthernetSifreToolStripMenuItem.Text = "Ethernet Şifre"
+        Me.TahsilKapatToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TahsilKapatToolStripMenuItem.Name = "TahsilKapatToolStripMenuItem"
+        Me.TahsilKapatToolStripMenuItem.Text = "Tahsil Kapat"
+        Me.TahsilSilToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TahsilSilToolStripMenuItem.Name = "TahsilSilToolStripMenuItem"
+        Me.TahsilSilToolStripMenuItem.Text = "Tahsil Sil"
+        Me.TahsilGirToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TahsilGirToolStripMenuItem.Name = "TahsilGirToolStripMenuItem"
+        Me.TahsilGirToolStripMenuItem.Text = "Tahsil Gir"
+        Me.UrunListesiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UrunListesiToolStripMenuItem.Name = "UrunListesiToolStripMenuItem"
+        Me.UrunListesiToolStripMenuItem.Text = "Ürün Listesi"
+        Me.UrunKapatToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UrunKapatToolStripMenuItem.Name = "UrunKapatToolStripMenuItem"
+        Me.UrunKapatToolStripMenuItem.Text = "Ürün Kapat"
+        Me.PortSeriAlDegistir.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EthernetSifreToolStripMenuItem, Me.TahsilKapatToolStripMenuItem, Me.TahsilSilToolStripMenuItem, Me.TahsilGirToolStripMenuItem, Me.UrunListesiToolStripMenuItem, Me.UrunKapatToolStripMenuItem})
+        Me.TerminalMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PortAcToolStripMenuItem, Me.EthernetPortToolStripMenuItem, Me.SeriPortToolStripMenuItem, Me.PortSeriAlDegistir})
+        Me.RiSekme = New System.Windows.Forms.TabControl()
+        Me.RiSekme.Name = "RiSekme"
+        Me.RiSekme.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Params = New System.Windows.Forms.TabPage()
+        Me.Params.Name = "Params"
+        Me.Params.Text = "Params"
+        Me.RiSekme.TabPages.Add(Me.Params)
+        Me.TahsilListeTab = New System.Windows.Forms.TabPage()
+        Me.TahsilListeTab.Name = "TahsilListeTab"
+        Me.TahsilListeTab.Text = "Tahsil Listesi"
+        Me.RiSekme.TabPages.Add(Me.TahsilListeTab)
+        Me.RierCikistltab = New System.Windows.Forms.TabPage()
+        Me.RierCikistltab.Name = "RierCikistltab"
+        Me.RierCikistltab.Text = "Rier Çıkış"
+        Me.RiSekme.TabPages.Add(Me.RierCikistltab)
+        sayfaTerminal.Controls.Add(Me.RiSekme)
+        Me.TerminalMenu.Dock = System.Windows.Forms.DockStyle.Top
+        sayfaTerminal.Controls.Add(Me.TerminalMenu)
+        akis_Params.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Params.Controls.Add(akis_Params)
+        Me.PortSecimPaneli = New System.Windows.Forms.Panel()
+        Me.PortSecimPaneli.Name = "PortSecimPaneli"
+        Me.PortSecimPaneli.AutoSize = True
+        Me.PortSecimPaneli.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PortSecimPaneli.Controls.Add(New System.Windows.Forms.Label With {.Text = "PortSecimPaneli", .AutoSize = True})
+        akis_Params.Controls.Add(Me.PortSecimPaneli)
+        Me.PanelPortSecim = New System.Windows.Forms.Panel()
+        Me.PanelPortSecim.Name = "PanelPortSecim"
+        Me.PanelPortSecim.AutoSize = True
+        Me.PanelPortSecim.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PanelPortSecim.Controls.Add(New System.Windows.Forms.Label With {.Text = "PanelPortSecim", .AutoSize = True})
+        akis_Params.Controls.Add(Me.PanelPortSecim)
+        Me.PanelSeriPort = New System.Windows.Forms.Panel()
+        Me.PanelSeriPort.Name = "PanelSeriPort"
+        Me.PanelSeriPort.AutoSize = True
+        Me.PanelSeriPort.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PanelSeriPort.Controls.Add(New System.Windows.Forms.Label With {.Text = "PanelSeriPort", .AutoSize = True})
+        akis_Params.Controls.Add(Me.PanelSeriPort)
+        Me.PanelEthernetPort = New System.Windows.Forms.Panel()
+        Me.PanelEthernetPort.Name = "PanelEthernetPort"
+        Me.PanelEthernetPort.AutoSize = True
+        Me.PanelEthernetPort.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PanelEthernetPort.Controls.Add(New System.Windows.Forms.Label With {.Text = "PanelEthernetPort", .AutoSize = True})
+        akis_Params.Controls.Add(Me.PanelEthernetPort)
+        Me.BtnPortAc = New System.Windows.Forms.Button()
+        Me.BtnPortAc.Name = "BtnPortAc"
+        Me.BtnPortAc.Text = "Port Aç"
+        Me.BtnPortAc.Top = 20
+        Me.PortSecimPaneli.Controls.Add(Me.BtnPortAc)
+        Me.btndurumLabel1 = New System.Windows.Forms.Label()
+        Me.btndurumLabel1.Name = "btndurumLabel1"
+        Me.btndurumLabel1.AutoSize = True
+        akis_Params.Controls.Add(Me.btndurumLabel1)
+        Me.toolleftLabel = New System.Windows.Forms.ProgressBar()
+        Me.toolleftLabel.Name = "toolleftLabel"
+        akis_Params.Controls.Add(Me.toolleftLabel)
+        Me.ParkYeri = New System.Windows.Forms.TextBox()
+        Me.ParkYeri.Name = "ParkYeri"
+        akis_Params.Controls.Add(New System.Windows.Forms.Label With {.Text = "ParkYeri", .AutoSize = True})
+        akis_Params.Controls.Add(Me.ParkYeri)
+        Me.PlakaNo = New System.Windows.Forms.TextBox()
+        Me.PlakaNo.Name = "PlakaNo"
+        akis_Params.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakaNo", .AutoSize = True})
+        akis_Params.Controls.Add(Me.PlakaNo)
+        Me.TahsilPlakaNo = New System.Windows.Forms.TextBox()
+        Me.TahsilPlakaNo.Name = "TahsilPlakaNo"
+        akis_Params.Controls.Add(New System.Windows.Forms.Label With {.Text = "TahsilPlakaNo", .AutoSize = True})
+        akis_Params.Controls.Add(Me.TahsilPlakaNo)
+        Me.Parkucretlabel = New System.Windows.Forms.Label()
+        Me.Parkucretlabel.Name = "Parkucretlabel"
+        Me.Parkucretlabel.AutoSize = True
+        akis_Params.Controls.Add(Me.Parkucretlabel)
+        Me.BtnTahsilAc = New System.Windows.Forms.Button()
+        Me.BtnTahsilAc.Name = "BtnTahsilAc"
+        Me.BtnTahsilAc.Text = "Tahsil Aç"
+        Me.BtnTahsilAc.AutoSize = True
+        akis_Params.Controls.Add(Me.BtnTahsilAc)
+        Me.BtnParkEt = New System.Windows.Forms.Button()
+        Me.BtnParkEt.Name = "BtnParkEt"
+        Me.BtnParkEt.Text = "Park Et"
+        Me.BtnParkEt.AutoSize = True
+        akis_Params.Controls.Add(Me.BtnParkEt)
+        Me.BtnongoruParkEt = New System.Windows.Forms.Button()
+        Me.BtnongoruParkEt.Name = "BtnongoruParkEt"
+        Me.BtnongoruParkEt.Text = "Öngörü Park Et"
+        Me.BtnongoruParkEt.AutoSize = True
+        akis_Params.Controls.Add(Me.BtnongoruParkEt)
+        Me.btniptalParkEt = New System.Windows.Forms.Button()
+        Me.btniptalParkEt.Name = "btniptalParkEt"
+        Me.btniptalParkEt.Text = "İptal Park Et"
+        Me.btniptalParkEt.AutoSize = True
+        akis_Params.Controls.Add(Me.btniptalParkEt)
+        Me.brnetTahsil = New System.Windows.Forms.Button()
+        Me.brnetTahsil.Name = "brnetTahsil"
+        Me.brnetTahsil.Text = "Net Tahsil"
+        Me.brnetTahsil.AutoSize = True
+        akis_Params.Controls.Add(Me.brnetTahsil)
+        Me.gosterParcabtn = New System.Windows.Forms.Button()
+        Me.gosterParcabtn.Name = "gosterParcabtn"
+        Me.gosterParcabtn.Text = "Göster Parça"
+        Me.gosterParcabtn.AutoSize = True
+        akis_Params.Controls.Add(Me.gosterParcabtn)
+        Me.SayfaOnizlemeBtn = New System.Windows.Forms.Button()
+        Me.SayfaOnizlemeBtn.Name = "SayfaOnizlemeBtn"
+        Me.SayfaOnizlemeBtn.Text = "Sayfa Önizleme"
+        Me.SayfaOnizlemeBtn.AutoSize = True
+        akis_Params.Controls.Add(Me.SayfaOnizlemeBtn)
+        Me.BtnYazdir = New System.Windows.Forms.Button()
+        Me.BtnYazdir.Name = "BtnYazdir"
+        Me.BtnYazdir.Text = "Yazdır"
+        Me.BtnYazdir.AutoSize = True
+        akis_Params.Controls.Add(Me.BtnYazdir)
+        Me.DataGridView = New System.Windows.Forms.DataGridView()
+        Me.DataGridView.Name = "DataGridView"
+        Me.DataGridView.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.STsNo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.STsNo.Name = "STsNo"
+        Me.STsNo.HeaderText = "No"
+        Me.STsPark = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.STsPark.Name = "STsPark"
+        Me.STsPark.HeaderText = "Park Yeri"
+        Me.STsPlakNo = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.STsPlakNo.Name = "STsPlakNo"
+        Me.STsPlakNo.HeaderText = "Plaka No"
+        Me.DataGridView.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.STsNo, Me.STsPark, Me.STsPlakNo})
+        Me.TahsilListeTab.Controls.Add(Me.DataGridView)
+        akis_RierCikistltab.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.RierCikistltab.Controls.Add(akis_RierCikistltab)
+        Me.DescKartToolStrip3 = New System.Windows.Forms.ToolStrip()
+        Me.DescKartToolStrip3.Name = "DescKartToolStrip3"
+        Me.DescKartToolStrip3.Dock = System.Windows.Forms.DockStyle.None
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "DescKartToolStrip3", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.DescKartToolStrip3)
+        Me.RierimizTolstrip = New System.Windows.Forms.ToolStrip()
+        Me.RierimizTolstrip.Name = "RierimizTolstrip"
+        Me.RierimizTolstrip.Dock = System.Windows.Forms.DockStyle.None
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "RierimizTolstrip", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.RierimizTolstrip)
+        Me.Ekran3 = New System.Windows.Forms.Panel()
+        Me.Ekran3.Name = "Ekran3"
+        Me.Ekran3.Size = New System.Drawing.Size(120, 24)
+        Me.Ekran3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "Ekran3", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.Ekran3)
+        Me.KucukParkPuan = New System.Windows.Forms.Panel()
+        Me.KucukParkPuan.Name = "KucukParkPuan"
+        Me.KucukParkPuan.Size = New System.Drawing.Size(120, 24)
+        Me.KucukParkPuan.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "KucukParkPuan", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.KucukParkPuan)
+        Me.DescKartTahsilToplamTable = New System.Windows.Forms.TableLayoutPanel()
+        Me.DescKartTahsilToplamTable.Name = "DescKartTahsilToplamTable"
+        Me.DescKartTahsilToplamTable.Size = New System.Drawing.Size(120, 24)
+        Me.DescKartTahsilToplamTable.CellBorderStyle = System.Windows.Forms.TableLayoutPanelCellBorderStyle.Single
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "DescKartTahsilToplamTable", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.DescKartTahsilToplamTable)
+        Me.ParkEtUpDw = New System.Windows.Forms.NumericUpDown()
+        Me.ParkEtUpDw.Name = "ParkEtUpDw"
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "ParkEtUpDw", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.ParkEtUpDw)
+        Me.MerkezTableTextBox = New System.Windows.Forms.TextBox()
+        Me.MerkezTableTextBox.Name = "MerkezTableTextBox"
+        Me.MerkezTableTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "MerkezTableTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.MerkezTableTextBox)
+        Me.SaatlerigirerkenTextBox = New System.Windows.Forms.TextBox()
+        Me.SaatlerigirerkenTextBox.Name = "SaatlerigirerkenTextBox"
+        Me.SaatlerigirerkenTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "SaatlerigirerkenTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.SaatlerigirerkenTextBox)
+        Me.SaatlerGirisiTextBox = New System.Windows.Forms.TextBox()
+        Me.SaatlerGirisiTextBox.Name = "SaatlerGirisiTextBox"
+        Me.SaatlerGirisiTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "SaatlerGirisiTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.SaatlerGirisiTextBox)
+        Me.TarihlerGirisiTextBox = New System.Windows.Forms.TextBox()
+        Me.TarihlerGirisiTextBox.Name = "TarihlerGirisiTextBox"
+        Me.TarihlerGirisiTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "TarihlerGirisiTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.TarihlerGirisiTextBox)
+        Me.PlakaCTandemTextBox = New System.Windows.Forms.TextBox()
+        Me.PlakaCTandemTextBox.Name = "PlakaCTandemTextBox"
+        Me.PlakaCTandemTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakaCTandemTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.PlakaCTandemTextBox)
+        Me.PlakaCekiciTextBox = New System.Windows.Forms.TextBox()
+        Me.PlakaCekiciTextBox.Name = "PlakaCekiciTextBox"
+        Me.PlakaCekiciTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakaCekiciTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.PlakaCekiciTextBox)
+        Me.DorsePlakaTextBox = New System.Windows.Forms.TextBox()
+        Me.DorsePlakaTextBox.Name = "DorsePlakaTextBox"
+        Me.DorsePlakaTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "DorsePlakaTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.DorsePlakaTextBox)
+        Me.DorsePlakaTandemTextBox = New System.Windows.Forms.TextBox()
+        Me.DorsePlakaTandemTextBox.Name = "DorsePlakaTandemTextBox"
+        Me.DorsePlakaTandemTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "DorsePlakaTandemTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.DorsePlakaTandemTextBox)
+        Me.PlakalarigirerkenTextBox = New System.Windows.Forms.TextBox()
+        Me.PlakalarigirerkenTextBox.Name = "PlakalarigirerkenTextBox"
+        Me.PlakalarigirerkenTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakalarigirerkenTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.PlakalarigirerkenTextBox)
+        Me.DorseTipiTextBox = New System.Windows.Forms.TextBox()
+        Me.DorseTipiTextBox.Name = "DorseTipiTextBox"
+        Me.DorseTipiTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "DorseTipiTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.DorseTipiTextBox)
+        Me.FirmaAdiTextBox = New System.Windows.Forms.TextBox()
+        Me.FirmaAdiTextBox.Name = "FirmaAdiTextBox"
+        Me.FirmaAdiTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "FirmaAdiTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.FirmaAdiTextBox)
+        Me.SoforAdSoyadTextBox = New System.Windows.Forms.TextBox()
+        Me.SoforAdSoyadTextBox.Name = "SoforAdSoyadTextBox"
+        Me.SoforAdSoyadTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "SoforAdSoyadTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.SoforAdSoyadTextBox)
+        Me.NotTextBox = New System.Windows.Forms.TextBox()
+        Me.NotTextBox.Name = "NotTextBox"
+        Me.NotTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "NotTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.NotTextBox)
+        Me.AciklamaTextBox = New System.Windows.Forms.TextBox()
+        Me.AciklamaTextBox.Name = "AciklamaTextBox"
+        Me.AciklamaTextBox.ReadOnly = True
+        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "AciklamaTextBox", .AutoSize = True})
+        akis_RierCikistltab.Controls.Add(Me.AciklamaTextBox)
+        AddHandler Me.ButtonStart.Click, AddressOf Me.ButtonStart_Click
+        AddHandler Me.ButtonClear.Click, AddressOf Me.ButtonClrScr_Click
+        AddHandler Me.ButtonSonlandir.Click, AddressOf Me.ButtonSonlandir_Click
+        AddHandler Me.ButtonDurak.Click, AddressOf Me.ButtonDurak_Click
+        AddHandler Me.iceri_btn_yazi.Validated, AddressOf Me.AyNumarasiBelirle
+        AddHandler Me.FiyatListesiKutu.Validated, AddressOf Me.FiyatListesiSec
+        AddHandler Me.BtnPortAc.Click, AddressOf Me.BtnPortAc_Click
+        AddHandler Me.DataGridView.CellClick, AddressOf Me.DataGridView_CellClick
+        AddHandler Me.PortAcToolStripMenuItem.Click, AddressOf Me.PortAcToolStripMenuItem_Click
+        AddHandler Me.EthernetPortToolStripMenuItem.Click, AddressOf Me.EthernetPortToolStripMenuItem_Click
+        AddHandler Me.SeriPortToolStripMenuItem.Click, AddressOf Me.SeriPortToolStripMenuItem_Click
+        AddHandler Me.EthernetSifreToolStripMenuItem.Click, AddressOf Me.EthernetSifreToolStripMenuItem_Click
+        AddHandler Me.TahsilKapatToolStripMenuItem.Click, AddressOf Me.TahsilKapatToolStripMenuItem_Click
+        AddHandler Me.TahsilSilToolStripMenuItem.Click, AddressOf Me.TahsilSilToolStripMenuItem_Click
+        AddHandler Me.TahsilGirToolStripMenuItem.Click, AddressOf Me.TahsilGirToolStripMenuItem_Click
+        AddHandler Me.UrunListesiToolStripMenuItem.Click, AddressOf Me.UrunListesiToolStripMenuItem_Click
+        AddHandler Me.UrunKapatToolStripMenuItem.Click, AddressOf Me.UrunKapatToolStripMenuItem_Click
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.Name = "AnaSayfa"
         Me.Text = "AnaSayfa"
