@@ -1,0 +1,57 @@
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports CYTATOR
+Imports CYTATOR.My
+
+''' <summary>
+''' Opens AnaSayfa as the program does (SelectFirma, "DataLogger") on the stand-in device's port,
+''' runs the steps on the open screen and closes the message boxes it shows, keeping their texts.
+''' </summary>
+Public Module AnaSayfaIkiYardim
+
+    Public Function AnaSayfada(ByVal no As Integer, ByVal adimlar As Action(Of AnaSayfa)) As List(Of String)
+        Microsoft.Win32.Registry.CurrentUser.SetValue("SERIALPORT10", "/dev/ttyUSB" & no)
+        Dim mesajlar As New List(Of String)
+        Dim kutular As New Timer With {.Interval = 100}
+        AddHandler kutular.Tick,
+            Sub()
+                For Each k In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
+                    mesajlar.Add(CStr(k.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(k)))
+                    k.Close()
+                Next
+            End Sub
+        kutular.Start()
+        Dim hata As ExceptionDispatchInfo = Nothing
+        Dim acildi = False
+        Dim secim = MyProject.Forms.SelectFirma
+        secim.Show()
+        secim.Liste.SelectedItem = "DataLogger"
+        Acilinca(Of AnaSayfa)(
+            Sub(f)
+                acildi = True
+                Try
+                    adimlar(f)
+                Catch ex As Exception
+                    hata = ExceptionDispatchInfo.Capture(ex)
+                End Try
+            End Sub)
+        secim.Tamam.PerformClick()
+        secim.Close()
+        MyProject.Forms.AnaSayfa = Nothing
+        kutular.Stop()
+        kutular.Dispose()
+        If hata IsNot Nothing Then hata.Throw()
+        If Not acildi Then Throw New InvalidOperationException("AnaSayfa did not open: " & String.Join("; ", mesajlar))
+        Return mesajlar
+    End Function
+
+    ''' <summary>Brings the tab pages that hold the control to the front, as a user would.</summary>
+    Public Sub Goster(ByVal c As Control)
+        Dim p = c.Parent
+        While p IsNot Nothing
+            If TypeOf p Is TabPage Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
+            p = p.Parent
+        End While
+        Bekle(50)
+    End Sub
+End Module
