@@ -1702,11 +1702,11 @@ Partial Class AnaSayfa
         akis_sayfaKayitci.Controls.Add(Me.ComboBoxTimeInterval)
         Me.ButtonStart = New System.Windows.Forms.Button()
         Me.ButtonStart.Name = "ButtonStart"
-        Me.ButtonStart.Text = "Başlat"
+        Me.ButtonStart.Text = "Start"
         akis_sayfaKayitci.Controls.Add(Me.ButtonStart)
         Me.ButtonBaslat = New System.Windows.Forms.Button()
         Me.ButtonBaslat.Name = "ButtonBaslat"
-        Me.ButtonBaslat.Text = "Oku"
+        Me.ButtonBaslat.Text = "Başlat"
         akis_sayfaKayitci.Controls.Add(Me.ButtonBaslat)
         Me.ButtonSonlandir = New System.Windows.Forms.Button()
         Me.ButtonSonlandir.Name = "ButtonSonlandir"

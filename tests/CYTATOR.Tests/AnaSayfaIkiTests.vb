@@ -11,9 +11,9 @@ Public Class AnaSayfaIkiTests
         Dim dosya = Path.GetFullPath("LOG_CYT1A_120523.txt")
         File.Delete(dosya)
         Using cihaz As New SeriCihaz(No, "RR => \x0C\x05\x17\x0A\x1E\x07\x0C\x05\x17\x0B\x00\x03\x7C\x00\x00\x00\x00\x00", "HH1 => <SDL>")
-            AnaSayfada(No,
+            AnaSayfaAcikken(No,
                 Sub(f)
-                    Goster(f.ButtonStart)
+                    SekmesiniGoster(f.ButtonStart)
                     f.TextBox7.Text = "5"
                     f.ButtonClear.PerformClick()
                     Assert.EndsWith("CCXXX5LOGGERMEMORY", cihaz.AlinanMetin("MEMORY"))
@@ -44,9 +44,9 @@ Public Class AnaSayfaIkiTests
     <Fact>
     Public Sub Durak_aktarimi_durdurur_ekrani_sifirlar()
         Using cihaz As New SeriCihaz(No, "RR => \x0C\x05\x17\x0A\x1E\x07\x7C\x00\x00\x00\x00\x00")
-            AnaSayfada(No,
+            AnaSayfaAcikken(No,
                 Sub(f)
-                    Goster(f.ButtonStart)
+                    SekmesiniGoster(f.ButtonStart)
                     f.ButtonStart.PerformClick()
                     cihaz.AlinanMetin("RR")
                     Bekle(500)
@@ -64,9 +64,9 @@ Public Class AnaSayfaIkiTests
     <Fact>
     Public Sub Park_terminali_komutlari_gonderir_ve_liste_satiri_silinir()
         Using cihaz As New SeriCihaz(No)
-            AnaSayfada(No,
+            AnaSayfaAcikken(No,
                 Sub(f)
-                    Goster(f.BtnPortAc)
+                    SekmesiniGoster(f.BtnPortAc)
                     f.BtnPortAc.PerformClick()
                     cihaz.AlinanMetin("H4.8")
                     f.PortAcToolStripMenuItem.PerformClick()
@@ -79,7 +79,7 @@ Public Class AnaSayfaIkiTests
                     f.EthernetSifreToolStripMenuItem.PerformClick()
                     Assert.EndsWith("ALRMRCVH4.8ALH4.2 H4.2H4.9 34ABC12" & vbCr & "H4.3 12" & vbCr, cihaz.AlinanMetin("H4.3 12" & vbCr))
 
-                    Goster(f.DataGridView)
+                    SekmesiniGoster(f.DataGridView)
                     f.DataGridView.Rows.Add("1", "A1", "34AB1")
                     f.DataGridView.Rows.Add("2", "A2", "34AB2")
                     f.DataGridView.Rows.Add("3", "A3", "34AB3")
@@ -98,9 +98,9 @@ Public Class AnaSayfaIkiTests
     Public Sub Ay_ve_fiyat_listesi_secilir_alti_karakter_temizlenir()
         Dim mesajlar As List(Of String)
         Using cihaz As New SeriCihaz(No)
-            mesajlar = AnaSayfada(No,
+            mesajlar = AnaSayfaAcikken(No,
                 Sub(f)
-                    Goster(f.iceri_btn_yazi)
+                    SekmesiniGoster(f.iceri_btn_yazi)
                     f.iceri_btn_yazi.Focus()
                     f.iceri_btn_yazi.Text = "OCAK 21"
                     f.FiyatListesiKutu.Focus()

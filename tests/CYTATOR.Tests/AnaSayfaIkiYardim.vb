@@ -9,7 +9,7 @@ Imports CYTATOR.My
 ''' </summary>
 Public Module AnaSayfaIkiYardim
 
-    Public Function AnaSayfada(ByVal no As Integer, ByVal adimlar As Action(Of AnaSayfa)) As List(Of String)
+    Public Function AnaSayfaAcikken(ByVal no As Integer, ByVal adimlar As Action(Of AnaSayfa)) As List(Of String)
         Microsoft.Win32.Registry.CurrentUser.SetValue("SERIALPORT10", "/dev/ttyUSB" & no)
         Dim mesajlar As New List(Of String)
         Dim kutular As New Timer With {.Interval = 100}
@@ -46,7 +46,7 @@ Public Module AnaSayfaIkiYardim
     End Function
 
     ''' <summary>Brings the tab pages that hold the control to the front, as a user would.</summary>
-    Public Sub Goster(ByVal c As Control)
+    Public Sub SekmesiniGoster(ByVal c As Control)
         Dim p = c.Parent
         While p IsNot Nothing
             If TypeOf p Is TabPage Then CType(p.Parent, TabControl).SelectedTab = CType(p, TabPage)
