@@ -62,6 +62,23 @@ Public Class AnaSayfaIkiTests
     End Sub
 
     <Fact>
+    Public Sub Bitmeyen_kisa_tampon_port_hatasi_gosterir()
+        Dim mesajlar As List(Of String)
+        Using cihaz As New SeriCihaz(No, "RR => \x0C\x05\x17")
+            mesajlar = AnaSayfaAcikken(No,
+                Sub(f)
+                    SekmesiniGoster(f.ButtonStart)
+                    f.ButtonStart.PerformClick()
+                    cihaz.AlinanMetin("RR")
+                    Bekle(500)
+                    f.ButtonSonlandir.PerformClick()
+                    Assert.True(f.ButtonSonlandir.Enabled)
+                End Sub)
+        End Using
+        Assert.Equal({"Bağlantı hatası. Aktif COM port: " & vbLf & "Cihazdan cevap alınamadı."}, mesajlar.ToArray())
+    End Sub
+
+    <Fact>
     Public Sub Park_terminali_komutlari_gonderir_ve_liste_satiri_silinir()
         Using cihaz As New SeriCihaz(No)
             AnaSayfaAcikken(No,
