@@ -92,6 +92,7 @@ Public Class AnaSayfaIkiTests
                     Assert.Same(f.Params, f.RiSekme.SelectedTab)
                     f.TahsilPlakaNo.Text = "34ABC12"
                     f.TahsilKapatToolStripMenuItem.PerformClick()
+                    cihaz.AlinanMetin("H4.9 34ABC12" & vbCr)
                     f.ParkYeri.Text = "12"
                     f.EthernetSifreToolStripMenuItem.PerformClick()
                     Assert.EndsWith("ALRMRCVH4.8ALH4.2 H4.2H4.9 34ABC12" & vbCr & "H4.3 12" & vbCr, cihaz.AlinanMetin("H4.3 12" & vbCr))

@@ -23,6 +23,7 @@ Public Module AnaSayfaIkiYardim
         kutular.Start()
         Dim hata As ExceptionDispatchInfo = Nothing
         Dim acildi = False
+        MyProject.Forms.SelectFirma = Nothing
         Dim secim = MyProject.Forms.SelectFirma
         secim.Show()
         secim.Liste.SelectedItem = "DataLogger"
@@ -34,10 +35,11 @@ Public Module AnaSayfaIkiYardim
                 Catch ex As Exception
                     hata = ExceptionDispatchInfo.Capture(ex)
                 End Try
-            End Sub)
+            End Sub, 30000)
         secim.Tamam.PerformClick()
         secim.Close()
         MyProject.Forms.AnaSayfa = Nothing
+        MyProject.Forms.SelectFirma = Nothing
         kutular.Stop()
         kutular.Dispose()
         If hata IsNot Nothing Then hata.Throw()
