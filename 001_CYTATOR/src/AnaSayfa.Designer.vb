@@ -1874,45 +1874,65 @@ Partial Class AnaSayfa
         sayfaKayitci.Controls.Add(akis_sayfaKayitci)
         Me.TextBoxDeviceNo = New System.Windows.Forms.TextBox()
         Me.TextBoxDeviceNo.Name = "TextBoxDeviceNo"
-        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxDeviceNo", .AutoSize = True})
-        akis_sayfaKayitci.Controls.Add(Me.TextBoxDeviceNo)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxDeviceNo", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBoxDeviceNo)
+        akis_sayfaKayitci.Controls.Add(cift)
         Me.TextBoxOwner = New System.Windows.Forms.TextBox()
         Me.TextBoxOwner.Name = "TextBoxOwner"
-        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxOwner", .AutoSize = True})
-        akis_sayfaKayitci.Controls.Add(Me.TextBoxOwner)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxOwner", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBoxOwner)
+        akis_sayfaKayitci.Controls.Add(cift)
         Me.TextBoxPrName = New System.Windows.Forms.TextBox()
         Me.TextBoxPrName.Name = "TextBoxPrName"
-        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxPrName", .AutoSize = True})
-        akis_sayfaKayitci.Controls.Add(Me.TextBoxPrName)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxPrName", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBoxPrName)
+        akis_sayfaKayitci.Controls.Add(cift)
         Me.TextBoxHWRev = New System.Windows.Forms.TextBox()
         Me.TextBoxHWRev.Name = "TextBoxHWRev"
-        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxHWRev", .AutoSize = True})
-        akis_sayfaKayitci.Controls.Add(Me.TextBoxHWRev)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxHWRev", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBoxHWRev)
+        akis_sayfaKayitci.Controls.Add(cift)
         Me.TextBoxDate = New System.Windows.Forms.TextBox()
         Me.TextBoxDate.Name = "TextBoxDate"
-        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxDate", .AutoSize = True})
-        akis_sayfaKayitci.Controls.Add(Me.TextBoxDate)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxDate", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBoxDate)
+        akis_sayfaKayitci.Controls.Add(cift)
         Me.MaskedTextBoxDate = New System.Windows.Forms.MaskedTextBox()
         Me.MaskedTextBoxDate.Name = "MaskedTextBoxDate"
         Me.MaskedTextBoxDate.Mask = "00.00.00"
-        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "MaskedTextBoxDate", .AutoSize = True})
-        akis_sayfaKayitci.Controls.Add(Me.MaskedTextBoxDate)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "MaskedTextBoxDate", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.MaskedTextBoxDate)
+        akis_sayfaKayitci.Controls.Add(cift)
         Me.TextBoxPolesayisi = New System.Windows.Forms.TextBox()
         Me.TextBoxPolesayisi.Name = "TextBoxPolesayisi"
-        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxPolesayisi", .AutoSize = True})
-        akis_sayfaKayitci.Controls.Add(Me.TextBoxPolesayisi)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxPolesayisi", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBoxPolesayisi)
+        akis_sayfaKayitci.Controls.Add(cift)
         Me.TextBoxStx = New System.Windows.Forms.TextBox()
         Me.TextBoxStx.Name = "TextBoxStx"
-        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxStx", .AutoSize = True})
-        akis_sayfaKayitci.Controls.Add(Me.TextBoxStx)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TextBoxStx", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TextBoxStx)
+        akis_sayfaKayitci.Controls.Add(cift)
         Me.ComboBoxPort = New System.Windows.Forms.ComboBox()
         Me.ComboBoxPort.Name = "ComboBoxPort"
-        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "ComboBoxPort", .AutoSize = True})
-        akis_sayfaKayitci.Controls.Add(Me.ComboBoxPort)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "ComboBoxPort", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.ComboBoxPort)
+        akis_sayfaKayitci.Controls.Add(cift)
         Me.ComboBoxTimeInterval = New System.Windows.Forms.ComboBox()
         Me.ComboBoxTimeInterval.Name = "ComboBoxTimeInterval"
-        akis_sayfaKayitci.Controls.Add(New System.Windows.Forms.Label With {.Text = "ComboBoxTimeInterval", .AutoSize = True})
-        akis_sayfaKayitci.Controls.Add(Me.ComboBoxTimeInterval)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "ComboBoxTimeInterval", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.ComboBoxTimeInterval)
+        akis_sayfaKayitci.Controls.Add(cift)
         Me.ButtonStart = New System.Windows.Forms.Button()
         Me.ButtonStart.Name = "ButtonStart"
         Me.ButtonStart.Text = "Start"
@@ -1953,13 +1973,17 @@ Partial Class AnaSayfa
         Me.iceri_btn_yazi = New System.Windows.Forms.TextBox()
         Me.iceri_btn_yazi.Name = "iceri_btn_yazi"
         Me.iceri_btn_yazi.Width = 160
-        akis_sayfaSecim.Controls.Add(New System.Windows.Forms.Label With {.Text = "iceri_btn_yazi", .AutoSize = True})
-        akis_sayfaSecim.Controls.Add(Me.iceri_btn_yazi)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "iceri_btn_yazi", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.iceri_btn_yazi)
+        akis_sayfaSecim.Controls.Add(cift)
         Me.FiyatListesiKutu = New System.Windows.Forms.TextBox()
         Me.FiyatListesiKutu.Name = "FiyatListesiKutu"
         Me.FiyatListesiKutu.Width = 160
-        akis_sayfaSecim.Controls.Add(New System.Windows.Forms.Label With {.Text = "FiyatListesiKutu", .AutoSize = True})
-        akis_sayfaSecim.Controls.Add(Me.FiyatListesiKutu)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "FiyatListesiKutu", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.FiyatListesiKutu)
+        akis_sayfaSecim.Controls.Add(cift)
         Me.Rs232Port = New Rs232()
         Me.tinen = New System.Windows.Forms.Timer(Me.components)
         Me.TerminalMenu = New System.Windows.Forms.MenuStrip()
@@ -2053,16 +2077,22 @@ Partial Class AnaSayfa
         akis_Params.Controls.Add(Me.toolleftLabel)
         Me.ParkYeri = New System.Windows.Forms.TextBox()
         Me.ParkYeri.Name = "ParkYeri"
-        akis_Params.Controls.Add(New System.Windows.Forms.Label With {.Text = "ParkYeri", .AutoSize = True})
-        akis_Params.Controls.Add(Me.ParkYeri)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "ParkYeri", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.ParkYeri)
+        akis_Params.Controls.Add(cift)
         Me.PlakaNo = New System.Windows.Forms.TextBox()
         Me.PlakaNo.Name = "PlakaNo"
-        akis_Params.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakaNo", .AutoSize = True})
-        akis_Params.Controls.Add(Me.PlakaNo)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakaNo", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.PlakaNo)
+        akis_Params.Controls.Add(cift)
         Me.TahsilPlakaNo = New System.Windows.Forms.TextBox()
         Me.TahsilPlakaNo.Name = "TahsilPlakaNo"
-        akis_Params.Controls.Add(New System.Windows.Forms.Label With {.Text = "TahsilPlakaNo", .AutoSize = True})
-        akis_Params.Controls.Add(Me.TahsilPlakaNo)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TahsilPlakaNo", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TahsilPlakaNo)
+        akis_Params.Controls.Add(cift)
         Me.Parkucretlabel = New System.Windows.Forms.Label()
         Me.Parkucretlabel.Name = "Parkucretlabel"
         Me.Parkucretlabel.AutoSize = True
@@ -2126,105 +2156,145 @@ Partial Class AnaSayfa
         Me.DescKartToolStrip3 = New System.Windows.Forms.ToolStrip()
         Me.DescKartToolStrip3.Name = "DescKartToolStrip3"
         Me.DescKartToolStrip3.Dock = System.Windows.Forms.DockStyle.None
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "DescKartToolStrip3", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.DescKartToolStrip3)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "DescKartToolStrip3", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.DescKartToolStrip3)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.RierimizTolstrip = New System.Windows.Forms.ToolStrip()
         Me.RierimizTolstrip.Name = "RierimizTolstrip"
         Me.RierimizTolstrip.Dock = System.Windows.Forms.DockStyle.None
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "RierimizTolstrip", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.RierimizTolstrip)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "RierimizTolstrip", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.RierimizTolstrip)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.Ekran3 = New System.Windows.Forms.Panel()
         Me.Ekran3.Name = "Ekran3"
         Me.Ekran3.Size = New System.Drawing.Size(120, 24)
         Me.Ekran3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "Ekran3", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.Ekran3)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "Ekran3", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.Ekran3)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.KucukParkPuan = New System.Windows.Forms.Panel()
         Me.KucukParkPuan.Name = "KucukParkPuan"
         Me.KucukParkPuan.Size = New System.Drawing.Size(120, 24)
         Me.KucukParkPuan.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "KucukParkPuan", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.KucukParkPuan)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "KucukParkPuan", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.KucukParkPuan)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.DescKartTahsilToplamTable = New System.Windows.Forms.TableLayoutPanel()
         Me.DescKartTahsilToplamTable.Name = "DescKartTahsilToplamTable"
         Me.DescKartTahsilToplamTable.Size = New System.Drawing.Size(120, 24)
         Me.DescKartTahsilToplamTable.CellBorderStyle = System.Windows.Forms.TableLayoutPanelCellBorderStyle.Single
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "DescKartTahsilToplamTable", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.DescKartTahsilToplamTable)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "DescKartTahsilToplamTable", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.DescKartTahsilToplamTable)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.ParkEtUpDw = New System.Windows.Forms.NumericUpDown()
         Me.ParkEtUpDw.Name = "ParkEtUpDw"
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "ParkEtUpDw", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.ParkEtUpDw)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "ParkEtUpDw", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.ParkEtUpDw)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.MerkezTableTextBox = New System.Windows.Forms.TextBox()
         Me.MerkezTableTextBox.Name = "MerkezTableTextBox"
         Me.MerkezTableTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "MerkezTableTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.MerkezTableTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "MerkezTableTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.MerkezTableTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.SaatlerigirerkenTextBox = New System.Windows.Forms.TextBox()
         Me.SaatlerigirerkenTextBox.Name = "SaatlerigirerkenTextBox"
         Me.SaatlerigirerkenTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "SaatlerigirerkenTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.SaatlerigirerkenTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "SaatlerigirerkenTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.SaatlerigirerkenTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.SaatlerGirisiTextBox = New System.Windows.Forms.TextBox()
         Me.SaatlerGirisiTextBox.Name = "SaatlerGirisiTextBox"
         Me.SaatlerGirisiTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "SaatlerGirisiTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.SaatlerGirisiTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "SaatlerGirisiTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.SaatlerGirisiTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.TarihlerGirisiTextBox = New System.Windows.Forms.TextBox()
         Me.TarihlerGirisiTextBox.Name = "TarihlerGirisiTextBox"
         Me.TarihlerGirisiTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "TarihlerGirisiTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.TarihlerGirisiTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "TarihlerGirisiTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.TarihlerGirisiTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.PlakaCTandemTextBox = New System.Windows.Forms.TextBox()
         Me.PlakaCTandemTextBox.Name = "PlakaCTandemTextBox"
         Me.PlakaCTandemTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakaCTandemTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.PlakaCTandemTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakaCTandemTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.PlakaCTandemTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.PlakaCekiciTextBox = New System.Windows.Forms.TextBox()
         Me.PlakaCekiciTextBox.Name = "PlakaCekiciTextBox"
         Me.PlakaCekiciTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakaCekiciTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.PlakaCekiciTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakaCekiciTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.PlakaCekiciTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.DorsePlakaTextBox = New System.Windows.Forms.TextBox()
         Me.DorsePlakaTextBox.Name = "DorsePlakaTextBox"
         Me.DorsePlakaTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "DorsePlakaTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.DorsePlakaTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "DorsePlakaTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.DorsePlakaTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.DorsePlakaTandemTextBox = New System.Windows.Forms.TextBox()
         Me.DorsePlakaTandemTextBox.Name = "DorsePlakaTandemTextBox"
         Me.DorsePlakaTandemTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "DorsePlakaTandemTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.DorsePlakaTandemTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "DorsePlakaTandemTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.DorsePlakaTandemTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.PlakalarigirerkenTextBox = New System.Windows.Forms.TextBox()
         Me.PlakalarigirerkenTextBox.Name = "PlakalarigirerkenTextBox"
         Me.PlakalarigirerkenTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakalarigirerkenTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.PlakalarigirerkenTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "PlakalarigirerkenTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.PlakalarigirerkenTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.DorseTipiTextBox = New System.Windows.Forms.TextBox()
         Me.DorseTipiTextBox.Name = "DorseTipiTextBox"
         Me.DorseTipiTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "DorseTipiTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.DorseTipiTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "DorseTipiTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.DorseTipiTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.FirmaAdiTextBox = New System.Windows.Forms.TextBox()
         Me.FirmaAdiTextBox.Name = "FirmaAdiTextBox"
         Me.FirmaAdiTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "FirmaAdiTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.FirmaAdiTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "FirmaAdiTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.FirmaAdiTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.SoforAdSoyadTextBox = New System.Windows.Forms.TextBox()
         Me.SoforAdSoyadTextBox.Name = "SoforAdSoyadTextBox"
         Me.SoforAdSoyadTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "SoforAdSoyadTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.SoforAdSoyadTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "SoforAdSoyadTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.SoforAdSoyadTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.NotTextBox = New System.Windows.Forms.TextBox()
         Me.NotTextBox.Name = "NotTextBox"
         Me.NotTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "NotTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.NotTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "NotTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.NotTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         Me.AciklamaTextBox = New System.Windows.Forms.TextBox()
         Me.AciklamaTextBox.Name = "AciklamaTextBox"
         Me.AciklamaTextBox.ReadOnly = True
-        akis_RierCikistltab.Controls.Add(New System.Windows.Forms.Label With {.Text = "AciklamaTextBox", .AutoSize = True})
-        akis_RierCikistltab.Controls.Add(Me.AciklamaTextBox)
+        cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
+        cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "AciklamaTextBox", .AutoSize = True, .UseMnemonic = False})
+        cift.Controls.Add(Me.AciklamaTextBox)
+        akis_RierCikistltab.Controls.Add(cift)
         AddHandler Me.ButtonStart.Click, AddressOf Me.ButtonStart_Click
         AddHandler Me.ButtonClear.Click, AddressOf Me.ButtonClrScr_Click
         AddHandler Me.ButtonSonlandir.Click, AddressOf Me.ButtonSonlandir_Click
