@@ -10,7 +10,7 @@ Partial Public NotInheritable Class GprsModem
 #Region "  Global Bildirim  " 
  Private _xmlServerProfil As XElement
  Private _dilsecimi As DilSecimi
- Private _dosyadeger() As String
+ Private _dosyadeger(1000000) As String
 
 #End Region
 #Region "  YeniBildirim  " 

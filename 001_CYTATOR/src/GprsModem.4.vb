@@ -6,7 +6,7 @@ Partial Public NotInheritable Class GprsModem
 
     Private DilSecimi As DilSecimi
     Friend vSocket As Socket
-    Friend vArray() As String
+    Friend vArray(100) As String
     Dim UzakBaglanti As String
     Dim portudinle As Integer
     Dim baglantiAcik As Boolean
@@ -18,10 +18,10 @@ Partial Public NotInheritable Class GprsModem
         Try
             ' The worker thread is aborted before the socket is shut down. Any failure here is
             ' swallowed so the backup below still runs.
-            If baglantiAcik = True Then
+            If baglisa = True Then
                 th.Abort()
-                vSocket.Shutdown(Net.Sockets.SocketShutdown.Both)
-                vSocket.Close()
+                ModemSocket.Shutdown(Net.Sockets.SocketShutdown.Both)
+                ModemSocket.Close()
             End If
         Catch ex As Exception
         End Try
@@ -32,7 +32,7 @@ Partial Public NotInheritable Class GprsModem
         Next
         ' A relative path, so the file lands in the current working directory. Any existing file
         ' is overwritten.
-        Dim sw As New StreamWriter("yedekgprs.txt")
+        Dim sw As New StreamWriter("backup.txt")
         Try
             Dim yedek As Integer
             ' yedek starts at 0, so it becomes RowCount - 1, the index of the last row. With 5
@@ -68,6 +68,7 @@ Partial Public NotInheritable Class GprsModem
 
     Private Sub GprsModem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         xml = XElement.Load(My.Application.Info.DirectoryPath & xmlD)
+        _Onay = xml : XMLDoc = xml : _xmlServerProfil = xml : ayarlar = xml
         TabControl.SelectedTab = rPortOptions
         Dim wPath As String = "C:\PanelCalisma"
         Dim wDirInfo As System.IO.DirectoryInfo
@@ -90,7 +91,7 @@ Partial Public NotInheritable Class GprsModem
         Catch ex As Exception
         End Try
 
-        UzakBaglanti = REMOTECONTROL.SecimYap
+        UzakBaglanti = SelectFirma.SecimYap
         TextYazi()
         timer.Enabled = False
         ' 18000 ms is 18 seconds.

@@ -19,7 +19,7 @@ Partial Public NotInheritable Class GprsModem
                 data = Nothing
 
                 Try
-                    recBytes = soket.Receive(bytes)
+                    recBytes = ModemSocket.Receive(bytes)
                     toplam_rec = Val(toplam_rec) + Val(recBytes)
                 Catch ex As Exception
                 End Try
@@ -33,7 +33,7 @@ Partial Public NotInheritable Class GprsModem
                 If data = Chr(21) Then
                     sonuc_sayaci = 0
                     gelen_sonuc = False
-                    MsgBox(Msg24, MsgBoxStyle.Information)
+                    MsgBox(Dil.Msg24, MsgBoxStyle.Information)
                 End If
 
                 If datah Then
@@ -65,7 +65,7 @@ Partial Public NotInheritable Class GprsModem
                         If x >= 600 Then
                             data = Nothing
                             Try
-                                recBytes = soket.Receive(bytes)
+                                recBytes = ModemSocket.Receive(bytes)
                                 toplam_rec = Val(toplam_rec) + Val(recBytes)
                             Catch ex As Exception
                             End Try
@@ -87,7 +87,7 @@ Partial Public NotInheritable Class GprsModem
                             If x >= 600 Then
                                 data = Nothing
                                 Try
-                                    recBytes = soket.Receive(bytes)
+                                    recBytes = ModemSocket.Receive(bytes)
                                     toplam_rec = Val(toplam_rec) + Val(recBytes)
                                 Catch ex As Exception
                                 End Try
@@ -109,7 +109,7 @@ Partial Public NotInheritable Class GprsModem
                                 If x >= 600 Then
                                     data = Nothing
                                     Try
-                                        recBytes = soket.Receive(bytes)
+                                        recBytes = ModemSocket.Receive(bytes)
                                         toplam_rec = Val(toplam_rec) + Val(recBytes)
                                     Catch ex As Exception
                                     End Try
@@ -199,7 +199,7 @@ L1:
                             toplam_rec2 = toplam_rec2 + 1
                             gelen_sayaci = gelen_sayaci + 1
                         Next
-                        MsgBox(Msg14, vbExclamation)
+                        MsgBox(Dil.Msg14, vbExclamation)
                         Panel1.Visible = False
                         cdosyadi = False
 
@@ -210,39 +210,39 @@ L1:
                         Me.OK(False)
                         toplam_rec = 0
                         cdosyadi = False
-                        MsgBox(Msg4, MsgBoxStyle.Exclamation)
+                        MsgBox(Dil.Msg4, MsgBoxStyle.Exclamation)
                     End Try
                 End If
 
                 If Mid(data, 1, 10) = Chr(65) & Chr(78) & Chr(83) & Chr(87) & Chr(69) & Chr(82) & Chr(32) Then
                     sonuc_sayaci = 0
                     gelen_sonuc = False
-                    MsgBox(Msg22, MsgBoxStyle.Information)
+                    MsgBox(Dil.Msg22, MsgBoxStyle.Information)
                 End If
 
                 If Mid(data, 1, 8) = Chr(65) & Chr(84) & Chr(68) & Chr(73) & Chr(83) & Chr(67) Then
                     If msg_ok = True Then
                         sonuc_sayaci = 0
                         gelen_sonuc = False
-                        MsgBox(Msg12, MsgBoxStyle.Information)
+                        MsgBox(Dil.Msg12, MsgBoxStyle.Information)
                         msg_ok = False
                     Else
                         sonuc_sayaci = 0
                         gelen_sonuc = False
-                        MsgBox(Msg8, MsgBoxStyle.Information)
+                        MsgBox(Dil.Msg8, MsgBoxStyle.Information)
                     End If
                 End If
 
                 If Mid(data, 1, 4) = Chr(84) & Chr(87) & Chr(85) & Chr(46) Then
                     sonuc_sayaci = 0
                     gelen_sonuc = False
-                    MsgBox(Msg16, MsgBoxStyle.Information)
+                    MsgBox(Dil.Msg16, MsgBoxStyle.Information)
                 End If
 
                 If Mid(data, 1, 3) = Chr(83) & Chr(69) & Chr(81) Then
                     sonuc_sayaci = 0
                     gelen_sonuc = False
-                    MsgBox(Msg21, MsgBoxStyle.Information)
+                    MsgBox(Dil.Msg21, MsgBoxStyle.Information)
                 End If
 
                 If Mid(data, 1, 4) = Chr(70) & Chr(84) & Chr(80) & Chr(44) Then
@@ -277,7 +277,7 @@ L1:
                     sonuc_sayaci = 0
                     gelen_sonuc = False
 
-                    MsgBox(Msg6, MsgBoxStyle.Exclamation)
+                    MsgBox(Dil.Msg6, MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
 
@@ -294,7 +294,7 @@ L1:
                         bulundu = True
                     Next
                     If bulundu = True Then
-                        MsgBox(Msg23, MsgBoxStyle.Exclamation)
+                        MsgBox(Dil.Msg23, MsgBoxStyle.Exclamation)
                         Exit Sub
                     End If
                     Me.Sno(Mid(data, 2, 4))
@@ -402,7 +402,7 @@ L1:
                             Me.osure(Mid(t, 1, 1) & Chr(58) & Mid(t, 2, 2) & Chr(39))
                         Else
                             Me.ohsure(0)
-                            Me.osure(0 + Chr(39))
+                            Me.osure(0 & Chr(39))
                         End If
                     Catch ex As Exception
                     End Try
@@ -730,7 +730,7 @@ L1:
                     Next
 
                     If cdosyadi = False Then
-                        MsgBox(Msg11, vbInformation)
+                        MsgBox(Dil.Msg11, vbInformation)
                     End If
 
                     sonuc_sayaci = 0
@@ -769,14 +769,14 @@ L1:
                 If Mid(data, 1, 3) = Chr(79) & Chr(75) & Chr(124) Then
                     sonuc_sayaci = 0
                     gelen_sonuc = False
-                    MsgBox(Msg9, vbInformation)
+                    MsgBox(Dil.Msg9, vbInformation)
                 End If
 
                 If Mid(data, 1, 6) = Chr(70) & Chr(77) & Chr(84) & Chr(32) & Chr(111) Then
                     sonuc_sayaci = 0
                     gelen_sonuc = False
                     Me.CWindow(True)
-                    MsgBox(Msg10, vbExclamation)
+                    MsgBox(Dil.Msg10, vbExclamation)
                 End If
 
                 data = Encoding.ASCII.GetString(bytes, 0, recBytes)

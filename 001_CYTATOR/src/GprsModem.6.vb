@@ -211,19 +211,20 @@ Partial Public Class GprsModem
 
 
 
-            UniqueCode = (txtAddress.Text & Dil.Aci)
+            ' The code is of any length, so it ends in the "'" that closes the device's text fields.
+            UniqueCode = (txtAddress.Text & Chr(39))
 
             Tarih = Now
 
             Dd = Tarih.Day
             If Len(Dd) = 1 Then
-                Dd = Dil.Sifir & Dd
+                Dd = "0" & Dd
             End If
             Tarih = Now
 
             Mm = Tarih.Month
             If Len(Mm) = 1 Then
-                Mm = Dil.Sifir & Mm
+                Mm = "0" & Mm
             End If
             Tarih = Now
 
@@ -240,14 +241,14 @@ Partial Public Class GprsModem
 
             Tt = Tarih.Minute
             If Len(Tt) = 1 Then
-                Tt = Dil.Sifir & Tt
+                Tt = "0" & Tt
             End If
 
             Tarih = Now
 
             Ts = Tarih.Hour
             If Len(Ts) = 1 Then
-                Ts = Dil.Sifir & Ts
+                Ts = "0" & Ts
             End If
 
             Tarih = Now
@@ -255,14 +256,14 @@ Partial Public Class GprsModem
             ' DayOfWeek converts to its number, Sunday 0 through Saturday 6.
             Ds = Tarih.DayOfWeek
             If Len(Ds) = 1 Then
-                Ds = Dil.Sifir & Ds
+                Ds = "0" & Ds
             End If
 
             Tarih = Now
 
             sntm = Tarih.Second
             If Len(sntm) = 1 Then
-                sntm = Dil.Sifir & sntm
+                sntm = "0" & sntm
             End If
             count = 0
             ' Station type "prenloc", in any letter case, sends flag 0; every other type sends 1.

@@ -287,7 +287,7 @@ Partial Public NotInheritable Class GprsModem
         If e.KeyChar < "0" Or e.KeyChar > "9" Then
             If e.KeyChar <> ControlChars.Back Then
                 e.Handled = True
-                If e.KeyChar = ControlChars.Esc Then
+                If e.KeyChar = ChrW(Keys.Escape) Then
                     txt_nufus_kodu.Focus()
                     txt_nufus_kodu.SelectAll()
                 End If
@@ -310,7 +310,7 @@ Partial Public NotInheritable Class GprsModem
         If e.KeyChar < "0" Or e.KeyChar > "9" Then
             If e.KeyChar <> ControlChars.Back Then
                 e.Handled = True
-                If e.KeyChar = ControlChars.Esc Then
+                If e.KeyChar = ChrW(Keys.Escape) Then
                     txt_kod_kodu.Focus()
                     txt_kod_kodu.SelectAll()
                 End If
@@ -331,7 +331,7 @@ Partial Public NotInheritable Class GprsModem
         If e.KeyChar < "0" Or e.KeyChar > "9" Then
             If e.KeyChar <> ControlChars.Back Then
                 e.Handled = True
-                If e.KeyChar = ControlChars.Esc Then
+                If e.KeyChar = ChrW(Keys.Escape) Then
                     txt_numara.Focus()
                     txt_numara.SelectAll()
                 End If

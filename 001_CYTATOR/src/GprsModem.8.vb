@@ -98,8 +98,8 @@ Partial Public Class GprsModem
     Public Sub ModemKapat()
         Try
             ' Both directions are shut down before the socket is closed.
-            ModemServerSocket.Shutdown(System.Net.Sockets.SocketShutdown.Both)
-            ModemServerSocket.Close()
+            ModemSocket.Shutdown(System.Net.Sockets.SocketShutdown.Both)
+            ModemSocket.Close()
             th.Abort()
         Catch
         End Try

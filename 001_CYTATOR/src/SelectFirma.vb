@@ -15,6 +15,7 @@ Public Class SelectFirma
         InitializeComponent()
         ' Ekranlar.Add("<SecimYap>", Function() My.Forms.<screen>), one line a screen.
         Ekranlar.Add("Modem", Function() My.Forms.Modem)
+        Ekranlar.Add("GprsModem", Function() My.Forms.GprsModem)
         For Each ad In Ekranlar.Keys
             Liste.Items.Add(ad)
         Next
