@@ -1665,7 +1665,7 @@ Partial Public NotInheritable Class GprsModem
         AddHandler Me.txt_nufus_kodu.KeyPress, AddressOf Me.txt_nufus_kodu_KeyPress
         AddHandler Me.txt_kod_kodu.KeyPress, AddressOf Me.txt_kod_kodu_KeyPress
         AddHandler Me.txt_numara.KeyPress, AddressOf Me.txt_numara_KeyPress
-        AddHandler Me.txt_miktar.Validated, AddressOf Me.TumMiktarGuncelle
+        AddHandler Me.txt_miktar.TextChanged, AddressOf Me.TumMiktarGuncelle
         AddHandler Me.btn_list.Click, AddressOf Me.btn_list_Click
         AddHandler Me.txt_nufus_kodu.Click, AddressOf Me.txt_nufus_kodu_Click
         AddHandler Me.cmdDisConnect.Click, AddressOf Me.cmdDisConnect_Click
@@ -1676,7 +1676,15 @@ Partial Public NotInheritable Class GprsModem
         '
         'GprsModem
         '
-        Me.ClientSize = New System.Drawing.Size(800, 560)
+        ' Each input is shown after a label with its name.
+        For Each akis In New System.Windows.Forms.FlowLayoutPanel() {Me.AkisAnaMenu1, Me.AkisModem1, Me.AkisEthernet, Me.AkisDurum, Me.AkisIstasyonlar}
+            For Each kutu In akis.Controls.Cast(Of System.Windows.Forms.Control)().Where(Function(k) TypeOf k Is System.Windows.Forms.TextBox OrElse TypeOf k Is System.Windows.Forms.ComboBox OrElse TypeOf k Is System.Windows.Forms.NumericUpDown OrElse TypeOf k Is System.Windows.Forms.ProgressBar).ToList()
+                Dim etiket As New System.Windows.Forms.Label() With {.Text = kutu.Name, .AutoSize = True, .UseMnemonic = False, .Margin = New System.Windows.Forms.Padding(6, 6, 0, 0)}
+                akis.Controls.Add(etiket)
+                akis.Controls.SetChildIndex(etiket, akis.Controls.GetChildIndex(kutu))
+            Next
+        Next
+        Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.Controls.Add(Me.TabMenu)
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
