@@ -27,7 +27,10 @@ Public Class GprsModemTests
                                    Bekle(300)
                                    isi(g)
                                End Sub, 60000)
-        MyProject.Forms.GprsModem.ShowDialog()
+        Dim ekran = MyProject.Forms.GprsModem
+        ekran.ShowDialog()
+        ' A modal form stays undisposed after closing; the next test gets a new one.
+        ekran.Dispose()
         Bekle(100)
     End Sub
 
@@ -129,13 +132,17 @@ Public Class GprsModemTests
                    Yaz(g.txt_numara, "0532x1112233")
                    Assert.True(g.btn_sec_grupl.Visible)
                    g.hatayi_dis.PerformClick()
-                   g.txt_nufus_kodu.Visible = True
-                   Yaz(g.txt_nufus_kodu, "12")
+                   Tikla(g.txt_nufus_kodu)
+                   g.txt_nufus_kodu.Text = "12"
                    g.btn_list.PerformClick()
                    kodHatasi = g.HataMesaj.GetError(g.txt_nufus_kodu)
-                   Yaz(g.txt_nufus_kodu, "34")
-                   Yaz(g.txt_kod_kodu, "5678")
+                   g.txt_nufus_kodu.Text = "1234"
+                   g.txt_kod_kodu.Text = "5678"
                    g.btn_list.PerformClick()
+                   ' Typed codes take digits only, and the fourth digit turns btn_list off (as written).
+                   Yaz(g.txt_nufus_kodu, "12x34")
+                   Assert.Equal("1234", g.txt_nufus_kodu.Text)
+                   Assert.False(g.btn_list.Enabled)
                    FareTikla(g.GprsGonder)
                    Assert.False(g.GprsGonder.Enabled)
                    Assert.True(modem.Bekle("AT+CMGS=""""" & vbCr))
