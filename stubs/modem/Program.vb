@@ -9,7 +9,7 @@ Module Program
             Return 2
         End If
         Dim logYolu = If(args.Length > 1, args(1), "modem.log")
-        Using s As New Sunucu(CInt(args(0)), logYolu)
+        Using s As New Sunucu(CInt(args(0)), logYolu) With {.Ekrana = True}
             s.Baslat()
             Do
                 Dim satir = Console.ReadLine()

@@ -23,6 +23,8 @@ Public Class Sunucu
     Private calisiyor As Boolean
 
     Public ReadOnly Property Port As Integer
+    ''' <summary>Also writes each log line to the console (when run as a program).</summary>
+    Public Property Ekrana As Boolean
 
     Public Sub New(ByVal port As Integer, ByVal logYolu As String)
         Me.Port = port
@@ -158,7 +160,7 @@ Public Class Sunucu
         SyncLock kilit
             File.AppendAllText(logYolu, satir & vbLf)
         End SyncLock
-        Console.WriteLine(satir)
+        If Ekrana Then Console.WriteLine(satir)
     End Sub
 
     Public Shared Function Kacir(ByVal metin As String) As String
