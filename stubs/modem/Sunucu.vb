@@ -18,6 +18,7 @@ Public Class Sunucu
 
     Private ReadOnly dinleyici As TcpListener
     Private ReadOnly logYolu As String
+    Private logYazici As StreamWriter
     Private ReadOnly kilit As New Object()
     Private ReadOnly istemciler As New List(Of Socket)
     Private calisiyor As Boolean
@@ -33,7 +34,8 @@ Public Class Sunucu
     End Sub
 
     Public Sub Baslat()
-        File.WriteAllText(logYolu, "")
+        ' Kept open and flushed line by line; others may read it meanwhile.
+        logYazici = New StreamWriter(New FileStream(logYolu, FileMode.Create, FileAccess.Write, FileShare.ReadWrite)) With {.AutoFlush = True}
         dinleyici.Start()
         calisiyor = True
         Dim t As New Thread(AddressOf Kabul) With {.IsBackground = True}
@@ -158,7 +160,7 @@ Public Class Sunucu
 
     Private Sub Yaz(ByVal satir As String)
         SyncLock kilit
-            File.AppendAllText(logYolu, satir & vbLf)
+            If logYazici IsNot Nothing Then logYazici.Write(satir & vbLf)
         End SyncLock
         If Ekrana Then Console.WriteLine(satir)
     End Sub
@@ -218,6 +220,8 @@ Public Class Sunucu
                 End Try
             Next
             istemciler.Clear()
+            logYazici.Dispose()
+            logYazici = Nothing
         End SyncLock
     End Sub
 End Class

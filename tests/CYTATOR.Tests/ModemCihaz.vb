@@ -11,7 +11,7 @@ Public NotInheritable Class ModemCihaz
     Public ReadOnly LogYolu As String
 
     Public Sub New(ByVal port As Integer)
-        LogYolu = Path.Combine(Path.GetTempPath(), "modem" & port & ".log")
+        LogYolu = Path.Combine(Path.GetTempPath(), "modem" & port & "-" & Process.GetCurrentProcess().Id & ".log")
         sunucu = New Sunucu(port, LogYolu)
         sunucu.Baslat()
     End Sub
@@ -56,5 +56,6 @@ Public NotInheritable Class ModemCihaz
 
     Public Sub Dispose() Implements IDisposable.Dispose
         sunucu.Dispose()
+        File.Delete(LogYolu)
     End Sub
 End Class
