@@ -6,7 +6,7 @@ Partial Public NotInheritable Class GprsModem
     ''' re-posts itself through a delegate so the property is only ever written on the UI thread.
     ''' </summary>
     Private Sub PcIP1CekCheckedSetter(ByVal [text] As String)
-        If Me.PCIP1Cek.InvokeRequired Then
+        If Me.PCipcek1.InvokeRequired Then
             Dim d As New PCIP1CekCallback(AddressOf PcIP1CekCheckedSetter)
             ' Invoke is synchronous, so the worker waits here until the UI thread runs the
             ' delegate. If the UI thread is itself waiting on that worker, both stop. Invoke also
@@ -16,31 +16,31 @@ Partial Public NotInheritable Class GprsModem
             ' Checked is a Boolean, so VB converts the string on assignment: "True" or "False" (or
             ' numeric text, where nonzero means True). Other text raises InvalidCastException on
             ' the UI thread, and Invoke passes it back to the calling worker.
-            Me.PCIP1Cek.Checked = [text]
+            Me.PCipcek1.Checked = [text]
         End If
     End Sub
     Private Sub PcIP2CekCheckedSetter(ByVal [text] As String)
-        If Me.PCIP2Cek.InvokeRequired Then
+        If Me.Pcipcek2.InvokeRequired Then
             Dim d As New PCIP2CekCallback(AddressOf PcIP2CekCheckedSetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PCIP2Cek.Checked = [text]
+            Me.Pcipcek2.Checked = [text]
         End If
     End Sub
     Private Sub Tel3CekCheckedSetter(ByVal [text] As String)
-        If Me.Tel3Cek.InvokeRequired Then
+        If Me.Telcek3.InvokeRequired Then
             Dim d As New Tel3CekCallback(AddressOf Tel3CekCheckedSetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.Tel3Cek.Checked = [text]
+            Me.Telcek3.Checked = [text]
         End If
     End Sub
     Private Sub Tel4CekCheckedSetter(ByVal [text] As String)
-        If Me.Tel4Cek.InvokeRequired Then
+        If Me.Telcek4.InvokeRequired Then
             Dim d As New Tel4CekCallback(AddressOf Tel4CekCheckedSetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.Tel4Cek.Checked = [text]
+            Me.Telcek4.Checked = [text]
         End If
     End Sub
     ''' <summary>
@@ -56,9 +56,9 @@ Partial Public NotInheritable Class GprsModem
     End Sub
     Private Sub AktarDurdurVisibleSetter(ByVal [text] As String)
         If Me.AktarDurdur.InvokeRequired Then
-            ' As with VeriOku, the marshalled call goes to SetAktarDurdurVisible, not back into
+            ' As with VeriOku, the marshalled call goes to SetAktarDurdurVis, not back into
             ' this method.
-            Dim d As New AktarDurdurVisCallback(AddressOf SetAktarDurdurVisible)
+            Dim d As New AktarDurdurVisCallback(AddressOf SetAktarDurdurVis)
             Me.Invoke(d, New Object() {[text]})
         Else
             Me.AktarDurdur.Visible = [text]
@@ -124,11 +124,11 @@ Partial Public NotInheritable Class GprsModem
     End Sub
 
     Private Sub BirimTextSetter(ByVal [text] As String)
-        If Me.BirimLabel.InvokeRequired Then
+        If Me.Birim.InvokeRequired Then
             Dim d As New BirimTextCallback(AddressOf BirimTextSetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.BirimLabel.Text = [text]
+            Me.Birim.Text = [text]
         End If
     End Sub
     ''' <summary>
@@ -167,27 +167,27 @@ Partial Public NotInheritable Class GprsModem
         End If
     End Sub
     Private Sub GSMPortReadonlySetter(ByVal [text] As String)
-        If Me.GsmPortno.InvokeRequired Then
+        If Me.GSMPort.InvokeRequired Then
             Dim d As New GSMPortReadCallback(AddressOf GSMPortReadonlySetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.GsmPortno.ReadOnly = [text]
+            Me.GSMPort.ReadOnly = [text]
         End If
     End Sub
     Private Sub PLVPuk1ReadOnlySetter(ByVal [text] As String)
-        If Me.PLVPUK.InvokeRequired Then
+        If Me.PLVPuk1.InvokeRequired Then
             Dim d As New PLVPuk1ReadCallback(AddressOf PLVPuk1ReadOnlySetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PLVPUK.ReadOnly = [text]
+            Me.PLVPuk1.ReadOnly = [text]
         End If
     End Sub
     Private Sub PLVPin1ReadOnlySetter(ByVal [text] As String)
-        If Me.PLVPin.InvokeRequired Then
+        If Me.PLVPin1.InvokeRequired Then
             Dim d As New PLVPin1ReadCallback(AddressOf PLVPin1ReadOnlySetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PLVPin.ReadOnly = [text]
+            Me.PLVPin1.ReadOnly = [text]
         End If
     End Sub
     Private Sub PLVTelReadOnlySetter(ByVal [text] As String)
@@ -207,17 +207,17 @@ Partial Public NotInheritable Class GprsModem
         End If
     End Sub
     ''' <summary>
-    ''' This sets Enabled on the Tel4Cek check box, not ReadOnly; the Tel4 field's ReadOnly is set
+    ''' This sets Enabled on the Telcek4 check box, not ReadOnly; the Tel4 field's ReadOnly is set
     ''' by Tel4ReadOnly1Setter below.
     ''' </summary>
     Private Sub Tel4ReadonlySetter(ByVal [text] As String)
-        If Me.Tel4Cek.InvokeRequired Then
+        If Me.Telcek4.InvokeRequired Then
             ' Tel4ReadCallback serves both Tel4 setters, which works because the delegate only has
             ' to match a single String parameter.
             Dim d As New Tel4ReadCallback(AddressOf Tel4ReadonlySetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.Tel4Cek.Enabled = [text]
+            Me.Telcek4.Enabled = [text]
         End If
     End Sub
     ''' <summary>
@@ -232,15 +232,15 @@ Partial Public NotInheritable Class GprsModem
         End If
     End Sub
     ''' <summary>
-    ''' Like Tel4ReadonlySetter, this sets Enabled on the Tel3Cek check box; the Tel3 field's
+    ''' Like Tel4ReadonlySetter, this sets Enabled on the Telcek3 check box; the Tel3 field's
     ''' ReadOnly is set by Tel3ReadonlySetter1.
     ''' </summary>
     Private Sub Tel3ReadonlySetter(ByVal [text] As String)
-        If Me.Tel3Cek.InvokeRequired Then
+        If Me.Telcek3.InvokeRequired Then
             Dim d As New Tel3ReadCallback(AddressOf Tel3ReadonlySetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.Tel3Cek.Enabled = [text]
+            Me.Telcek3.Enabled = [text]
         End If
     End Sub
     ''' <summary>
@@ -287,19 +287,19 @@ Partial Public NotInheritable Class GprsModem
         End If
     End Sub
     Private Sub PCIPno1ReadOnlySetter(ByVal [text] As String)
-        If Me.PCip1.InvokeRequired Then
+        If Me.PCIPno1.InvokeRequired Then
             Dim d As New PCIPno1ReadCallback(AddressOf PCIPno1ReadOnlySetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PCip1.ReadOnly = [text]
+            Me.PCIPno1.ReadOnly = [text]
         End If
     End Sub
     Private Sub PCIPno2ReadOnlySetter(ByVal [text] As String)
-        If Me.PCip2.InvokeRequired Then
+        If Me.PCIPno2.InvokeRequired Then
             Dim d As New PCIPno2ReadCallback(AddressOf PCIPno2ReadOnlySetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PCip2.ReadOnly = [text]
+            Me.PCIPno2.ReadOnly = [text]
         End If
     End Sub
     ''' <summary>
@@ -377,7 +377,7 @@ Partial Public NotInheritable Class GprsModem
     End Sub
 
     ''' <summary>
-    ''' GSMipno and GsmPortno each have a Text and a ReadOnly setter. The Text setters write
+    ''' GSMipno and GSMPort each have a Text and a ReadOnly setter. The Text setters write
     ''' whatever string arrives, without checking the address or port format.
     ''' </summary>
     Private Sub GSMipTextSetter(ByVal [text] As String)
@@ -389,31 +389,31 @@ Partial Public NotInheritable Class GprsModem
         End If
     End Sub
     Private Sub GSMPortTextSetter(ByVal [text] As String)
-        If Me.GsmPortno.InvokeRequired Then
+        If Me.GSMPort.InvokeRequired Then
             Dim d As New GSMPortTextCallback(AddressOf GSMPortTextSetter)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.GsmPortno.Text = [text]
+            Me.GSMPort.Text = [text]
         End If
     End Sub
     ''' <summary>
-    ''' The PLVPUK Text and ReadOnly setters are independent, so a value can be written here while
+    ''' The PLVPuk1 Text and ReadOnly setters are independent, so a value can be written here while
     ''' the field is read-only. ReadOnly only blocks user edits, not code.
     ''' </summary>
     Private Sub PLVPuk1Settext(ByVal [text] As String)
-        If Me.PLVPUK.InvokeRequired Then
+        If Me.PLVPuk1.InvokeRequired Then
             Dim d As New PLVPuk1TextCallback(AddressOf PLVPuk1Settext)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PLVPUK.Text = [text]
+            Me.PLVPuk1.Text = [text]
         End If
     End Sub
     Private Sub PLVPin1Settext(ByVal [text] As String)
-        If Me.PLVPin.InvokeRequired Then
+        If Me.PLVPin1.InvokeRequired Then
             Dim d As New PLVPin1TextCallback(AddressOf PLVPin1Settext)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PLVPin.Text = [text]
+            Me.PLVPin1.Text = [text]
         End If
     End Sub
 

@@ -18,7 +18,7 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetPLVText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.PLVTelTextBox.InvokeRequired Then
+        If Me.PLVtel.InvokeRequired Then
             ' InvokeRequired is read on the text box, but the call goes through Me. This relies on
             ' the form and its controls having been created on the same thread. The delegate must
             ' take one String, to match the one-element argument array.
@@ -32,7 +32,7 @@ Partial Public NotInheritable Class GprsModem
         Else
             ' A Nothing argument leaves the box empty, because a control's Text stores Nothing as
             ' an empty string.
-            Me.PLVTelTextBox.Text = [text]
+            Me.PLVtel.Text = [text]
         End If
     End Sub
 
@@ -40,11 +40,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetAlarmYagText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.AlarmYagTextBox.InvokeRequired Then
+        If Me.AlarmYag.InvokeRequired Then
             Dim d As New AlarmYagTextCallback(AddressOf SetAlarmYagText)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.AlarmYagTextBox.Text = [text]
+            Me.AlarmYag.Text = [text]
         End If
     End Sub
 
@@ -107,12 +107,12 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetGPRSSifreText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.GPRSSifreTextBox.InvokeRequired Then
+        If Me.GPRSSifre.InvokeRequired Then
             Dim d As New GPRSSifreTextCallback(AddressOf SetGPRSSifreText)
             Me.Invoke(d, New Object() {[text]})
         Else
             ' The whole string replaces the current text. Nothing is appended or trimmed here.
-            Me.GPRSSifreTextBox.Text = [text]
+            Me.GPRSSifre.Text = [text]
         End If
     End Sub
 
@@ -120,11 +120,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetKullaniciadiText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.KullaniciadiTextBox.InvokeRequired Then
+        If Me.KullaniciAdi.InvokeRequired Then
             Dim d As New KullaniciadiTextCallback(AddressOf SetKullaniciadiText)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.KullaniciadiTextBox.Text = [text]
+            Me.KullaniciAdi.Text = [text]
         End If
     End Sub
 
@@ -132,11 +132,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetPDPismiText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.PDPismiTextBox.InvokeRequired Then
+        If Me.PDPIsmi.InvokeRequired Then
             Dim d As New PDPismiTextCallback(AddressOf SetPDPismiText)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PDPismiTextBox.Text = [text]
+            Me.PDPIsmi.Text = [text]
         End If
     End Sub
 
@@ -144,12 +144,12 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetPCPortText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.PCPortTextBox.InvokeRequired Then
+        If Me.PCPortNo.InvokeRequired Then
             Dim d As New PCPortTextCallback(AddressOf SetPCPortText)
             Me.Invoke(d, New Object() {[text]})
         Else
             ' The port is stored as text. No numeric or range check is made before it is shown.
-            Me.PCPortTextBox.Text = [text]
+            Me.PCPortNo.Text = [text]
         End If
     End Sub
 
@@ -157,12 +157,12 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetPCIP1Text(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.PCIP1TextBox.InvokeRequired Then
+        If Me.PCIPno1.InvokeRequired Then
             Dim d As New PCIP1TextCallback(AddressOf SetPCIP1Text)
             Me.Invoke(d, New Object() {[text]})
         Else
             ' PCIP1 is written as raw text with no address check, and the same holds for PCIP2.
-            Me.PCIP1TextBox.Text = [text]
+            Me.PCIPno1.Text = [text]
         End If
     End Sub
 
@@ -170,11 +170,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetPCIP2Text(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.PCIP2TextBox.InvokeRequired Then
+        If Me.PCIPno2.InvokeRequired Then
             Dim d As New PCIP2TextCallback(AddressOf SetPCIP2Text)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PCIP2TextBox.Text = [text]
+            Me.PCIPno2.Text = [text]
         End If
     End Sub
 
@@ -182,11 +182,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetSonTarText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.SonTarTextBox.InvokeRequired Then
+        If Me.SonTarih.InvokeRequired Then
             Dim d As New SonTarTextCallback(AddressOf SetSonTarText)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.SonTarTextBox.Text = [text]
+            Me.SonTarih.Text = [text]
         End If
     End Sub
 
@@ -194,11 +194,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetPLVTarText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.PLVTarTextBox.InvokeRequired Then
+        If Me.PLVTar.InvokeRequired Then
             Dim d As New PLVTarTextCallback(AddressOf SetPLVTarText)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PLVTarTextBox.Text = [text]
+            Me.PLVTar.Text = [text]
         End If
     End Sub
 
@@ -206,11 +206,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetKurTarText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.KurTarTextBox.InvokeRequired Then
+        If Me.KurTar.InvokeRequired Then
             Dim d As New KurTarTextCallback(AddressOf SetKurTarText)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.KurTarTextBox.Text = [text]
+            Me.KurTar.Text = [text]
         End If
     End Sub
 
@@ -218,11 +218,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetVerTar1Text(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.VerTar1TextBox.InvokeRequired Then
+        If Me.VerTar1.InvokeRequired Then
             Dim d As New VerTar1TextCallback(AddressOf SetVerTar1Text)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.VerTar1TextBox.Text = [text]
+            Me.VerTar1.Text = [text]
         End If
     End Sub
 
@@ -230,11 +230,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetAsiriYagisText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.AsiriYagisTextBox.InvokeRequired Then
+        If Me.AsiriYagis.InvokeRequired Then
             Dim d As New AsiriYagisTextCallback(AddressOf SetAsiriYagisText)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.AsiriYagisTextBox.Text = [text]
+            Me.AsiriYagis.Text = [text]
         End If
     End Sub
 
@@ -242,11 +242,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetPilVoltajText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.PilVoltajTextBox.InvokeRequired Then
+        If Me.PilVoltaj.InvokeRequired Then
             Dim d As New PilVoltajTextCallback(AddressOf SetPilVoltajText)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.PilVoltajTextBox.Text = [text]
+            Me.PilVoltaj.Text = [text]
         End If
     End Sub
 
@@ -269,11 +269,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetHdegerText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.HdegerTextBox.InvokeRequired Then
+        If Me.HDeger.InvokeRequired Then
             Dim d As New HdegerTextCallback(AddressOf SetHdegerText)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.HdegerTextBox.Text = [text]
+            Me.HDeger.Text = [text]
         End If
     End Sub
 
@@ -326,13 +326,13 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetResSifreVis(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.ResSifreTextBox.InvokeRequired Then
+        If Me.ResSifre.InvokeRequired Then
             Dim d As New ResSifreVisCallback(AddressOf SetResSifreVis)
             Me.Invoke(d, New Object() {[text]})
         Else
-            ' ResSifreTextBox is shown or hidden on its own. Label37 and Reset2 each need their
+            ' ResSifre is shown or hidden on its own. Label37 and Reset2 each need their
             ' own call.
-            Me.ResSifreTextBox.Visible = CBool([text])
+            Me.ResSifre.Visible = CBool([text])
         End If
     End Sub
 
@@ -354,7 +354,7 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetVeriDurumuValue(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.VeriDurum.InvokeRequired Then
+        If Me.Veribar.InvokeRequired Then
             Dim d As New veriDurumCallback(AddressOf SetVeriDurumuValue)
             Me.Invoke(d, New Object() {[text]})
         Else
@@ -362,7 +362,7 @@ Partial Public NotInheritable Class GprsModem
             ' ArgumentOutOfRangeException. Through Invoke, that exception is raised again on the
             ' calling thread. CInt rounds half to even, so "12.5" gives 12 and "13.5" gives 14.
             ' Text that is not a number throws InvalidCastException.
-            Me.VeriDurum.Value = CInt(([text]))
+            Me.Veribar.Value = CInt(([text]))
         End If
     End Sub
 
@@ -370,7 +370,7 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetVeriMax(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.VeriDurum.InvokeRequired Then
+        If Me.Veribar.InvokeRequired Then
             ' Same control as SetVeriDurumuValue. Both calls queue on the form's thread in the
             ' order they are made, so Maximum set first is in place before any later Value.
             Dim d As New veriMaxCallback(AddressOf SetVeriMax)
@@ -379,7 +379,7 @@ Partial Public NotInheritable Class GprsModem
             ' Call this before SetVeriDurumuValue when a new transfer starts, so the values that
             ' follow fit the range. Lowering Maximum below the current Value pulls Value down to
             ' the new Maximum. A negative Maximum throws ArgumentOutOfRangeException.
-            Me.VeriDurum.Maximum = CInt(([text]))
+            Me.Veribar.Maximum = CInt(([text]))
         End If
     End Sub
 
@@ -416,12 +416,12 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetBilgiYukleEnabled(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.BilgiYukleB.InvokeRequired Then
+        If Me.BilgiYukle.InvokeRequired Then
             Dim d As New BilgiYukleEnabCallback(AddressOf SetBilgiYukleEnabled)
             Me.Invoke(d, New Object() {[text]})
         Else
-            ' Same rule: text CBool cannot read throws, and BilgiYukleB keeps its current state.
-            Me.BilgiYukleB.Enabled = CBool([text])
+            ' Same rule: text CBool cannot read throws, and BilgiYukle keeps its current state.
+            Me.BilgiYukle.Enabled = CBool([text])
         End If
     End Sub
 
@@ -429,13 +429,13 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetYukleEnabled(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.Yukle2.InvokeRequired Then
+        If Me.Yukle.InvokeRequired Then
             Dim d As New YukleEnabCallback(AddressOf SetYukleEnabled)
             Me.Invoke(d, New Object() {[text]})
         Else
-            ' Yukle2 is also the target of SetYukleVis. Enabled and Visible are set apart, so a
-            ' hidden Yukle2 stays hidden whatever this sets.
-            Me.Yukle2.Enabled = CBool([text])
+            ' Yukle is also the target of SetYukleVis. Enabled and Visible are set apart, so a
+            ' hidden Yukle stays hidden whatever this sets.
+            Me.Yukle.Enabled = CBool([text])
         End If
     End Sub
 
@@ -443,13 +443,13 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetYukleVis(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.Yukle2.InvokeRequired Then
+        If Me.Yukle.InvokeRequired Then
             Dim d As New YukleVisCallback(AddressOf SetYukleVis)
             Me.Invoke(d, New Object() {[text]})
         Else
-            ' Hiding Yukle2 does not change its Enabled value. Showing it again brings back
+            ' Hiding Yukle does not change its Enabled value. Showing it again brings back
             ' whatever SetYukleEnabled last set.
-            Me.Yukle2.Visible = CBool([text])
+            Me.Yukle.Visible = CBool([text])
         End If
     End Sub
 
@@ -536,11 +536,11 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetIstasyonText(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.Istasyon.InvokeRequired Then
+        If Me.Istasyom.InvokeRequired Then
             Dim d As New IstasyonTextCallback(AddressOf SetIstasyonText)
             Me.Invoke(d, New Object() {[text]})
         Else
-            Me.Istasyon.Text = [text]
+            Me.Istasyom.Text = [text]
         End If
     End Sub
 
@@ -560,13 +560,13 @@ Partial Public NotInheritable Class GprsModem
     Private Sub SetIstasyomRead(ByVal [text] As String)
         ' "kâr Me.InvokeRequired" özellik değeri iş parçacığının oluşturulduğu iş parçacığı değil
         ' denetim için çağıran iş parçacığı aracılığıyla üzerinde bir denetim olup olmadığını konusunda bir bekçidir.
-        If Me.Istasyon.InvokeRequired Then
+        If Me.Istasyom.InvokeRequired Then
             Dim d As New IstasyomReadCallback(AddressOf SetIstasyomRead)
             Me.Invoke(d, New Object() {[text]})
         Else
-            ' ReadOnly stops the user editing Istasyon, while SetIstasyonText can still write to
+            ' ReadOnly stops the user editing Istasyom, while SetIstasyonText can still write to
             ' it from code.
-            Me.Istasyon.ReadOnly = CBool([text])
+            Me.Istasyom.ReadOnly = CBool([text])
 
         End If
     End Sub
@@ -579,7 +579,7 @@ Partial Public NotInheritable Class GprsModem
             Dim d As New HavzaReadCallback(AddressOf SetHavzaRead)
             Me.Invoke(d, New Object() {[text]})
         Else
-            ' Same as for Istasyon. ReadOnly blocks typing only, and SetHavzaText still writes
+            ' Same as for Istasyom. ReadOnly blocks typing only, and SetHavzaText still writes
             ' through it.
             Me.Havza.ReadOnly = CBool([text])
 
