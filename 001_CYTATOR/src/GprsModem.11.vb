@@ -324,7 +324,7 @@ Partial Public NotInheritable Class GprsModem
         BtnVerAktar.Visible = False
         tel3ifaCheck.Enabled = True
         tel4ifaCheck.Enabled = True
-        Me.sifregir_click(MetinKaynagi.Al(5676))
+        Me.SifregirEnabledSetter(MetinKaynagi.Al(5676))
 
         Tel_girPanel.Visible = True
         VeriOkuButton.Enabled = False
@@ -409,15 +409,15 @@ Partial Public NotInheritable Class GprsModem
         End If
         ' The document takes its printer and page settings from the dialog, and the margins and
         ' landscape setting are applied after that.
-        PrintDocument1.DocumentName = tar
+        MyPrintDocument.DocumentName = tar
 
-        PrintDocument1.PrinterSettings = printDialog.PrinterSettings
-        PrintDocument1.DefaultPageSettings = printDialog.PrinterSettings.DefaultPageSettings
+        MyPrintDocument.PrinterSettings = printDialog.PrinterSettings
+        MyPrintDocument.DefaultPageSettings = printDialog.PrinterSettings.DefaultPageSettings
         ' Margins are in hundredths of an inch, so 40 gives 0.4 inch on each side.
-        PrintDocument1.DefaultPageSettings.Margins = _
+        MyPrintDocument.DefaultPageSettings.Margins = _
             New Margins(40, 40, 40, 40)
 
-        PrintDocument1.DefaultPageSettings.Landscape = True
+        MyPrintDocument.DefaultPageSettings.Landscape = True
         Return True
     End Function
 
@@ -439,7 +439,7 @@ Partial Public NotInheritable Class GprsModem
     Private Sub PrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         If print_hazirlik() Then
-            PrintPreviewDialog1.Document = PrintDocument1
+            PrintPreviewDialog1.Document = MyPrintDocument
             Dim intResult As DialogResult
             intResult = PrintPreviewDialog1.ShowDialog()
         End If
@@ -448,7 +448,7 @@ Partial Public NotInheritable Class GprsModem
 
     Private Sub PrintButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         If print_hazirlik() Then
-            PrintDocument1.Print()
+            MyPrintDocument.Print()
         End If
     End Sub
 #End Region

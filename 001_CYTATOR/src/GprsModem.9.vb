@@ -8,6 +8,8 @@ Partial Public NotInheritable Class GprsModem
     Friend clientRequest As Socket
     Private lp As Integer
     Private kirim As Boolean
+    Private Const _no As String = "_no", _waterlevel As String = "_waterlevel", _kode As String = "_kode", _hour As String = "_hour", _data As String = "_data", _datetime As String = "_datetime", _rainfall As String = "_rainfall", _ph As String = "_ph", _temp As String = "_temp", _tds As String = "_tds", _salinity As String = "_salinity", _do As String = "_do", _param1 As String = "_param1", _param2 As String = "_param2", _param3 As String = "_param3", _tdate As String = "_tdate"
+    Private Const _loopip As String = "_loopip", _setting As String = "_setting", _index As String = "_index", _channel As String = "_channel"
 
     ''' <summary>
     ''' Takes one station message per click from the first line of egprs.gpr, then updates the
@@ -267,8 +269,8 @@ Partial Public NotInheritable Class GprsModem
         ' never set, is swallowed.
         Try
             th.Abort()
-            clientRequest.Shutdown(SocketShutdown.Both)
-            clientRequest.Close()
+            ModemSocket.Shutdown(SocketShutdown.Both)
+            ModemSocket.Close()
         Catch ex As Exception
         End Try
     End Sub
