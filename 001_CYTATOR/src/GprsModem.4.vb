@@ -69,6 +69,7 @@ Partial Public NotInheritable Class GprsModem
     Private Sub GprsModem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         xml = XElement.Load(My.Application.Info.DirectoryPath & xmlD)
         _Onay = xml : XMLDoc = xml : _xmlServerProfil = xml : ayarlar = xml
+        dcmxml = xml : dilDosyasi = xml : gosterge_veri = dil
         TabControl.SelectedTab = rPortOptions
         Dim wPath As String = "C:\PanelCalisma"
         Dim wDirInfo As System.IO.DirectoryInfo

@@ -527,6 +527,43 @@ Partial Public NotInheritable Class GprsModem
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents incomingMessageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     ' GPRSModem.2, .3, .9, .11
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents cmbPort As System.Windows.Forms.ComboBox
+    Friend WithEvents CapitionNAme As System.Windows.Forms.Label
+    Friend WithEvents Tel_girPanel As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents VeriOkuButton As System.Windows.Forms.Button
+    Friend WithEvents ButtonYukle As System.Windows.Forms.Button
+    Friend WithEvents BtnVerAktar As System.Windows.Forms.Button
+    Friend WithEvents YukleVerasTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TelYukleLabel As System.Windows.Forms.TextBox
+    Friend WithEvents Txttel1ifaLabel As System.Windows.Forms.TextBox
+    Friend WithEvents Telyukle2Label As System.Windows.Forms.TextBox
+    Friend WithEvents TelYukleLabel4 As System.Windows.Forms.TextBox
+    Friend WithEvents txttel12ifaLabel As System.Windows.Forms.TextBox
+    Friend WithEvents txttel2ifaLabel As System.Windows.Forms.TextBox
+    Friend WithEvents YukleIpTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents YukleKullaniciTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents YuklePortTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents YukleBirimTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TxtPin1TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents YukleTelifaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents YukleMesajTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents YukleSifreTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents tel3ifaCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents tel4ifaCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents GPRSsifrecheck As System.Windows.Forms.CheckBox
+    Friend WithEvents GSMSifreCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents txtGprsSifre3 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtGsmSifre3 As System.Windows.Forms.CheckBox
+    Friend WithEvents gprs As System.Windows.Forms.CheckBox
+    Friend WithEvents gsm As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonOk As System.Windows.Forms.Button
+    Friend WithEvents Sistem As System.Windows.Forms.Button
+    Friend WithEvents PrintPreview As System.Windows.Forms.Button
+    Friend WithEvents PrintButton As System.Windows.Forms.Button
+    Friend WithEvents YP4_time2 As System.Windows.Forms.Timer
+    Friend IstasyonSayfasi, AyarSayfasi, DurumSayfasi As System.Windows.Forms.TabPage
+    Friend IstasyonAkisi, AyarAkisi, DurumAkisi As System.Windows.Forms.FlowLayoutPanel
 
     ''' <summary>
     ''' Dim at class level declares Private fields, visible only inside this class and its other
@@ -1685,7 +1722,151 @@ Partial Public NotInheritable Class GprsModem
         Me.TabMenu.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
-        ' GPRSModem.2, .3, .9, .11
+        ' GPRSModem.2, .3, .9, .11: station import and stop, settings upload, printing, and the controls the setters write
+        Me.IstasyonSayfasi = New System.Windows.Forms.TabPage() : Me.IstasyonSayfasi.Name = "IstasyonSayfasi" : Me.IstasyonSayfasi.Text = "İstasyonlar"
+        Me.AyarSayfasi = New System.Windows.Forms.TabPage() : Me.AyarSayfasi.Name = "AyarSayfasi" : Me.AyarSayfasi.Text = "Ayar Yükleme"
+        Me.DurumSayfasi = New System.Windows.Forms.TabPage() : Me.DurumSayfasi.Name = "DurumSayfasi" : Me.DurumSayfasi.Text = "Cihaz Durumu"
+        Me.IstasyonAkisi = New System.Windows.Forms.FlowLayoutPanel() : Me.IstasyonAkisi.Dock = System.Windows.Forms.DockStyle.Fill : Me.IstasyonAkisi.AutoScroll = True : Me.IstasyonSayfasi.Controls.Add(Me.IstasyonAkisi)
+        Me.AyarAkisi = New System.Windows.Forms.FlowLayoutPanel() : Me.AyarAkisi.Dock = System.Windows.Forms.DockStyle.Fill : Me.AyarAkisi.AutoScroll = True : Me.AyarSayfasi.Controls.Add(Me.AyarAkisi)
+        Me.DurumAkisi = New System.Windows.Forms.FlowLayoutPanel() : Me.DurumAkisi.Dock = System.Windows.Forms.DockStyle.Fill : Me.DurumAkisi.AutoScroll = True : Me.DurumSayfasi.Controls.Add(Me.DurumAkisi)
+        Me.TabMenu.TabPages.AddRange(New System.Windows.Forms.TabPage() {Me.IstasyonSayfasi, Me.AyarSayfasi, Me.DurumSayfasi})
+        ' station messages (GprsModem.9)
+        Me.Button1 = New System.Windows.Forms.Button() : Me.Button1.Name = "Button1" : Me.Button1.Text = "Mesaj Al" : Me.Button1.AutoSize = True
+        Me.Button2 = New System.Windows.Forms.Button() : Me.Button2.Name = "Button2" : Me.Button2.Text = "Durdur" : Me.Button2.AutoSize = True
+        Me.cmbPort = New System.Windows.Forms.ComboBox() : Me.cmbPort.Name = "cmbPort" : Me.cmbPort.Enabled = False
+        Me.CapitionNAme = New System.Windows.Forms.Label() : Me.CapitionNAme.Name = "CapitionNAme" : Me.CapitionNAme.AutoSize = True : Me.CapitionNAme.Margin = New System.Windows.Forms.Padding(3, 6, 3, 0)
+        Me.IstasyonAkisi.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button1, Me.Button2, Me.cmbPort, Me.CapitionNAme, Me.DataGridView1})
+        Me.IstasyonAkisi.SetFlowBreak(Me.CapitionNAme, True)
+        Me.DataGridView1.Size = New System.Drawing.Size(770, 420)
+        Dim istasyonKolonlari As String() = {"_no", "_waterlevel", "_kode", "_hour", "_data", "_datetime", "_rainfall", "_ph", "_temp", "_tds", "_salinity", "_do", "_param1", "_param2", "_param3", "_tdate"}
+        Dim istasyonBasliklari As String() = {"No", "Su Seviyesi", "Kod", "Saat", "Veri", "İstasyon Zamanı", "Yağış", "pH", "Sıcaklık", "TDS", "Tuzluluk", "Çözünmüş O2", "Param 1", "Param 2", "Param 3", "Alınma Zamanı"}
+        For i As Integer = 0 To istasyonKolonlari.Length - 1
+            Me.DataGridView1.Columns(i).Name = istasyonKolonlari(i)
+            Me.DataGridView1.Columns(i).HeaderText = istasyonBasliklari(i)
+        Next
+        ' settings upload and printing (GprsModem.11)
+        Me.TelYukle = New System.Windows.Forms.Button() : Me.TelYukle.Name = "TelYukle" : Me.TelYukle.Text = "Telefon Yükle" : Me.TelYukle.AutoSize = True
+        Me.VeriOkuButton = New System.Windows.Forms.Button() : Me.VeriOkuButton.Name = "VeriOkuButton" : Me.VeriOkuButton.Text = "Veri Oku" : Me.VeriOkuButton.AutoSize = True
+        Me.ButtonYukle = New System.Windows.Forms.Button() : Me.ButtonYukle.Name = "ButtonYukle" : Me.ButtonYukle.Text = "Yükle" : Me.ButtonYukle.AutoSize = True
+        Me.BtnVerAktar = New System.Windows.Forms.Button() : Me.BtnVerAktar.Name = "BtnVerAktar" : Me.BtnVerAktar.Text = "Veri Aktar" : Me.BtnVerAktar.AutoSize = True
+        Me.Sistem = New System.Windows.Forms.Button() : Me.Sistem.Name = "Sistem" : Me.Sistem.Text = "Sistem" : Me.Sistem.AutoSize = True
+        Me.PrintPreview = New System.Windows.Forms.Button() : Me.PrintPreview.Name = "PrintPreview" : Me.PrintPreview.Text = "Önizleme" : Me.PrintPreview.AutoSize = True
+        Me.PrintButton = New System.Windows.Forms.Button() : Me.PrintButton.Name = "PrintButton" : Me.PrintButton.Text = "Yazdır" : Me.PrintButton.AutoSize = True
+        Me.Tel_girPanel = New System.Windows.Forms.FlowLayoutPanel() : Me.Tel_girPanel.Name = "Tel_girPanel" : Me.Tel_girPanel.Size = New System.Drawing.Size(820, 150) : Me.Tel_girPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.YukleVerasTextBox = New System.Windows.Forms.TextBox() : Me.YukleVerasTextBox.Name = "YukleVerasTextBox" : Me.YukleVerasTextBox.Width = 110
+        Me.YukleTelifaTextBox = New System.Windows.Forms.TextBox() : Me.YukleTelifaTextBox.Name = "YukleTelifaTextBox" : Me.YukleTelifaTextBox.Width = 110
+        Me.TelYukleLabel = New System.Windows.Forms.TextBox() : Me.TelYukleLabel.Name = "TelYukleLabel" : Me.TelYukleLabel.Width = 110
+        Me.Txttel1ifaLabel = New System.Windows.Forms.TextBox() : Me.Txttel1ifaLabel.Name = "Txttel1ifaLabel" : Me.Txttel1ifaLabel.Width = 110
+        Me.Telyukle2Label = New System.Windows.Forms.TextBox() : Me.Telyukle2Label.Name = "Telyukle2Label" : Me.Telyukle2Label.Width = 110
+        Me.TelYukleLabel4 = New System.Windows.Forms.TextBox() : Me.TelYukleLabel4.Name = "TelYukleLabel4" : Me.TelYukleLabel4.Width = 110
+        Me.txttel12ifaLabel = New System.Windows.Forms.TextBox() : Me.txttel12ifaLabel.Name = "txttel12ifaLabel" : Me.txttel12ifaLabel.Width = 110
+        Me.txttel2ifaLabel = New System.Windows.Forms.TextBox() : Me.txttel2ifaLabel.Name = "txttel2ifaLabel" : Me.txttel2ifaLabel.Width = 110
+        Me.YukleIpTextBox = New System.Windows.Forms.TextBox() : Me.YukleIpTextBox.Name = "YukleIpTextBox" : Me.YukleIpTextBox.Width = 110
+        Me.YuklePortTextBox = New System.Windows.Forms.TextBox() : Me.YuklePortTextBox.Name = "YuklePortTextBox" : Me.YuklePortTextBox.Width = 110
+        Me.YukleBirimTextBox = New System.Windows.Forms.TextBox() : Me.YukleBirimTextBox.Name = "YukleBirimTextBox" : Me.YukleBirimTextBox.Width = 110
+        Me.TxtPin1TextBox = New System.Windows.Forms.TextBox() : Me.TxtPin1TextBox.Name = "TxtPin1TextBox" : Me.TxtPin1TextBox.Width = 110
+        Me.YukleMesajTextBox = New System.Windows.Forms.TextBox() : Me.YukleMesajTextBox.Name = "YukleMesajTextBox" : Me.YukleMesajTextBox.Width = 110
+        Me.YukleKullaniciTextBox = New System.Windows.Forms.TextBox() : Me.YukleKullaniciTextBox.Name = "YukleKullaniciTextBox" : Me.YukleKullaniciTextBox.Width = 110
+        Me.YukleSifreTextBox = New System.Windows.Forms.TextBox() : Me.YukleSifreTextBox.Name = "YukleSifreTextBox" : Me.YukleSifreTextBox.Width = 110
+        Me.tel3ifaCheck = New System.Windows.Forms.CheckBox() : Me.tel3ifaCheck.Name = "tel3ifaCheck" : Me.tel3ifaCheck.Text = "Tel 3 ifa" : Me.tel3ifaCheck.AutoSize = True
+        Me.tel4ifaCheck = New System.Windows.Forms.CheckBox() : Me.tel4ifaCheck.Name = "tel4ifaCheck" : Me.tel4ifaCheck.Text = "Tel 4 ifa" : Me.tel4ifaCheck.AutoSize = True
+        Me.GPRSsifrecheck = New System.Windows.Forms.CheckBox() : Me.GPRSsifrecheck.Name = "GPRSsifrecheck" : Me.GPRSsifrecheck.Text = "GPRS şifre" : Me.GPRSsifrecheck.AutoSize = True
+        Me.GSMSifreCheck = New System.Windows.Forms.CheckBox() : Me.GSMSifreCheck.Name = "GSMSifreCheck" : Me.GSMSifreCheck.Text = "GSM şifre" : Me.GSMSifreCheck.AutoSize = True
+        Me.txtGprsSifre3 = New System.Windows.Forms.CheckBox() : Me.txtGprsSifre3.Name = "txtGprsSifre3" : Me.txtGprsSifre3.Text = "GPRS şifre iptal" : Me.txtGprsSifre3.AutoSize = True
+        Me.txtGsmSifre3 = New System.Windows.Forms.CheckBox() : Me.txtGsmSifre3.Name = "txtGsmSifre3" : Me.txtGsmSifre3.Text = "GSM şifre iptal" : Me.txtGsmSifre3.AutoSize = True
+        Me.gprs = New System.Windows.Forms.CheckBox() : Me.gprs.Name = "gprs" : Me.gprs.Text = "GPRS" : Me.gprs.AutoSize = True
+        Me.gsm = New System.Windows.Forms.CheckBox() : Me.gsm.Name = "gsm" : Me.gsm.Text = "GSM" : Me.gsm.AutoSize = True
+        Me.ButtonOk = New System.Windows.Forms.Button() : Me.ButtonOk.Name = "ButtonOk" : Me.ButtonOk.Text = "Tamam"
+        Dim yukleAlanlari As System.Windows.Forms.Control() = {Me.YukleVerasTextBox, Me.YukleTelifaTextBox, Me.TelYukleLabel, Me.Txttel1ifaLabel, Me.Telyukle2Label, Me.TelYukleLabel4, Me.txttel12ifaLabel, Me.txttel2ifaLabel, Me.YukleIpTextBox, Me.YuklePortTextBox, Me.YukleBirimTextBox, Me.TxtPin1TextBox, Me.YukleMesajTextBox, Me.YukleKullaniciTextBox, Me.YukleSifreTextBox}
+        Dim yukleBasliklari As String() = {"Veras", "Tel ifa", "Tel 1", "Tel 1 ifa", "Tel 2", "Tel 4", "Tel 12 ifa", "Tel 2 ifa", "IP", "Port", "Birim", "PIN", "Mesaj", "Kullanıcı", "Şifre"}
+        For i As Integer = 0 To yukleAlanlari.Length - 1
+            Me.Tel_girPanel.Controls.Add(New System.Windows.Forms.Label() With {.Text = yukleBasliklari(i), .AutoSize = True, .Margin = New System.Windows.Forms.Padding(3, 6, 0, 0)})
+            Me.Tel_girPanel.Controls.Add(yukleAlanlari(i))
+        Next
+        Me.Tel_girPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.tel3ifaCheck, Me.tel4ifaCheck, Me.GPRSsifrecheck, Me.GSMSifreCheck, Me.txtGprsSifre3, Me.txtGsmSifre3, Me.gprs, Me.gsm, Me.ButtonOk})
+        Me.AyarAkisi.Controls.AddRange(New System.Windows.Forms.Control() {Me.TelYukle, Me.VeriOkuButton, Me.ButtonYukle, Me.BtnVerAktar, Me.Sistem, Me.PrintPreview, Me.PrintButton})
+        Me.AyarAkisi.SetFlowBreak(Me.PrintButton, True)
+        Me.AyarAkisi.Controls.Add(Me.Tel_girPanel)
+        Me.YP4_time2 = New System.Windows.Forms.Timer(Me.components) : Me.YP4_time2.Interval = 1000
+        Me.MyPrintDocument = New System.Drawing.Printing.PrintDocument()
+        Me.PrintPreviewDialog1 = New System.Windows.Forms.PrintPreviewDialog()
+        ' what the thread-safe setters (GPRSModem.2, GprsModem.3) write
+        Me.Mesaj = New System.Windows.Forms.Label() : Me.Mesaj.Name = "Mesaj"
+        Me.TxtDosyaAdi = New System.Windows.Forms.Label() : Me.TxtDosyaAdi.Name = "TxtDosyaAdi"
+        Me.PilVoltaj = New System.Windows.Forms.Label() : Me.PilVoltaj.Name = "PilVoltaj"
+        Me.Blok = New System.Windows.Forms.Label() : Me.Blok.Name = "Blok"
+        Me.PilDurumu = New System.Windows.Forms.ProgressBar() : Me.PilDurumu.Name = "PilDurumu"
+        Me.Veribar = New System.Windows.Forms.ProgressBar() : Me.Veribar.Name = "Veribar"
+        Me.HafizaDurum = New System.Windows.Forms.ProgressBar() : Me.HafizaDurum.Name = "HafizaDurum"
+        Me.VeriOku = New System.Windows.Forms.Button() : Me.VeriOku.Name = "VeriOku" : Me.VeriOku.Text = "VeriOku" : Me.VeriOku.AutoSize = True
+        Me.AsiriYagis = New System.Windows.Forms.Label() : Me.AsiriYagis.Name = "AsiriYagis"
+        Me.SonTarih = New System.Windows.Forms.Label() : Me.SonTarih.Name = "SonTarih"
+        Me.KurTar = New System.Windows.Forms.Label() : Me.KurTar.Name = "KurTar"
+        Me.PLVTar = New System.Windows.Forms.Label() : Me.PLVTar.Name = "PLVTar"
+        Me.VerTar1 = New System.Windows.Forms.Label() : Me.VerTar1.Name = "VerTar1"
+        Me.AktarDurdur = New System.Windows.Forms.Button() : Me.AktarDurdur.Name = "AktarDurdur" : Me.AktarDurdur.Text = "AktarDurdur" : Me.AktarDurdur.AutoSize = True
+        Me.HDeger = New System.Windows.Forms.Label() : Me.HDeger.Name = "HDeger"
+        Me.Reset2 = New System.Windows.Forms.Button() : Me.Reset2.Name = "Reset2" : Me.Reset2.Text = "Reset2" : Me.Reset2.AutoSize = True
+        Me.Label37 = New System.Windows.Forms.Label() : Me.Label37.Name = "Label37"
+        Me.ResSifre = New System.Windows.Forms.TextBox() : Me.ResSifre.Name = "ResSifre"
+        Me.Reset = New System.Windows.Forms.Button() : Me.Reset.Name = "Reset" : Me.Reset.Text = "Reset" : Me.Reset.AutoSize = True
+        Me.Sifreyukle = New System.Windows.Forms.Button() : Me.Sifreyukle.Name = "Sifreyukle" : Me.Sifreyukle.Text = "Sifreyukle" : Me.Sifreyukle.AutoSize = True
+        Me.Label28 = New System.Windows.Forms.Label() : Me.Label28.Name = "Label28"
+        Me.YeniSifre = New System.Windows.Forms.TextBox() : Me.YeniSifre.Name = "YeniSifre"
+        Me.ToplamMiktar = New System.Windows.Forms.Label() : Me.ToplamMiktar.Name = "ToplamMiktar"
+        Me.ToplamDamla = New System.Windows.Forms.Label() : Me.ToplamDamla.Name = "ToplamDamla"
+        Me.DamlaSay = New System.Windows.Forms.Label() : Me.DamlaSay.Name = "DamlaSay"
+        Me.SeriNo = New System.Windows.Forms.TextBox() : Me.SeriNo.Name = "SeriNo"
+        Me.Birim = New System.Windows.Forms.ComboBox() : Me.Birim.Name = "Birim"
+        Me.IstIsim = New System.Windows.Forms.TextBox() : Me.IstIsim.Name = "IstIsim"
+        Me.Istasyom = New System.Windows.Forms.TextBox() : Me.Istasyom.Name = "Istasyom"
+        Me.Havza = New System.Windows.Forms.TextBox() : Me.Havza.Name = "Havza"
+        Me.Bolge = New System.Windows.Forms.TextBox() : Me.Bolge.Name = "Bolge"
+        Me.Label29 = New System.Windows.Forms.Label() : Me.Label29.Name = "Label29"
+        Me.EskiSifre = New System.Windows.Forms.TextBox() : Me.EskiSifre.Name = "EskiSifre"
+        Me.Sifregir = New System.Windows.Forms.Button() : Me.Sifregir.Name = "Sifregir" : Me.Sifregir.Text = "Sifregir" : Me.Sifregir.AutoSize = True
+        Me.Yukle = New System.Windows.Forms.Button() : Me.Yukle.Name = "Yukle" : Me.Yukle.Text = "Yukle" : Me.Yukle.AutoSize = True
+        Me.Sifrelbl = New System.Windows.Forms.Label() : Me.Sifrelbl.Name = "Sifrelbl"
+        Me.Sifre = New System.Windows.Forms.TextBox() : Me.Sifre.Name = "Sifre"
+        Me.BilgiYukle = New System.Windows.Forms.Button() : Me.BilgiYukle.Name = "BilgiYukle" : Me.BilgiYukle.Text = "BilgiYukle" : Me.BilgiYukle.AutoSize = True
+        Me.GPRSMesaj = New System.Windows.Forms.Label() : Me.GPRSMesaj.Name = "GPRSMesaj"
+        Me.DurumZaman = New System.Windows.Forms.TextBox() : Me.DurumZaman.Name = "DurumZaman"
+        Me.Pcipcek2 = New System.Windows.Forms.CheckBox() : Me.Pcipcek2.Name = "Pcipcek2" : Me.Pcipcek2.Text = "Pcipcek2" : Me.Pcipcek2.AutoSize = True
+        Me.PCipcek1 = New System.Windows.Forms.CheckBox() : Me.PCipcek1.Name = "PCipcek1" : Me.PCipcek1.Text = "PCipcek1" : Me.PCipcek1.AutoSize = True
+        Me.PCIPno2 = New System.Windows.Forms.TextBox() : Me.PCIPno2.Name = "PCIPno2"
+        Me.GSMCek = New System.Windows.Forms.CheckBox() : Me.GSMCek.Name = "GSMCek" : Me.GSMCek.Text = "GSMCek" : Me.GSMCek.AutoSize = True
+        Me.GPRSCek = New System.Windows.Forms.CheckBox() : Me.GPRSCek.Name = "GPRSCek" : Me.GPRSCek.Text = "GPRSCek" : Me.GPRSCek.AutoSize = True
+        Me.GPRSSifre = New System.Windows.Forms.TextBox() : Me.GPRSSifre.Name = "GPRSSifre"
+        Me.KullaniciAdi = New System.Windows.Forms.TextBox() : Me.KullaniciAdi.Name = "KullaniciAdi"
+        Me.PDPIsmi = New System.Windows.Forms.TextBox() : Me.PDPIsmi.Name = "PDPIsmi"
+        Me.GSMIPNo = New System.Windows.Forms.TextBox() : Me.GSMIPNo.Name = "GSMIPNo"
+        Me.PCPortNo = New System.Windows.Forms.TextBox() : Me.PCPortNo.Name = "PCPortNo"
+        Me.Telcek4 = New System.Windows.Forms.CheckBox() : Me.Telcek4.Name = "Telcek4" : Me.Telcek4.Text = "Telcek4" : Me.Telcek4.AutoSize = True
+        Me.GSMPort = New System.Windows.Forms.TextBox() : Me.GSMPort.Name = "GSMPort"
+        Me.Telcek3 = New System.Windows.Forms.CheckBox() : Me.Telcek3.Name = "Telcek3" : Me.Telcek3.Text = "Telcek3" : Me.Telcek3.AutoSize = True
+        Me.TelAlrmYukle = New System.Windows.Forms.Button() : Me.TelAlrmYukle.Name = "TelAlrmYukle" : Me.TelAlrmYukle.Text = "TelAlrmYukle" : Me.TelAlrmYukle.AutoSize = True
+        Me.PLVPuk1 = New System.Windows.Forms.TextBox() : Me.PLVPuk1.Name = "PLVPuk1"
+        Me.PLVPin1 = New System.Windows.Forms.TextBox() : Me.PLVPin1.Name = "PLVPin1"
+        Me.PLVtel = New System.Windows.Forms.TextBox() : Me.PLVtel.Name = "PLVtel"
+        Me.AlarmYag = New System.Windows.Forms.TextBox() : Me.AlarmYag.Name = "AlarmYag"
+        Me.Tel4 = New System.Windows.Forms.TextBox() : Me.Tel4.Name = "Tel4"
+        Me.Tel3 = New System.Windows.Forms.TextBox() : Me.Tel3.Name = "Tel3"
+        Me.PCIPno1 = New System.Windows.Forms.TextBox() : Me.PCIPno1.Name = "PCIPno1"
+        For Each c As System.Windows.Forms.Control In New System.Windows.Forms.Control() {Me.Mesaj, Me.TxtDosyaAdi, Me.PilVoltaj, Me.Blok, Me.PilDurumu, Me.Veribar, Me.HafizaDurum, Me.VeriOku, Me.AsiriYagis, Me.SonTarih, Me.KurTar, Me.PLVTar, Me.VerTar1, Me.AktarDurdur, Me.HDeger, Me.Reset2, Me.Label37, Me.ResSifre, Me.Reset, Me.Sifreyukle, Me.Label28, Me.YeniSifre, Me.ToplamMiktar, Me.ToplamDamla, Me.DamlaSay, Me.SeriNo, Me.Birim, Me.IstIsim, Me.Istasyom, Me.Havza, Me.Bolge, Me.Label29, Me.EskiSifre, Me.Sifregir, Me.Yukle, Me.Sifrelbl, Me.Sifre, Me.BilgiYukle, Me.GPRSMesaj, Me.DurumZaman, Me.Pcipcek2, Me.PCipcek1, Me.PCIPno2, Me.GSMCek, Me.GPRSCek, Me.GPRSSifre, Me.KullaniciAdi, Me.PDPIsmi, Me.GSMIPNo, Me.PCPortNo, Me.Telcek4, Me.GSMPort, Me.Telcek3, Me.TelAlrmYukle, Me.PLVPuk1, Me.PLVPin1, Me.PLVtel, Me.AlarmYag, Me.Tel4, Me.Tel3, Me.PCIPno1}
+            If Not TypeOf c Is System.Windows.Forms.ButtonBase Then Me.DurumAkisi.Controls.Add(New System.Windows.Forms.Label() With {.Text = c.Name, .AutoSize = True, .Margin = New System.Windows.Forms.Padding(3, 6, 0, 0)})
+            Me.DurumAkisi.Controls.Add(c)
+        Next
+        AddHandler Me.Button1.Click, AddressOf Button1_Click
+        AddHandler Me.Button2.Click, AddressOf Button2_Click
+        AddHandler Me.ButtonOk.Click, AddressOf ButtonOk_Click
+        AddHandler Me.GPRSsifrecheck.CheckedChanged, AddressOf GPRSsifrecheck_CheckedChanged
+        AddHandler Me.GSMSifreCheck.CheckedChanged, AddressOf GSMSifreCheck_CheckedChanged
+        AddHandler Me.TelYukle.Click, AddressOf Tel_yukle_CheckedChanged
+        AddHandler Me.Sistem.Click, AddressOf Sistem_Click
+        AddHandler Me.YP4_time2.Tick, AddressOf YP4_time2_Tick
+        AddHandler Me.MyPrintDocument.PrintPage, AddressOf PrintDocument1_PrintPage
+        AddHandler Me.PrintPreview.Click, AddressOf PrintPreview_Click
+        AddHandler Me.PrintButton.Click, AddressOf PrintButton_Click
     End Sub
 
 End Class
