@@ -1723,7 +1723,7 @@ Partial Public NotInheritable Class GprsModem
         Me.ResumeLayout(False)
         Me.PerformLayout()
         ' GPRSModem.2, .3, .9, .11: station import and stop, settings upload, printing, and the controls the setters write
-        Me.IstasyonSayfasi = New System.Windows.Forms.TabPage() : Me.IstasyonSayfasi.Name = "IstasyonSayfasi" : Me.IstasyonSayfasi.Text = "İstasyonlar"
+        Me.IstasyonSayfasi = New System.Windows.Forms.TabPage() : Me.IstasyonSayfasi.Name = "IstasyonSayfasi" : Me.IstasyonSayfasi.Text = "İstasyon Mesajları"
         Me.AyarSayfasi = New System.Windows.Forms.TabPage() : Me.AyarSayfasi.Name = "AyarSayfasi" : Me.AyarSayfasi.Text = "Ayar Yükleme"
         Me.DurumSayfasi = New System.Windows.Forms.TabPage() : Me.DurumSayfasi.Name = "DurumSayfasi" : Me.DurumSayfasi.Text = "Cihaz Durumu"
         Me.IstasyonAkisi = New System.Windows.Forms.FlowLayoutPanel() : Me.IstasyonAkisi.Dock = System.Windows.Forms.DockStyle.Fill : Me.IstasyonAkisi.AutoScroll = True : Me.IstasyonSayfasi.Controls.Add(Me.IstasyonAkisi)
