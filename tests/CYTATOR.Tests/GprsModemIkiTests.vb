@@ -123,6 +123,7 @@ Public Class GprsModemIkiTests
                        While uyari Is Nothing AndAlso Environment.TickCount < bitis
                            Bekle(50)
                        End While
+                       Durdur(g)
                    End Sub)
             ' Hidden parts go out as the tokens of their stand-in.
             Dim bos = "k5649k5610"
@@ -142,6 +143,7 @@ Public Class GprsModemIkiTests
                        Sekme(g, g.AyarSayfasi)
                        g.Sistem.PerformClick()
                        modem.Bekle("k12103")
+                       Durdur(g)
                    End Sub)
             Assert.EndsWith("k5493k12103", modem.Alinan())
         End Using

@@ -25,6 +25,12 @@ Public Module GprsModemIkiYardim
         modem.Bekle("AT" & vbCr & vbLf)
     End Sub
 
+    ''' <summary>Stops the receive thread and closes the connection with the screen's stop button.</summary>
+    Public Sub Durdur(ByVal g As GprsModem)
+        Sekme(g, g.IstasyonSayfasi)
+        g.Button2.PerformClick()
+    End Sub
+
     ''' <summary>Shows a tab, as a click on it does, so that its buttons can be pressed.</summary>
     Public Sub Sekme(ByVal g As GprsModem, ByVal sayfa As TabPage)
         g.TabMenu.SelectedTab = sayfa
