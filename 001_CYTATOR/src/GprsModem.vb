@@ -1752,7 +1752,7 @@ Partial Public NotInheritable Class GprsModem
         Me.Sistem = New System.Windows.Forms.Button() : Me.Sistem.Name = "Sistem" : Me.Sistem.Text = "Sistem" : Me.Sistem.AutoSize = True
         Me.PrintPreview = New System.Windows.Forms.Button() : Me.PrintPreview.Name = "PrintPreview" : Me.PrintPreview.Text = "Önizleme" : Me.PrintPreview.AutoSize = True
         Me.PrintButton = New System.Windows.Forms.Button() : Me.PrintButton.Name = "PrintButton" : Me.PrintButton.Text = "Yazdır" : Me.PrintButton.AutoSize = True
-        Me.Tel_girPanel = New System.Windows.Forms.FlowLayoutPanel() : Me.Tel_girPanel.Name = "Tel_girPanel" : Me.Tel_girPanel.Size = New System.Drawing.Size(820, 150) : Me.Tel_girPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Tel_girPanel = New System.Windows.Forms.FlowLayoutPanel() : Me.Tel_girPanel.Name = "Tel_girPanel" : Me.Tel_girPanel.Size = New System.Drawing.Size(760, 210) : Me.Tel_girPanel.FlowDirection = System.Windows.Forms.FlowDirection.TopDown : Me.Tel_girPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.YukleVerasTextBox = New System.Windows.Forms.TextBox() : Me.YukleVerasTextBox.Name = "YukleVerasTextBox" : Me.YukleVerasTextBox.Width = 110
         Me.YukleTelifaTextBox = New System.Windows.Forms.TextBox() : Me.YukleTelifaTextBox.Name = "YukleTelifaTextBox" : Me.YukleTelifaTextBox.Width = 110
         Me.TelYukleLabel = New System.Windows.Forms.TextBox() : Me.TelYukleLabel.Name = "TelYukleLabel" : Me.TelYukleLabel.Width = 110
@@ -1780,8 +1780,9 @@ Partial Public NotInheritable Class GprsModem
         Dim yukleAlanlari As System.Windows.Forms.Control() = {Me.YukleVerasTextBox, Me.YukleTelifaTextBox, Me.TelYukleLabel, Me.Txttel1ifaLabel, Me.Telyukle2Label, Me.TelYukleLabel4, Me.txttel12ifaLabel, Me.txttel2ifaLabel, Me.YukleIpTextBox, Me.YuklePortTextBox, Me.YukleBirimTextBox, Me.TxtPin1TextBox, Me.YukleMesajTextBox, Me.YukleKullaniciTextBox, Me.YukleSifreTextBox}
         Dim yukleBasliklari As String() = {"Veras", "Tel ifa", "Tel 1", "Tel 1 ifa", "Tel 2", "Tel 4", "Tel 12 ifa", "Tel 2 ifa", "IP", "Port", "Birim", "PIN", "Mesaj", "Kullanıcı", "Şifre"}
         For i As Integer = 0 To yukleAlanlari.Length - 1
-            Me.Tel_girPanel.Controls.Add(New System.Windows.Forms.Label() With {.Text = yukleBasliklari(i), .AutoSize = True, .Margin = New System.Windows.Forms.Padding(3, 6, 0, 0)})
+            Me.Tel_girPanel.Controls.Add(New System.Windows.Forms.Label() With {.Text = yukleBasliklari(i), .AutoSize = True, .Margin = New System.Windows.Forms.Padding(3, 3, 0, 0)})
             Me.Tel_girPanel.Controls.Add(yukleAlanlari(i))
+            Me.Tel_girPanel.SetFlowBreak(yukleAlanlari(i), i Mod 4 = 3 OrElse i = yukleAlanlari.Length - 1)
         Next
         Me.Tel_girPanel.Controls.AddRange(New System.Windows.Forms.Control() {Me.tel3ifaCheck, Me.tel4ifaCheck, Me.GPRSsifrecheck, Me.GSMSifreCheck, Me.txtGprsSifre3, Me.txtGsmSifre3, Me.gprs, Me.gsm, Me.ButtonOk})
         Me.AyarAkisi.Controls.AddRange(New System.Windows.Forms.Control() {Me.TelYukle, Me.VeriOkuButton, Me.ButtonYukle, Me.BtnVerAktar, Me.Sistem, Me.PrintPreview, Me.PrintButton})
