@@ -14,6 +14,7 @@ Public Class GprsModemIkiTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        CYTATOR.My.MyProject.Forms.GprsModem = Nothing
         Environment.CurrentDirectory = eskiKlasor
         Try
             Directory.Delete(klasor, True)
@@ -116,19 +117,21 @@ Public Class GprsModemIkiTests
                        g.gprs.Checked = True
                        g.tel3ifaCheck.Checked = True
                        g.YP4_time2.Interval = 20
-                       PencereAcilinca("MessageBoxForm", Sub(m) uyari = MesajMetni(m))
+                       PencereAcilinca("MessageBoxForm", Sub(m)
+                                                             uyari = MesajMetni(m)
+                                                             Sonra(300, Sub()
+                                                                            Durdur(g)
+                                                                            g.Close()
+                                                                        End Sub)
+                                                         End Sub)
+                       Sonra(15000, Sub() If Not g.IsDisposed AndAlso g.Visible Then g.Close())
                        g.ButtonOk.PerformClick()
                        kilitli = g.YukleIpTextBox.ReadOnly AndAlso Not g.Tel_girPanel.Visible
-                       Dim bitis = Environment.TickCount + 5000
-                       While uyari Is Nothing AndAlso Environment.TickCount < bitis
-                           Bekle(50)
-                       End While
-                       Durdur(g)
-                   End Sub)
+                   End Sub, False)
             ' Hidden parts go out as the tokens of their stand-in.
             Dim bos = "k5649k5610"
             Dim ikinci = "k7159" & "k56767" & "k5696" & "k184612" & "k71501234" & "5000k5610" & bos & bos & "5551112233k5610" & bos & bos & bos & bos & bos & "127.0.0.1k5610" & "k5620" & "3" & "k7108" & "k5696" & "k5607"
-            Assert.True(modem.Bekle("k5493" & ikinci), modem.Alinan())
+            Assert.True(Alindi(modem, "k5493" & ikinci), modem.Alinan())
             Assert.True(kilitli)
             Dim metinler = XElement.Load(Path.Combine(ProgramKlasoru, "kaynak070")).Element("kaynak628").Element("tr").Elements("kaynak629").ToArray()
             Assert.Equal(metinler(17).Value, uyari)
@@ -142,7 +145,7 @@ Public Class GprsModemIkiTests
                        Bagla(g, modem)
                        Sekme(g, g.AyarSayfasi)
                        g.Sistem.PerformClick()
-                       modem.Bekle("k12103")
+                       Alindi(modem, "k12103")
                        Durdur(g)
                    End Sub)
             Assert.EndsWith("k5493k12103", modem.Alinan())
@@ -190,10 +193,10 @@ Public Class GprsModemIkiTests
                    Sekme(g, g.AyarSayfasi)
                    AddHandler g.MyPrintDocument.PrintPage, Sub() sayfalar += 1
                    PencereAcilinca("DialogForm", Sub(d) d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick())
-                   Acilinca(Of PrintPreviewDialog)(Sub(p)
-                                                       Bekle(500)
-                                                       onizlemeAcildi = True
-                                                   End Sub)
+                   PencereAcilinca("PrintPreviewDialog", Sub(p)
+                                                             onizlemeAcildi = True
+                                                             Sonra(1000, AddressOf p.Close)
+                                                         End Sub, False)
                    g.PrintPreview.PerformClick()
                    baslik = g.MyPrintDocument.DocumentName
                    yatay = g.MyPrintDocument.DefaultPageSettings.Landscape

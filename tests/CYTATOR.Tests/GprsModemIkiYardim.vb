@@ -1,17 +1,23 @@
 Imports CYTATOR
 Imports CYTATOR.My
 
-''' <summary>Opens GprsModem as the program does and catches the dialogs its jobs open.</summary>
+''' <summary>
+''' Opens GprsModem as the program does and catches the dialogs its jobs open. The steps run from
+''' timers of the screen's own message loop and never pump messages themselves: a nested pump there
+''' keeps the selection dialog open once the screen ends the program on closing.
+''' </summary>
 Public Module GprsModemIkiYardim
 
-    ''' <summary>Chooses GprsModem in the selection dialog; the handler runs once the screen shows.</summary>
-    Public Sub GprsAc(ByVal handler As Action(Of GprsModem))
-        Dim secim = MyProject.Forms.SelectFirma
-        Acilinca(Of GprsModem)(handler)
-        secim.Show()
-        secim.Liste.SelectedItem = "GprsModem"
-        secim.Tamam.PerformClick()
-        secim.Close()
+    ''' <summary>Opens GprsModem modally from its entry in the program's forms, as the selection dialog does; the handler runs once it shows, then it is closed unless kapat is False.</summary>
+    Public Sub GprsAc(ByVal handler As Action(Of GprsModem), Optional ByVal kapat As Boolean = True)
+        ' A screen closed after ShowDialog is kept, not disposed: each test starts on a new one.
+        MyProject.Forms.GprsModem = Nothing
+        ' Closing the screen ends the program (Application.Exit); what that leaves queued runs here,
+        ' before and after, not in a dialog's loop.
+        Bekle(200)
+        PencereAcilinca("GprsModem", Sub(g) handler(DirectCast(g, GprsModem)), kapat)
+        MyProject.Forms.GprsModem.ShowDialog()
+        Bekle(200)
     End Sub
 
     ''' <summary>Connects the screen to the stand-in modem through its own connection fields.</summary>
@@ -22,8 +28,18 @@ Public Module GprsModemIkiYardim
         g.Text_UrlAddress.Text = "istasyon"
         g.Text_GsmPasswd.Text = "1"
         g.Buton_Kurulum.PerformClick()
-        modem.Bekle("AT" & vbCr & vbLf)
+        Alindi(modem, "AT" & vbCr & vbLf)
     End Sub
+
+    ''' <summary>Waits, without pumping messages, until the stand-in has received the text.</summary>
+    Public Function Alindi(ByVal modem As ModemCihaz, ByVal metin As String) As Boolean
+        Dim bitis = Environment.TickCount + 5000
+        Do
+            If modem.Alinan().Contains(metin) Then Return True
+            Threading.Thread.Sleep(50)
+        Loop While Environment.TickCount < bitis
+        Return False
+    End Function
 
     ''' <summary>Stops the receive thread and closes the connection with the screen's stop button.</summary>
     Public Sub Durdur(ByVal g As GprsModem)
@@ -34,11 +50,21 @@ Public Module GprsModemIkiYardim
     ''' <summary>Shows a tab, as a click on it does, so that its buttons can be pressed.</summary>
     Public Sub Sekme(ByVal g As GprsModem, ByVal sayfa As TabPage)
         g.TabMenu.SelectedTab = sayfa
-        Bekle(100)
     End Sub
 
-    ''' <summary>Runs the handler on the first shown window whose type is named so (for dialogs of the framework).</summary>
-    Public Sub PencereAcilinca(ByVal tipAdi As String, ByVal handler As Action(Of Form))
+    ''' <summary>Runs the action once, after the given time, from the message loop.</summary>
+    Public Sub Sonra(ByVal ms As Integer, ByVal eylem As Action)
+        Dim zamanlayici As New Timer With {.Interval = ms}
+        AddHandler zamanlayici.Tick,
+            Sub()
+                zamanlayici.Dispose()
+                eylem()
+            End Sub
+        zamanlayici.Start()
+    End Sub
+
+    ''' <summary>Runs the handler on the first shown window whose type is named so (also the framework's dialogs), then closes it unless kapat is False.</summary>
+    Public Sub PencereAcilinca(ByVal tipAdi As String, ByVal handler As Action(Of Form), Optional ByVal kapat As Boolean = True)
         Dim zamanlayici As New Timer With {.Interval = 100}
         Dim bitis = Environment.TickCount + 15000
         AddHandler zamanlayici.Tick,
@@ -50,7 +76,7 @@ Public Module GprsModemIkiYardim
                 Try
                     handler(f)
                 Finally
-                    If Not f.IsDisposed Then f.Close()
+                    If kapat AndAlso Not f.IsDisposed Then f.Close()
                 End Try
             End Sub
         zamanlayici.Start()
