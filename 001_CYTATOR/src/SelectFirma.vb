@@ -14,8 +14,12 @@ Public Class SelectFirma
     Public Sub New()
         InitializeComponent()
         ' Ekranlar.Add("<SecimYap>", Function() My.Forms.<screen>), one line a screen.
+        Ekranlar.Add("DataLogger", Function() My.Forms.AnaSayfa)
+        Ekranlar.Add("Radar", Function() My.Forms.AnaSayfa)
         Ekranlar.Add("Modem", Function() My.Forms.Modem)
         Ekranlar.Add("GprsModem", Function() My.Forms.GprsModem)
+        Ekranlar.Add("Excell", Function() My.Forms.Excell)
+        Ekranlar.Add("Excell_GunTop", Function() My.Forms.Excell_GunTop)
         For Each ad In Ekranlar.Keys
             Liste.Items.Add(ad)
         Next
