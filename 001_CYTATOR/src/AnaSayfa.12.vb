@@ -3,8 +3,8 @@ Partial Public NotInheritable Class AnaSayfa
 
     Private xmlDil As XElement
     Private yazi As DilSecimi
-    Friend yazi65 As String()
-    Friend yazi65a As String()
+    Friend yazi65(2047) As String
+    Friend yazi65a(2047) As String
     Private strRxVeriTemiz As String
     Private blnAlinan As Boolean
 
@@ -149,10 +149,10 @@ Partial Public NotInheritable Class AnaSayfa
     End Sub
 
     Private Sub chkOtoYMBfirin_CheckedChanged(sender As Object, e As EventArgs)
-        chkOtoYMBAgirlik.CheckState = CheckState.Unchecked
+        If chkOtoYMBfirin.Checked Then chkOtoYMBAgirlik.CheckState = CheckState.Unchecked
     End Sub
     Private Sub chkOtoYMBAgirlik_CheckedChanged(sender As Object, e As EventArgs)
-        chkOtoYMBfirin.CheckState = CheckState.Unchecked
+        If chkOtoYMBAgirlik.Checked Then chkOtoYMBfirin.CheckState = CheckState.Unchecked
     End Sub
     Private Sub tmrbekle_Tick(sender As Object, e As EventArgs)
 
