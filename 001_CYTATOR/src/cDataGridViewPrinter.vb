@@ -28,7 +28,8 @@ Public Class cDataGridViewPrinter
 
     Public Function DrawDataGridView(ByVal e As Printing.PrintPageEventArgs) As Boolean
         Dim g As Graphics = e.Graphics
-        Dim alan As Rectangle = e.MarginBounds
+        ' Kept inside the page: Mono hands a landscape page portrait PageBounds with landscape margins.
+        Dim alan As Rectangle = Rectangle.Intersect(e.MarginBounds, e.PageBounds)
         Dim yaziTipi As Font = Tablo.Font
         Dim satirYuksekligi As Single = yaziTipi.GetHeight(g) + 6
 
