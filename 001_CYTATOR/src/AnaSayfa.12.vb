@@ -7,6 +7,7 @@ Partial Public NotInheritable Class AnaSayfa
     Friend yazi65a(2047) As String
     Private strRxVeriTemiz As String
     Private blnAlinan As Boolean
+    Private sp As Rs232
 
     Private Sub cmdBaslat_Click(sender As Object, e As EventArgs)
         cmdBaslat.Visible = False

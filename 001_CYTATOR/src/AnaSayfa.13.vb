@@ -8,6 +8,7 @@ Partial Public NotInheritable Class AnaSayfa
     Delegate Sub SetDisplay(ByVal Text As String)
     Private Delegate Sub CommEventDelegate(ByVal source As Rs232, ByVal mask As Rs232.EventMasks)
     Dim PgsYazdir As cDataGridViewPrinter
+    Private BtnKomRs232 As Rs232
     Private Sub Tmr_CalibrasyonTestGoster_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Val makes the count numeric even when the label holds text; a non-numeric label counts
         ' on from 0.
@@ -41,6 +42,10 @@ Partial Public NotInheritable Class AnaSayfa
         End If
 
 
+    End Sub
+
+    Private Sub BtnCalibrasyonTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Tmr_CalibrasyonTestGoster.Enabled = True
     End Sub
 
     Private Sub BtnEtiketBaskiSonlandir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

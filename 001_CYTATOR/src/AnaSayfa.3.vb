@@ -6,7 +6,7 @@ Imports Microsoft.Win32
 Partial Public NotInheritable Class AnaSayfa
     Inherits System.Windows.Forms.Form
 
-    Private WithEvents MyPrintDocument As Printing.PrintDocument
+    Private WithEvents DocToPrint As Printing.PrintDocument
     Private WithEvents SerialPort As Rs232
     Dim ilklucsylgun As String
 

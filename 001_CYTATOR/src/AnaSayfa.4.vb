@@ -21,6 +21,7 @@ Partial Public NotInheritable Class AnaSayfa
     Dim CFG, SeriPort, Rs232Tb As Rs232
     Private Sub AnaSayfa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _element = XElement.Load(My.Application.Info.DirectoryPath & "\Dil.xml")
+        xmlDil = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Tanim.xml") : XmlTnmEl = xmlDil : yazi = dilkont
 
         ' "\Temp" is rooted at the current drive, not the application folder, so the folder this
         ' creates depends on the drive the process runs from.
@@ -231,7 +232,7 @@ Partial Public NotInheritable Class AnaSayfa
     ''' </summary>
     Sub portkur()
         CFG = New Rs232
-        SerialPort = CFG : SeriPort = CFG : Rs232Tb = CFG
+        SerialPort = CFG : SeriPort = CFG : Rs232Tb = CFG : sp = CFG : BtnKomRs232 = CFG
         Dim count As Integer = 0
         If SecimYap = "DataLogger" Then PortNoBul10() Else PortNoBul()
         If CFG.IsOpen = True Then CFG.Close()

@@ -302,6 +302,54 @@ Partial Class AnaSayfa
     Friend WithEvents KontrolTL As System.Windows.Forms.Label
     Friend WithEvents Tablo As System.Windows.Forms.DataGridView
     ' AnaSayfa.12, .13
+    Friend WithEvents cmdBaslat As System.Windows.Forms.Button
+    Friend WithEvents cmdDurdur As System.Windows.Forms.Button
+    Friend WithEvents chkOtoYMBfirin As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOtoYMBAgirlik As System.Windows.Forms.CheckBox
+    Friend WithEvents txtOtoYMBAdet As System.Windows.Forms.TextBox
+    Friend WithEvents txtOtoYMBAgirlik As System.Windows.Forms.TextBox
+    Friend WithEvents txtSilmeSayisi As System.Windows.Forms.TextBox
+    Friend WithEvents txtKodSiraNo As System.Windows.Forms.TextBox
+    Friend WithEvents txtOtoYMBsure As System.Windows.Forms.TextBox
+    Friend WithEvents txtM1SetDeger As System.Windows.Forms.TextBox
+    Friend WithEvents txtM1Deger As System.Windows.Forms.TextBox
+    Friend WithEvents txtM1NetKg As System.Windows.Forms.TextBox
+    Friend WithEvents txtM2SetDeger As System.Windows.Forms.TextBox
+    Friend WithEvents txtM2Deger As System.Windows.Forms.TextBox
+    Friend WithEvents txtM2NetKg As System.Windows.Forms.TextBox
+    Friend WithEvents txtM3SetDeger As System.Windows.Forms.TextBox
+    Friend WithEvents txtM3Deger As System.Windows.Forms.TextBox
+    Friend WithEvents txtM3NetKg As System.Windows.Forms.TextBox
+    Friend WithEvents txtM4Deger As System.Windows.Forms.TextBox
+    Friend WithEvents txtM5Deger As System.Windows.Forms.TextBox
+    Friend WithEvents chkM1YonTers As System.Windows.Forms.CheckBox
+    Friend WithEvents chkM2YonTers As System.Windows.Forms.CheckBox
+    Friend WithEvents chkM3YonTers As System.Windows.Forms.CheckBox
+    Friend WithEvents chkM4YonTers As System.Windows.Forms.CheckBox
+    Friend WithEvents chkM5YonTers As System.Windows.Forms.CheckBox
+    Friend WithEvents pbYmb As System.Windows.Forms.ProgressBar
+    Friend WithEvents txtVeri As System.Windows.Forms.TextBox
+    Friend WithEvents txtSonDeger1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblM1NetKg As System.Windows.Forms.Label
+    Friend WithEvents txtM1NetKgSonuc As System.Windows.Forms.TextBox
+    Friend WithEvents lblM1NetKgBirim As System.Windows.Forms.Label
+    Friend WithEvents tmrZamanAsimi As System.Windows.Forms.Timer
+    Friend WithEvents tmrMot As System.Windows.Forms.Timer
+    Friend WithEvents tmrKontrol As System.Windows.Forms.Timer
+    Friend WithEvents tmrSonuc As System.Windows.Forms.Timer
+    Friend WithEvents Tabs As System.Windows.Forms.TabControl
+    Friend WithEvents TpAyar As System.Windows.Forms.TabPage
+    Friend WithEvents GrpAna As System.Windows.Forms.GroupBox
+    Friend WithEvents TxtMMaksLimit As System.Windows.Forms.TextBox
+    Friend WithEvents L_SiraNo As System.Windows.Forms.Label
+    Friend WithEvents BtnCalibrasyonTest As System.Windows.Forms.Button
+    Friend WithEvents BtnEtiketBaskiSonlandir As System.Windows.Forms.Button
+    Friend WithEvents PgsAnaliz1 As System.Windows.Forms.DataGridView
+    Friend WithEvents BtnRefreshData As System.Windows.Forms.Button
+    Friend WithEvents BtnPrintPreview As System.Windows.Forms.Button
+    Friend WithEvents BtnPrint As System.Windows.Forms.Button
+    Friend WithEvents Tmr_CalibrasyonTestGoster As System.Windows.Forms.Timer
+    Friend WithEvents Tmr_AnalizBitis As System.Windows.Forms.Timer
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
@@ -1569,5 +1617,182 @@ Partial Class AnaSayfa
         Me.Text = "AnaSayfa"
         Me.ResumeLayout(False)
         ' AnaSayfa.12, .13
+        Me.SuspendLayout()
+        Dim sayfaYmb As New System.Windows.Forms.TabPage("YMB")
+        Dim sayfaEtiket As New System.Windows.Forms.TabPage("Kalibrasyon / Analiz")
+        Dim akis_sayfaYmb As New System.Windows.Forms.TableLayoutPanel()
+        Dim akis_TpEtiket As New System.Windows.Forms.FlowLayoutPanel()
+        Dim TpEtiket As New System.Windows.Forms.TabPage("Analiz")
+        Me.cmdBaslat = New System.Windows.Forms.Button()
+        Me.cmdDurdur = New System.Windows.Forms.Button()
+        Me.chkOtoYMBfirin = New System.Windows.Forms.CheckBox()
+        Me.chkOtoYMBAgirlik = New System.Windows.Forms.CheckBox()
+        Me.txtOtoYMBAdet = New System.Windows.Forms.TextBox()
+        Me.txtOtoYMBAgirlik = New System.Windows.Forms.TextBox()
+        Me.txtSilmeSayisi = New System.Windows.Forms.TextBox()
+        Me.txtKodSiraNo = New System.Windows.Forms.TextBox()
+        Me.txtOtoYMBsure = New System.Windows.Forms.TextBox()
+        Me.txtM1SetDeger = New System.Windows.Forms.TextBox()
+        Me.txtM1Deger = New System.Windows.Forms.TextBox()
+        Me.txtM1NetKg = New System.Windows.Forms.TextBox()
+        Me.txtM2SetDeger = New System.Windows.Forms.TextBox()
+        Me.txtM2Deger = New System.Windows.Forms.TextBox()
+        Me.txtM2NetKg = New System.Windows.Forms.TextBox()
+        Me.txtM3SetDeger = New System.Windows.Forms.TextBox()
+        Me.txtM3Deger = New System.Windows.Forms.TextBox()
+        Me.txtM3NetKg = New System.Windows.Forms.TextBox()
+        Me.txtM4Deger = New System.Windows.Forms.TextBox()
+        Me.txtM5Deger = New System.Windows.Forms.TextBox()
+        Me.chkM1YonTers = New System.Windows.Forms.CheckBox()
+        Me.chkM2YonTers = New System.Windows.Forms.CheckBox()
+        Me.chkM3YonTers = New System.Windows.Forms.CheckBox()
+        Me.chkM4YonTers = New System.Windows.Forms.CheckBox()
+        Me.chkM5YonTers = New System.Windows.Forms.CheckBox()
+        Me.pbYmb = New System.Windows.Forms.ProgressBar()
+        Me.txtVeri = New System.Windows.Forms.TextBox()
+        Me.txtSonDeger1 = New System.Windows.Forms.TextBox()
+        Me.lblM1NetKg = New System.Windows.Forms.Label()
+        Me.txtM1NetKgSonuc = New System.Windows.Forms.TextBox()
+        Me.lblM1NetKgBirim = New System.Windows.Forms.Label()
+        Me.tmrZamanAsimi = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrMot = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrKontrol = New System.Windows.Forms.Timer(Me.components)
+        Me.tmrSonuc = New System.Windows.Forms.Timer(Me.components)
+        Me.Tabs = New System.Windows.Forms.TabControl()
+        Me.TpAyar = New System.Windows.Forms.TabPage("Ayar")
+        Me.GrpAna = New System.Windows.Forms.GroupBox()
+        Me.TxtMMaksLimit = New System.Windows.Forms.TextBox()
+        Me.L_SiraNo = New System.Windows.Forms.Label()
+        Me.BtnCalibrasyonTest = New System.Windows.Forms.Button()
+        Me.BtnEtiketBaskiSonlandir = New System.Windows.Forms.Button()
+        Me.PgsAnaliz1 = New System.Windows.Forms.DataGridView()
+        Me.BtnRefreshData = New System.Windows.Forms.Button()
+        Me.BtnPrintPreview = New System.Windows.Forms.Button()
+        Me.BtnPrint = New System.Windows.Forms.Button()
+        Me.DocToPrint = New System.Drawing.Printing.PrintDocument()
+        Me.Previewer = New System.Windows.Forms.PrintPreviewDialog()
+        Me.Tmr_CalibrasyonTestGoster = New System.Windows.Forms.Timer(Me.components)
+        Me.Tmr_AnalizBitis = New System.Windows.Forms.Timer(Me.components)
+        ' YMB run (.12): a caption beside each box, two columns of pairs.
+        sayfaYmb.Name = "sayfaYmb"
+        Me.Table_Para.TabPages.Add(sayfaYmb)
+        akis_sayfaYmb.Dock = System.Windows.Forms.DockStyle.Fill
+        akis_sayfaYmb.AutoScroll = True
+        akis_sayfaYmb.ColumnCount = 4
+        sayfaYmb.Controls.Add(akis_sayfaYmb)
+        For Each cift In New Object(,) {
+                {"Adet", Me.txtOtoYMBAdet}, {"Ağırlık", Me.txtOtoYMBAgirlik}, {"Silme sayısı", Me.txtSilmeSayisi},
+                {"Kod sıra no", Me.txtKodSiraNo}, {"Süre", Me.txtOtoYMBsure},
+                {"M1 set", Me.txtM1SetDeger}, {"M1 değer", Me.txtM1Deger}, {"M1 net kg", Me.txtM1NetKg},
+                {"M2 set", Me.txtM2SetDeger}, {"M2 değer", Me.txtM2Deger}, {"M2 net kg", Me.txtM2NetKg},
+                {"M3 set", Me.txtM3SetDeger}, {"M3 değer", Me.txtM3Deger}, {"M3 net kg", Me.txtM3NetKg},
+                {"M4 değer", Me.txtM4Deger}, {"M5 değer", Me.txtM5Deger}, {"Veri", Me.txtVeri}, {"Sonuç", Me.txtSonDeger1}}
+            akis_sayfaYmb.Controls.Add(New System.Windows.Forms.Label With {.Text = cift(0), .AutoSize = True, .Anchor = System.Windows.Forms.AnchorStyles.Left})
+            akis_sayfaYmb.Controls.Add(cift(1))
+        Next
+        Me.txtVeri.Name = "txtVeri"
+        Me.txtVeri.Width = 200
+        Me.txtSonDeger1.Name = "txtSonDeger1"
+        Me.txtSonDeger1.Width = 200
+        Me.lblM1NetKg.Name = "lblM1NetKg"
+        Me.lblM1NetKg.Text = "M1 net kg sonuç"
+        Me.lblM1NetKg.AutoSize = True
+        akis_sayfaYmb.Controls.Add(Me.lblM1NetKg)
+        Me.txtM1NetKgSonuc.Name = "txtM1NetKgSonuc"
+        akis_sayfaYmb.Controls.Add(Me.txtM1NetKgSonuc)
+        Me.lblM1NetKgBirim.Name = "lblM1NetKgBirim"
+        Me.lblM1NetKgBirim.Text = "kg"
+        Me.lblM1NetKgBirim.AutoSize = True
+        Me.lblM1NetKgBirim.Visible = False
+        akis_sayfaYmb.Controls.Add(Me.lblM1NetKgBirim)
+        For Each kutu In New System.Windows.Forms.CheckBox() {Me.chkOtoYMBfirin, Me.chkOtoYMBAgirlik, Me.chkM1YonTers, Me.chkM2YonTers, Me.chkM3YonTers, Me.chkM4YonTers, Me.chkM5YonTers}
+            kutu.AutoSize = True
+            akis_sayfaYmb.Controls.Add(kutu)
+        Next
+        Me.chkOtoYMBfirin.Name = "chkOtoYMBfirin"
+        Me.chkOtoYMBfirin.Text = "Fırın"
+        Me.chkOtoYMBAgirlik.Name = "chkOtoYMBAgirlik"
+        Me.chkOtoYMBAgirlik.Text = "Ağırlık"
+        Me.chkM1YonTers.Name = "chkM1YonTers"
+        Me.chkM1YonTers.Text = "M1 yön ters"
+        Me.chkM2YonTers.Name = "chkM2YonTers"
+        Me.chkM2YonTers.Text = "M2 yön ters"
+        Me.chkM3YonTers.Name = "chkM3YonTers"
+        Me.chkM3YonTers.Text = "M3 yön ters"
+        Me.chkM4YonTers.Name = "chkM4YonTers"
+        Me.chkM4YonTers.Text = "M4 yön ters"
+        Me.chkM5YonTers.Name = "chkM5YonTers"
+        Me.chkM5YonTers.Text = "M5 yön ters"
+        Me.pbYmb.Name = "pbYmb"
+        Me.pbYmb.Maximum = 380
+        Me.pbYmb.Width = 200
+        akis_sayfaYmb.Controls.Add(Me.pbYmb)
+        Me.cmdBaslat.Name = "cmdBaslat"
+        Me.cmdBaslat.Text = "Başlat"
+        akis_sayfaYmb.Controls.Add(Me.cmdBaslat)
+        Me.cmdDurdur.Name = "cmdDurdur"
+        Me.cmdDurdur.Text = "Durdur"
+        Me.cmdDurdur.Enabled = False
+        akis_sayfaYmb.Controls.Add(Me.cmdDurdur)
+        ' Calibration test, label printing end and the analysis grid (.13).
+        sayfaEtiket.Name = "sayfaEtiket"
+        Me.Table_Para.TabPages.Add(sayfaEtiket)
+        Me.Tabs.Name = "Tabs"
+        Me.Tabs.Dock = System.Windows.Forms.DockStyle.Fill
+        sayfaEtiket.Controls.Add(Me.Tabs)
+        TpEtiket.Name = "TpEtiket"
+        Me.Tabs.TabPages.Add(TpEtiket)
+        Me.TpAyar.Name = "TpAyar"
+        Me.Tabs.TabPages.Add(Me.TpAyar)
+        akis_TpEtiket.Dock = System.Windows.Forms.DockStyle.Fill
+        akis_TpEtiket.AutoScroll = True
+        TpEtiket.Controls.Add(akis_TpEtiket)
+        Me.L_SiraNo.Name = "L_SiraNo"
+        Me.L_SiraNo.Text = "10"
+        Me.L_SiraNo.AutoSize = True
+        akis_TpEtiket.Controls.Add(Me.L_SiraNo)
+        Me.BtnCalibrasyonTest.Name = "BtnCalibrasyonTest"
+        Me.BtnCalibrasyonTest.Text = "Kalibrasyon testi"
+        Me.BtnCalibrasyonTest.AutoSize = True
+        akis_TpEtiket.Controls.Add(Me.BtnCalibrasyonTest)
+        Me.BtnEtiketBaskiSonlandir.Name = "BtnEtiketBaskiSonlandir"
+        Me.BtnEtiketBaskiSonlandir.Text = "Etiket baskısını sonlandır"
+        Me.BtnEtiketBaskiSonlandir.AutoSize = True
+        akis_TpEtiket.Controls.Add(Me.BtnEtiketBaskiSonlandir)
+        Me.BtnRefreshData.Name = "BtnRefreshData"
+        Me.BtnRefreshData.Text = "Yenile"
+        akis_TpEtiket.Controls.Add(Me.BtnRefreshData)
+        Me.BtnPrintPreview.Name = "BtnPrintPreview"
+        Me.BtnPrintPreview.Text = "Önizleme"
+        akis_TpEtiket.Controls.Add(Me.BtnPrintPreview)
+        Me.BtnPrint.Name = "BtnPrint"
+        Me.BtnPrint.Text = "Yazdır"
+        akis_TpEtiket.Controls.Add(Me.BtnPrint)
+        Me.PgsAnaliz1.Name = "PgsAnaliz1"
+        Me.PgsAnaliz1.Size = New System.Drawing.Size(900, 450)
+        akis_TpEtiket.SetFlowBreak(Me.BtnPrint, True)
+        akis_TpEtiket.Controls.Add(Me.PgsAnaliz1)
+        Me.GrpAna.Name = "GrpAna"
+        Me.GrpAna.Text = "Ayar"
+        Me.GrpAna.Size = New System.Drawing.Size(300, 80)
+        Me.TpAyar.Controls.Add(Me.GrpAna)
+        Me.TxtMMaksLimit.Name = "TxtMMaksLimit"
+        Me.TxtMMaksLimit.Location = New System.Drawing.Point(10, 25)
+        Me.TxtMMaksLimit.Width = 250
+        Me.GrpAna.Controls.Add(Me.TxtMMaksLimit)
+        Me.Previewer.Name = "Previewer"
+        Me.Tmr_CalibrasyonTestGoster.Interval = 1000
+        AddHandler Me.cmdBaslat.Click, AddressOf Me.cmdBaslat_Click
+        AddHandler Me.chkOtoYMBfirin.CheckedChanged, AddressOf Me.chkOtoYMBfirin_CheckedChanged
+        AddHandler Me.chkOtoYMBAgirlik.CheckedChanged, AddressOf Me.chkOtoYMBAgirlik_CheckedChanged
+        AddHandler Me.TmrBekle.Tick, AddressOf Me.tmrbekle_Tick
+        AddHandler Me.Tmr_CalibrasyonTestGoster.Tick, AddressOf Me.Tmr_CalibrasyonTestGoster_Tick
+        AddHandler Me.BtnCalibrasyonTest.Click, AddressOf Me.BtnCalibrasyonTest_Click
+        AddHandler Me.BtnEtiketBaskiSonlandir.Click, AddressOf Me.BtnEtiketBaskiSonlandir_Click
+        AddHandler Me.DocToPrint.PrintPage, AddressOf Me.PrintToPrint
+        AddHandler Me.BtnPrintPreview.Click, AddressOf Me.BtnPrintPreview_Click
+        AddHandler Me.BtnPrint.Click, AddressOf Me.BtnPrint_Click
+        AddHandler Me.BtnRefreshData.Click, AddressOf Me.BtnRefreshData_Click
+        Me.ResumeLayout(False)
     End Sub
 End Class

@@ -201,7 +201,7 @@ Partial Public NotInheritable Class AnaSayfa
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents Label49 As System.Windows.Forms.Label
     Friend WithEvents Panel10 As System.Windows.Forms.Panel
-    Friend WithEvents PrintPreviewDialog1 As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents Previewer As System.Windows.Forms.PrintPreviewDialog
 
     Dim dilbellek As XElement
     Dim dilsecim As DilSecimi
