@@ -1680,15 +1680,14 @@ Partial Class AnaSayfa
         akis_sayfaYmb.AutoScroll = True
         akis_sayfaYmb.ColumnCount = 4
         sayfaYmb.Controls.Add(akis_sayfaYmb)
-        For Each cift In New Object(,) {
-                {"Adet", Me.txtOtoYMBAdet}, {"Ağırlık", Me.txtOtoYMBAgirlik}, {"Silme sayısı", Me.txtSilmeSayisi},
-                {"Kod sıra no", Me.txtKodSiraNo}, {"Süre", Me.txtOtoYMBsure},
-                {"M1 set", Me.txtM1SetDeger}, {"M1 değer", Me.txtM1Deger}, {"M1 net kg", Me.txtM1NetKg},
-                {"M2 set", Me.txtM2SetDeger}, {"M2 değer", Me.txtM2Deger}, {"M2 net kg", Me.txtM2NetKg},
-                {"M3 set", Me.txtM3SetDeger}, {"M3 değer", Me.txtM3Deger}, {"M3 net kg", Me.txtM3NetKg},
-                {"M4 değer", Me.txtM4Deger}, {"M5 değer", Me.txtM5Deger}, {"Veri", Me.txtVeri}, {"Sonuç", Me.txtSonDeger1}}
-            akis_sayfaYmb.Controls.Add(New System.Windows.Forms.Label With {.Text = cift(0), .AutoSize = True, .Anchor = System.Windows.Forms.AnchorStyles.Left})
-            akis_sayfaYmb.Controls.Add(cift(1))
+        Dim basliklar() As String = {"Adet", "Ağırlık", "Silme sayısı", "Kod sıra no", "Süre", "M1 set", "M1 değer", "M1 net kg",
+            "M2 set", "M2 değer", "M2 net kg", "M3 set", "M3 değer", "M3 net kg", "M4 değer", "M5 değer", "Veri", "Sonuç"}
+        Dim kutular() As System.Windows.Forms.TextBox = {Me.txtOtoYMBAdet, Me.txtOtoYMBAgirlik, Me.txtSilmeSayisi, Me.txtKodSiraNo, Me.txtOtoYMBsure,
+            Me.txtM1SetDeger, Me.txtM1Deger, Me.txtM1NetKg, Me.txtM2SetDeger, Me.txtM2Deger, Me.txtM2NetKg,
+            Me.txtM3SetDeger, Me.txtM3Deger, Me.txtM3NetKg, Me.txtM4Deger, Me.txtM5Deger, Me.txtVeri, Me.txtSonDeger1}
+        For i As Integer = 0 To kutular.Length - 1
+            akis_sayfaYmb.Controls.Add(New System.Windows.Forms.Label With {.Text = basliklar(i), .AutoSize = True, .Anchor = System.Windows.Forms.AnchorStyles.Left})
+            akis_sayfaYmb.Controls.Add(kutular(i))
         Next
         Me.txtVeri.Name = "txtVeri"
         Me.txtVeri.Width = 200

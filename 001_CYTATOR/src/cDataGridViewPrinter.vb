@@ -60,7 +60,7 @@ Public Class cDataGridViewPrinter
             Dim kutu As New RectangleF(x, y, sutun.Width * oran, satirYuksekligi)
             g.FillRectangle(Brushes.LightGray, kutu)
             g.DrawRectangle(Pens.Black, kutu.X, kutu.Y, kutu.Width, kutu.Height)
-            g.DrawString(sutun.HeaderText, yaziTipi, Brushes.Black, kutu, bicim)
+            g.DrawString(sutun.HeaderText, yaziTipi, Brushes.Black, Metin(kutu), bicim)
             x += kutu.Width
         Next
         y += satirYuksekligi
@@ -76,7 +76,7 @@ Public Class cDataGridViewPrinter
                 Dim kutu As New RectangleF(x, y, sutun.Width * oran, satirYuksekligi)
                 g.DrawRectangle(Pens.Black, kutu.X, kutu.Y, kutu.Width, kutu.Height)
                 Dim deger = satir.Cells(sutun.Index).FormattedValue
-                g.DrawString(If(deger Is Nothing, "", deger.ToString()), yaziTipi, Brushes.Black, kutu, bicim)
+                g.DrawString(If(deger Is Nothing, "", deger.ToString()), yaziTipi, Brushes.Black, Metin(kutu), bicim)
                 x += kutu.Width
             Next
             y += satirYuksekligi
@@ -96,5 +96,10 @@ Public Class cDataGridViewPrinter
         SiradakiSatir = 0
         SayfaNo = 0
         Return False
+    End Function
+
+    ''' <summary>The text area of a cell: a few points in from its borders.</summary>
+    Private Shared Function Metin(ByVal kutu As RectangleF) As RectangleF
+        Return RectangleF.Inflate(kutu, -4, 0)
     End Function
 End Class
