@@ -1792,6 +1792,7 @@ Partial Class AnaSayfa
         Me.TxtMMaksLimit.Width = 250
         Me.GrpAna.Controls.Add(Me.TxtMMaksLimit)
         Me.Previewer.Name = "Previewer"
+        Me.Previewer.ClientSize = New System.Drawing.Size(900, 700)
         Me.Tmr_CalibrasyonTestGoster.Interval = 1000
         AddHandler Me.cmdBaslat.Click, AddressOf Me.cmdBaslat_Click
         AddHandler Me.chkOtoYMBfirin.CheckedChanged, AddressOf Me.chkOtoYMBfirin_CheckedChanged
