@@ -2,7 +2,7 @@ Partial Public NotInheritable Class AnaSayfa
     Inherits Form
 
     Private xmlDil As XElement
-    Private yazi As DilSecimi
+    Private yaziDil As DilSecimi
     Friend yazi65(2047) As String
     Friend yazi65a(2047) As String
     Private strRxVeriTemiz As String
@@ -216,7 +216,7 @@ Partial Public NotInheritable Class AnaSayfa
         If Mid(txtVeri.Text, 3, 7) = "KONTROL" Then
 
             Threading.Thread.Sleep(500)
-            txtSonDeger1.Text = yazi.Yazi66
+            txtSonDeger1.Text = yaziDil.Yazi66
             sp.PurgeBuffer(Rs232.PurgeBuffers.RXClear Or Rs232.PurgeBuffers.TxClear)
             ' Same con01500 / pause / command order as on Start.
             sp.Write("con01500")

@@ -21,7 +21,7 @@ Partial Public NotInheritable Class AnaSayfa
     Dim CFG, SeriPort, Rs232Tb As Rs232
     Private Sub AnaSayfa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         _element = XElement.Load(My.Application.Info.DirectoryPath & "\Dil.xml")
-        xmlDil = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Tanim.xml") : XmlTnmEl = xmlDil : yazi = dilkont
+        xmlDil = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Tanim.xml") : XmlTnmEl = xmlDil : yaziDil = dilkont
 
         ' "\Temp" is rooted at the current drive, not the application folder, so the folder this
         ' creates depends on the drive the process runs from.
