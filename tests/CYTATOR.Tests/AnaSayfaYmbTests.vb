@@ -15,9 +15,18 @@ Public Class AnaSayfaYmbTests
         secim.Show()
         Bekle(100)
         secim.Liste.SelectedItem = "DataLogger"
+        ' A message box (a port that did not open) is closed, so the test fails instead of waiting.
+        Dim kapatici As New Timer With {.Interval = 200}
+        AddHandler kapatici.Tick, Sub()
+                                      For Each m In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm").ToArray()
+                                          m.Close()
+                                      Next
+                                  End Sub
+        kapatici.Start()
         Try
             secim.Tamam.PerformClick()
         Finally
+            kapatici.Dispose()
             secim.Close()
             CYTATOR.My.MyProject.Forms.AnaSayfa = Nothing
             CYTATOR.My.MyProject.Forms.SelectFirma = Nothing
