@@ -17,6 +17,8 @@ Public Class SelectFirma
         Ekranlar.Add("DataLogger", Function() My.Forms.AnaSayfa)
         Ekranlar.Add("Radar", Function() My.Forms.AnaSayfa)
         Ekranlar.Add("Modem", Function() My.Forms.Modem)
+        Ekranlar.Add("Excell", Function() My.Forms.Excell)
+        Ekranlar.Add("Excell_GunTop", Function() My.Forms.Excell_GunTop)
         For Each ad In Ekranlar.Keys
             Liste.Items.Add(ad)
         Next
