@@ -2,11 +2,12 @@ Partial Public NotInheritable Class AnaSayfa
     Inherits Form
 
     Private xmlDil As XElement
-    Private yazi As DilSecimi
-    Friend yazi65 As String()
-    Friend yazi65a As String()
+    Private yaziDil As DilSecimi
+    Friend yazi65(2047) As String
+    Friend yazi65a(2047) As String
     Private strRxVeriTemiz As String
     Private blnAlinan As Boolean
+    Private sp As Rs232
 
     Private Sub cmdBaslat_Click(sender As Object, e As EventArgs)
         cmdBaslat.Visible = False
@@ -149,10 +150,10 @@ Partial Public NotInheritable Class AnaSayfa
     End Sub
 
     Private Sub chkOtoYMBfirin_CheckedChanged(sender As Object, e As EventArgs)
-        chkOtoYMBAgirlik.CheckState = CheckState.Unchecked
+        If chkOtoYMBfirin.Checked Then chkOtoYMBAgirlik.CheckState = CheckState.Unchecked
     End Sub
     Private Sub chkOtoYMBAgirlik_CheckedChanged(sender As Object, e As EventArgs)
-        chkOtoYMBfirin.CheckState = CheckState.Unchecked
+        If chkOtoYMBAgirlik.Checked Then chkOtoYMBfirin.CheckState = CheckState.Unchecked
     End Sub
     Private Sub tmrbekle_Tick(sender As Object, e As EventArgs)
 
@@ -215,7 +216,7 @@ Partial Public NotInheritable Class AnaSayfa
         If Mid(txtVeri.Text, 3, 7) = "KONTROL" Then
 
             Threading.Thread.Sleep(500)
-            txtSonDeger1.Text = yazi.Yazi66
+            txtSonDeger1.Text = yaziDil.Yazi66
             sp.PurgeBuffer(Rs232.PurgeBuffers.RXClear Or Rs232.PurgeBuffers.TxClear)
             ' Same con01500 / pause / command order as on Start.
             sp.Write("con01500")

@@ -23,6 +23,7 @@ Partial Public NotInheritable Class AnaSayfa
         _element = XElement.Load(My.Application.Info.DirectoryPath & "\Dil.xml")
         elem = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Logger.xml")
         _rm = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Rapor.xml")
+        xmlDil = XElement.Load(My.Application.Info.DirectoryPath & "\XML\Tanim.xml") : XmlTnmEl = xmlDil : yaziDil = dilkont
 
         ' "\Temp" is rooted at the current drive, not the application folder, so the folder this
         ' creates depends on the drive the process runs from.
@@ -233,7 +234,7 @@ Partial Public NotInheritable Class AnaSayfa
     ''' </summary>
     Sub portkur()
         CFG = New Rs232
-        SerialPort = CFG : SeriPort = CFG : Rs232Tb = CFG
+        SerialPort = CFG : SeriPort = CFG : Rs232Tb = CFG : sp = CFG : BtnKomRs232 = CFG
         BaglantiAyarOku = CFG
         Dim count As Integer = 0
         If SecimYap = "DataLogger" Then PortNoBul10() Else PortNoBul()
