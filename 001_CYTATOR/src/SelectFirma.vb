@@ -13,7 +13,6 @@ Public Class SelectFirma
 
     Public Sub New()
         InitializeComponent()
-        ' Ekranlar.Add("<SecimYap>", Function() My.Forms.<screen>), one line a screen.
         Ekranlar.Add("DataLogger", Function() My.Forms.AnaSayfa)
         Ekranlar.Add("Radar", Function() My.Forms.AnaSayfa)
         Ekranlar.Add("Modem", Function() My.Forms.Modem)

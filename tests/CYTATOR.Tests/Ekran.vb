@@ -1,7 +1,6 @@
 ''' <summary>
 ''' Drives modal screens: the handler runs on the UI thread once a form of the given type is shown
-''' (the one shown last),
-''' and the form is closed afterwards unless the handler closed it.
+''' (the one shown last), and the form is closed afterwards unless the handler closed it.
 ''' </summary>
 Public Module Ekran
 
