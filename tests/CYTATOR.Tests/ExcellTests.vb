@@ -94,6 +94,10 @@ Public Class ExcellTests
         File.WriteAllText(Path.Combine(klasor, "ABCDEF_010126.xlsx"), "r1")
         File.WriteAllText(Path.Combine(klasor, "ABCDEF_150325.xlsx"), "r2")
         File.WriteAllText(Path.Combine(klasor, "XYZABC_010126.xls"), "baska")
+        ' The template dialog opens in the folder the folder choice stored (see the folder test).
+        Dim dil = XElement.Load(dilDosyasi)
+        dil.Element("Paths").Element("tr").Elements("Path")(1).Value = klasor
+        dil.Save(dilDosyasi)
         Dim f = Ac()
         f.tabIsler.SelectedTab = f.tpSablon
         DiyalogAcilinca(Sub(d)
