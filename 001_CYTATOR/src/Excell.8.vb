@@ -89,7 +89,7 @@ Partial Public Class Excell
     Private Sub BuGunYeniOlPostgre()
         Dim kod As String = CStr(c1fgSablon(c1fgSablon.Selection.r1, 0))
         Dim klasor As String = CStr(c1fgSablon.Tag)
-        Dim sablon As String = Directory.GetFiles(klasor, kod & DosyaIslemleri.XlsDeseni).First(Function(d) Not DosyaIslemleri.RaporMu(Path.GetFileName(d)))
+        Dim sablon As String = Path.Combine(klasor, DosyaIslemleri.DosyaListesiGetir(klasor, kod & DosyaIslemleri.XlsDeseni).First(Function(d) Not DosyaIslemleri.RaporMu(d)))
         Dim rapor As String = Path.Combine(klasor, kod & "_" & Date.Today.ToString("ddMMyy") & Path.GetExtension(sablon))
         If Not File.Exists(rapor) Then File.Copy(sablon, rapor)
         RaporlariYenile()

@@ -1416,7 +1416,7 @@ Partial Public NotInheritable Class GprsModem
         Me.AkisDurum.AutoScroll = True
         Me.AkisDurum.Dock = System.Windows.Forms.DockStyle.Fill
         Me.AkisDurum.Name = "AkisDurum"
-        Me.AkisDurum.Controls.AddRange(New System.Windows.Forms.Control() {Me.Cprogkaynak, Me.ProgressBar1, Me.TextBox1, Me.Panel1, Me.tumlimit, Me.sstart, Me.cbflush, Me.cbftp, Me.Cbprofile, Me.cbprofiled, Me.suck_swing2, Me.suck_swing4, Me.KCYC, Me.txtClfotmsn, Me.txtCarektor1, Me.txtCarektor2, Me.txtTsetupmsn, Me.txtOhsure, Me.txtSno, Me.txtSsure, Me.txtSesik, Me.txtSisik, Me.txtSseri, Me.txtBaud, Me.txtSayicalis, Me.txtToplamLimit, Me.txtZamanBilgisi1, Me.txtZamanBilgisi2, Me.txtZamanBilgisi3, Me.txtOsure, Me.txtSayicim, Me.txtSuingTeleI, Me.txtNumaratorSuKapalı, Me.txtNumaratorPuKapalı, Me.txtNumaratorDoluBosAAcık, Me.txtNumaratorDoluBosAKapalı, Me.txtDoluBosCurKapalı, Me.txtPulstimeseri, Me.txtCuringcur, Me.txtGuctrifazrolesi, Me.txtPasifCalısma, Me.txtA30dStop, Me.txtAddresses, Me.txtTbkayan, Me.txtTeleMesaj, Me.chkShowProfile, Me.chkSetupProfile, Me.chkFtpSetup, Me.chkFtpProfile, Me.chkSetFtpProfile, Me.chkYeniProfil, Me.chkCftp, Me.chkModemIp, Me.chkGprsActive, Me.chkModemBaud, Me.chkMsgKontrol, Me.chkMsgIptal, Me.chkBekleyenCrc, Me.chkStartDate, Me.chkDuration, Me.chkDebugOnly, Me.chkDebugWith, Me.chkFtplogin, Me.chkDebugOff, Me.chkSimpleNameHeader, Me.chkCstd, Me.chkCftps, Me.chkCloseGprs, Me.chkDosyaKodu, Me.chkOK, Me.chkFtpVar, Me.chkFtpFilter, Me.chkKuyrukTink1, Me.chkKuyrukTink2, Me.chkGprsCinsi, Me.chkGsmCinsi, Me.chkCWindow, Me.DataGridView1})
+        Me.AkisDurum.Controls.AddRange(New System.Windows.Forms.Control() {Me.Cprogkaynak, Me.ProgressBar1, Me.TextBox1, Me.Panel1, Me.tumlimit, Me.sstart, Me.cbflush, Me.cbftp, Me.Cbprofile, Me.cbprofiled, Me.suck_swing2, Me.suck_swing4, Me.KCYC, Me.txtClfotmsn, Me.txtCarektor1, Me.txtCarektor2, Me.txtTsetupmsn, Me.txtOhsure, Me.txtSno, Me.txtSsure, Me.txtSesik, Me.txtSisik, Me.txtSseri, Me.txtBaud, Me.txtSayicalis, Me.txtToplamLimit, Me.txtZamanBilgisi1, Me.txtZamanBilgisi2, Me.txtZamanBilgisi3, Me.txtOsure, Me.txtSayicim, Me.txtSuingTeleI, Me.txtNumaratorSuKapalı, Me.txtNumaratorPuKapalı, Me.txtNumaratorDoluBosAAcık, Me.txtNumaratorDoluBosAKapalı, Me.txtDoluBosCurKapalı, Me.txtPulstimeseri, Me.txtCuringcur, Me.txtGuctrifazrolesi, Me.txtPasifCalısma, Me.txtA30dStop, Me.txtAddresses, Me.txtTbkayan, Me.txtTeleMesaj, Me.chkShowProfile, Me.chkSetupProfile, Me.chkFtpSetup, Me.chkFtpProfile, Me.chkSetFtpProfile, Me.chkYeniProfil, Me.chkCftp, Me.chkModemIp, Me.chkGprsActive, Me.chkModemBaud, Me.chkMsgKontrol, Me.chkMsgIptal, Me.chkBekleyenCrc, Me.chkStartDate, Me.chkDuration, Me.chkDebugOnly, Me.chkDebugWith, Me.chkFtplogin, Me.chkDebugOff, Me.chkSimpleNameHeader, Me.chkCstd, Me.chkCftps, Me.chkCloseGprs, Me.chkDosyaKodu, Me.chkOK, Me.chkFtpVar, Me.chkFtpFilter, Me.chkKuyrukTink1, Me.chkKuyrukTink2, Me.chkGprsCinsi, Me.chkGsmCinsi, Me.chkCWindow})
         Me.Cprogkaynak.Name = "Cprogkaynak"
         Me.Cprogkaynak.Size = New System.Drawing.Size(200, 20)
         Me.ProgressBar1.Name = "ProgressBar1"
@@ -1562,8 +1562,6 @@ Partial Public NotInheritable Class GprsModem
         Me.chkCWindow.Text = "chkCWindow"
         Me.chkCWindow.AutoSize = True
         Me.DataGridView1.Name = "DataGridView1"
-        Me.DataGridView1.Size = New System.Drawing.Size(760, 160)
-        Me.AkisDurum.SetFlowBreak(Me.DataGridView1, True)
         '
         'TabIstasyonlar
         '
@@ -1746,7 +1744,7 @@ Partial Public NotInheritable Class GprsModem
         Me.IstasyonAkisi.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button1, Me.Button2, Me.cmbPort, Me.CapitionNAme, Me.DataGridView1})
         Me.IstasyonAkisi.SetFlowBreak(Me.CapitionNAme, True)
         Me.DataGridView1.Size = New System.Drawing.Size(770, 420)
-        Dim istasyonKolonlari As String() = {"_no", "_waterlevel", "_kode", "_hour", "_data", "_datetime", "_rainfall", "_ph", "_temp", "_tds", "_salinity", "_do", "_param1", "_param2", "_param3", "_tdate"}
+        Dim istasyonKolonlari As String() = {_no, _waterlevel, _kode, _hour, _data, _datetime, _rainfall, _ph, _temp, _tds, _salinity, _do, _param1, _param2, _param3, _tdate}
         Dim istasyonBasliklari As String() = {"No", "Su Seviyesi", "Kod", "Saat", "Veri", "İstasyon Zamanı", "Yağış", "pH", "Sıcaklık", "TDS", "Tuzluluk", "Çözünmüş O2", "Param 1", "Param 2", "Param 3", "Alınma Zamanı"}
         For i As Integer = 0 To istasyonKolonlari.Length - 1
             Me.DataGridView1.Columns(i).Name = istasyonKolonlari(i)

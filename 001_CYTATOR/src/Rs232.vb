@@ -137,8 +137,7 @@ Public Class Rs232
     ''' when nothing comes within Timeout.
     ''' </summary>
     Public Function Read(ByVal Bytes As Integer) As Integer
-        Dim sp As SerialPort = Nothing
-        Kanal(Sub() sp = AcikPort())
+        Dim sp As SerialPort = AcikPort()
         Dim buf(Bytes - 1) As Byte
         Dim n As Integer = 0
         Try

@@ -312,13 +312,18 @@ Namespace C1.Win.C1FlexGrid
         Friend Sub Changed()
             If _row >= Rows.Count Then _row = -1
             If _col >= Cols.Count Then _col = -1
-            Dim w As Integer = 0
-            For c As Integer = 0 To Cols.Count - 1
-                w += ColWidth(c)
-            Next
-            AutoScrollMinSize = New Size(w, Rows.Count * Rows.DefaultSize)
+            AutoScrollMinSize = New Size(ColLeft(Cols.Count), Rows.Count * Rows.DefaultSize)
             Invalidate()
         End Sub
+
+        ''' <summary>The width of the columns before column n.</summary>
+        Private Function ColLeft(ByVal n As Integer) As Integer
+            Dim w As Integer = 0
+            For c As Integer = 0 To n - 1
+                w += ColWidth(c)
+            Next
+            Return w
+        End Function
 
         Private Function ColWidth(ByVal c As Integer) As Integer
             If Not Cols(c).Visible Then Return 0
@@ -387,10 +392,7 @@ Namespace C1.Win.C1FlexGrid
 
         Private Sub StartEditing()
             If Not AllowEditing OrElse _row < Rows.Fixed OrElse _col < Cols.Fixed Then Return
-            Dim x As Integer = AutoScrollPosition.X
-            For c As Integer = 0 To _col - 1
-                x += ColWidth(c)
-            Next
+            Dim x As Integer = AutoScrollPosition.X + ColLeft(_col)
             editor = New TextBox With {.Bounds = New Rectangle(x, AutoScrollPosition.Y + _row * Rows.DefaultSize, ColWidth(_col), Rows.DefaultSize),
                                        .Text = CStr(Item(_row, _col))}
             AddHandler editor.KeyDown, Sub(s, k)

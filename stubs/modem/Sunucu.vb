@@ -22,6 +22,7 @@ Public Class Sunucu
     Private ReadOnly kilit As New Object()
     Private ReadOnly istemciler As New List(Of Socket)
     Private calisiyor As Boolean
+    Private Shared ReadOnly Latin1 As Encoding = Encoding.GetEncoding(28591)
 
     Public ReadOnly Property Port As Integer
     ''' <summary>Also writes each log line to the console (when run as a program).</summary>
@@ -68,7 +69,7 @@ Public Class Sunucu
             Do
                 Dim n = s.Receive(tampon)
                 If n <= 0 Then Exit Do
-                Dim metin = Encoding.GetEncoding(28591).GetString(tampon, 0, n)
+                Dim metin = Latin1.GetString(tampon, 0, n)
                 Yaz("< " & Kacir(metin))
                 For Each c In metin
                     If smsMetni IsNot Nothing Then
@@ -143,7 +144,7 @@ Public Class Sunucu
 
     Private Sub Gonder(ByVal s As Socket, ByVal metin As String)
         Try
-            s.Send(Encoding.GetEncoding(28591).GetBytes(metin))
+            s.Send(Latin1.GetBytes(metin))
             Yaz("> " & Kacir(metin))
         Catch ex As Exception
             Yaz("# gonderilemedi: " & ex.Message)
