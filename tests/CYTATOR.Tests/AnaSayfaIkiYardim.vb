@@ -4,19 +4,20 @@ Imports CYTATOR
 Imports CYTATOR.My
 
 ''' <summary>
-''' Opens AnaSayfa as the program does (SelectFirma, "DataLogger") on the stand-in device's port,
-''' runs the steps on the open screen and closes the message boxes it shows, keeping their texts.
+''' Opens AnaSayfa as the program does (SelectFirma, the entry: "DataLogger" unless told otherwise)
+''' on the stand-in device's port, runs the steps on the open screen and closes the message boxes it
+''' shows, keeping their texts.
 ''' </summary>
 Public Module AnaSayfaIkiYardim
 
-    Public Function AnaSayfaAcikken(ByVal no As Integer, ByVal adimlar As Action(Of AnaSayfa)) As List(Of String)
-        Microsoft.Win32.Registry.CurrentUser.SetValue("SERIALPORT10", "/dev/ttyUSB" & no)
+    Public Function AnaSayfaAcikken(ByVal no As Integer, ByVal adimlar As Action(Of AnaSayfa), Optional ByVal secim As String = "DataLogger") As List(Of String)
+        Microsoft.Win32.Registry.CurrentUser.SetValue(If(secim = "DataLogger", "SERIALPORT10", "SERIALCN"), "/dev/ttyUSB" & no)
         Dim mesajlar As New List(Of String)
         Dim kutular As New Timer With {.Interval = 100}
         AddHandler kutular.Tick,
             Sub()
                 For Each k In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible).ToList()
-                    mesajlar.Add(CStr(k.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(k)))
+                    mesajlar.Add(MesajMetni(k))
                     k.Close()
                 Next
             End Sub
@@ -24,20 +25,21 @@ Public Module AnaSayfaIkiYardim
         Dim hata As ExceptionDispatchInfo = Nothing
         Dim acildi = False
         MyProject.Forms.SelectFirma = Nothing
-        Dim secim = MyProject.Forms.SelectFirma
-        secim.Show()
-        secim.Liste.SelectedItem = "DataLogger"
+        Dim secici = MyProject.Forms.SelectFirma
+        secici.Show()
+        secici.Liste.SelectedItem = secim
         Acilinca(Of AnaSayfa)(
             Sub(f)
                 acildi = True
+                Bekle(300)
                 Try
                     adimlar(f)
                 Catch ex As Exception
                     hata = ExceptionDispatchInfo.Capture(ex)
                 End Try
             End Sub, 30000)
-        secim.Tamam.PerformClick()
-        secim.Close()
+        secici.Tamam.PerformClick()
+        secici.Close()
         MyProject.Forms.AnaSayfa = Nothing
         MyProject.Forms.SelectFirma = Nothing
         kutular.Stop()

@@ -7,32 +7,6 @@ Public Class AnaSayfaYmbTests
 
     Private Const No As Integer = 7
 
-    ''' <summary>Opens AnaSayfa through SelectFirma ("DataLogger") and runs the job on it.</summary>
-    Private Shared Sub Ac(ByVal is_ As Action(Of CYTATOR.AnaSayfa))
-        Microsoft.Win32.Registry.CurrentUser.SetValue("SERIALPORT10", "/dev/ttyUSB" & No)
-        Acilinca(Of CYTATOR.AnaSayfa)(is_, 30000)
-        Dim secim = CYTATOR.My.MyProject.Forms.SelectFirma
-        secim.Show()
-        Bekle(100)
-        secim.Liste.SelectedItem = "DataLogger"
-        ' A message box (a port that did not open) is closed, so the test fails instead of waiting.
-        Dim kapatici As New Timer With {.Interval = 200}
-        AddHandler kapatici.Tick, Sub()
-                                      For Each m In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.GetType().Name = "MessageBoxForm").ToArray()
-                                          m.Close()
-                                      Next
-                                  End Sub
-        kapatici.Start()
-        Try
-            secim.Tamam.PerformClick()
-        Finally
-            kapatici.Dispose()
-            secim.Close()
-            CYTATOR.My.MyProject.Forms.AnaSayfa = Nothing
-            CYTATOR.My.MyProject.Forms.SelectFirma = Nothing
-        End Try
-    End Sub
-
     ''' <summary>Brings up the page of calibration, label printing and the analysis grid.</summary>
     Private Shared Sub AnalizSayfasi(ByVal f As CYTATOR.AnaSayfa)
         f.Table_Para.SelectedTab = f.Table_Para.TabPages("sayfaEtiket")
@@ -47,39 +21,40 @@ Public Class AnaSayfaYmbTests
             Dim secenek As Boolean() = Nothing
             Dim kilitler As Boolean() = Nothing
             Dim sure As String = Nothing
-            Ac(Sub(f)
-                   cihaz.AlinanMetin("RCV")
-                   f.Table_Para.SelectedTab = f.Table_Para.TabPages("sayfaYmb")
-                   f.txtOtoYMBAdet.Text = "25"
-                   f.txtOtoYMBAgirlik.Text = "500"
-                   f.txtSilmeSayisi.Text = "3"
-                   f.txtKodSiraNo.Text = "12"
-                   f.txtM1SetDeger.Text = "100"
-                   f.txtM2SetDeger.Text = "200"
-                   f.txtM2Deger.Text = "5"
-                   f.txtM2NetKg.Text = "7"
-                   f.txtM3SetDeger.Text = "300"
-                   f.txtM3Deger.Text = "30"
-                   f.txtM4Deger.Text = "45"
-                   f.txtM5Deger.Text = "123456"
-                   f.chkM2YonTers.Checked = True
-                   f.chkM5YonTers.Checked = True
-                   ' Switching the option from oven to weight leaves weight alone checked.
-                   f.chkOtoYMBfirin.Checked = True
-                   f.chkOtoYMBAgirlik.Checked = True
-                   secenek = {f.chkOtoYMBfirin.Checked, f.chkOtoYMBAgirlik.Checked}
-                   gorunurdu = f.cmdBaslat.Visible
-                   f.cmdBaslat.PerformClick()
-                   gelen = cihaz.AlinanMetin("EOGEFC")
-                   gorunur = f.cmdBaslat.Visible
-                   durdur = f.cmdDurdur.Enabled
-                   m1Yon = f.chkM1YonTers.Enabled
-                   sure = f.txtOtoYMBsure.Text
-                   kilitler = {f.txtOtoYMBAdet.ReadOnly, f.txtOtoYMBAgirlik.ReadOnly, f.txtSilmeSayisi.ReadOnly, f.txtKodSiraNo.ReadOnly,
-                               f.txtM1SetDeger.ReadOnly, f.txtM2SetDeger.ReadOnly, f.txtM3SetDeger.ReadOnly, f.txtM2Deger.ReadOnly,
-                               f.txtM3Deger.ReadOnly, f.txtM4Deger.ReadOnly, f.txtM5Deger.ReadOnly, f.txtM1NetKg.ReadOnly,
-                               f.txtM2NetKg.ReadOnly, f.txtM3NetKg.ReadOnly}
-               End Sub)
+            AnaSayfaAcikken(No,
+                Sub(f)
+                    cihaz.AlinanMetin("RCV")
+                    f.Table_Para.SelectedTab = f.Table_Para.TabPages("sayfaYmb")
+                    f.txtOtoYMBAdet.Text = "25"
+                    f.txtOtoYMBAgirlik.Text = "500"
+                    f.txtSilmeSayisi.Text = "3"
+                    f.txtKodSiraNo.Text = "12"
+                    f.txtM1SetDeger.Text = "100"
+                    f.txtM2SetDeger.Text = "200"
+                    f.txtM2Deger.Text = "5"
+                    f.txtM2NetKg.Text = "7"
+                    f.txtM3SetDeger.Text = "300"
+                    f.txtM3Deger.Text = "30"
+                    f.txtM4Deger.Text = "45"
+                    f.txtM5Deger.Text = "123456"
+                    f.chkM2YonTers.Checked = True
+                    f.chkM5YonTers.Checked = True
+                    ' Switching the option from oven to weight leaves weight alone checked.
+                    f.chkOtoYMBfirin.Checked = True
+                    f.chkOtoYMBAgirlik.Checked = True
+                    secenek = {f.chkOtoYMBfirin.Checked, f.chkOtoYMBAgirlik.Checked}
+                    gorunurdu = f.cmdBaslat.Visible
+                    f.cmdBaslat.PerformClick()
+                    gelen = cihaz.AlinanMetin("EOGEFC")
+                    gorunur = f.cmdBaslat.Visible
+                    durdur = f.cmdDurdur.Enabled
+                    m1Yon = f.chkM1YonTers.Enabled
+                    sure = f.txtOtoYMBsure.Text
+                    kilitler = {f.txtOtoYMBAdet.ReadOnly, f.txtOtoYMBAgirlik.ReadOnly, f.txtSilmeSayisi.ReadOnly, f.txtKodSiraNo.ReadOnly,
+                                f.txtM1SetDeger.ReadOnly, f.txtM2SetDeger.ReadOnly, f.txtM3SetDeger.ReadOnly, f.txtM2Deger.ReadOnly,
+                                f.txtM3Deger.ReadOnly, f.txtM4Deger.ReadOnly, f.txtM5Deger.ReadOnly, f.txtM1NetKg.ReadOnly,
+                                f.txtM2NetKg.ReadOnly, f.txtM3NetKg.ReadOnly}
+                End Sub)
             Assert.Equal({False, True}, secenek)
             ' M2, M4/M5 direction, M4, M5, M3, count, M1 net kg (empty), weight, wipes, code, M1 set,
             ' M1 value (empty), M2 set, M3 set, M2 net kg, the weight-only mark, M2/M3 and M4/M5 direction.
@@ -99,12 +74,13 @@ Public Class AnaSayfaYmbTests
     Public Sub Etiket_baskisini_sonlandir_iki_komutu_gonderir()
         Using cihaz As New SeriCihaz(No)
             Dim gelen As String = Nothing
-            Ac(Sub(f)
-                   cihaz.AlinanMetin("RCV")
-                   AnalizSayfasi(f)
-                   f.BtnEtiketBaskiSonlandir.PerformClick()
-                   gelen = cihaz.AlinanMetin("k7227")
-               End Sub)
+            AnaSayfaAcikken(No,
+                Sub(f)
+                    cihaz.AlinanMetin("RCV")
+                    AnalizSayfasi(f)
+                    f.BtnEtiketBaskiSonlandir.PerformClick()
+                    gelen = cihaz.AlinanMetin("k7227")
+                End Sub)
             ' Both commands are hidden strings: their tokens reach the device.
             Assert.EndsWith("RCVk5493k7227", gelen)
         End Using
@@ -116,21 +92,22 @@ Public Class AnaSayfaYmbTests
             Dim gelen As String = Nothing
             Dim sayac As String = Nothing, sonra As String = Nothing, limit As String = Nothing
             Dim ayarda, grupAcik, calisiyor As Boolean
-            Ac(Sub(f)
-                   cihaz.AlinanMetin("RCV")
-                   AnalizSayfasi(f)
-                   f.L_SiraNo.Text = "2"
-                   f.GrpAna.Enabled = False
-                   f.BtnCalibrasyonTest.PerformClick()
-                   gelen = cihaz.AlinanMetin("k5217", 8000)
-                   sayac = f.L_SiraNo.Text
-                   limit = f.TxtMMaksLimit.Text
-                   ayarda = f.Tabs.SelectedTab Is f.TpAyar
-                   grupAcik = f.GrpAna.Enabled
-                   calisiyor = f.Tmr_CalibrasyonTestGoster.Enabled
-                   Bekle(1500)
-                   sonra = f.L_SiraNo.Text
-               End Sub)
+            AnaSayfaAcikken(No,
+                Sub(f)
+                    cihaz.AlinanMetin("RCV")
+                    AnalizSayfasi(f)
+                    f.L_SiraNo.Text = "2"
+                    f.GrpAna.Enabled = False
+                    f.BtnCalibrasyonTest.PerformClick()
+                    gelen = cihaz.AlinanMetin("k5217", 8000)
+                    sayac = f.L_SiraNo.Text
+                    limit = f.TxtMMaksLimit.Text
+                    ayarda = f.Tabs.SelectedTab Is f.TpAyar
+                    grupAcik = f.GrpAna.Enabled
+                    calisiyor = f.Tmr_CalibrasyonTestGoster.Enabled
+                    Bekle(1500)
+                    sonra = f.L_SiraNo.Text
+                End Sub)
             Assert.EndsWith("RCVk5204k5217", gelen)
             Assert.Equal("0", sayac)
             Assert.Equal("0", sonra)
@@ -143,7 +120,6 @@ Public Class AnaSayfaYmbTests
 
     <Fact>
     Public Sub Analiz_tablosu_onizlemede_baslik_ve_tum_satirlarla_sayfa_sayfa_basilir()
-        Yazici.Hazirla()
         Using cihaz As New SeriCihaz(No)
             Dim onizlendi As Boolean
             Dim sayfalar As Drawing.Image() = Nothing
@@ -158,26 +134,28 @@ Public Class AnaSayfaYmbTests
                                  f.PgsAnaliz1.Rows.Add(i, "Numune " & i, i * 2.5)
                              Next
                          End Sub
-            Ac(Sub(f)
-                   doldur(f)
-                   Yazici.DiyaloguOnayla()
-                   Acilinca(Of PrintPreviewDialog)(Sub(p) onizlendi = p.Document IsNot Nothing)
-                   f.BtnPrintPreview.PerformClick()
-                   ' The pages the preview showed, drawn again the way the preview draws them.
-                   Dim onizleme As New Drawing.Printing.PreviewPrintController()
-                   f.Previewer.Document.PrintController = onizleme
-                   f.Previewer.Document.Print()
-                   sayfalar = onizleme.GetPreviewPageInfo().Select(Function(s) s.Image).ToArray()
-               End Sub)
+            AnaSayfaAcikken(No,
+                Sub(f)
+                    doldur(f)
+                    Yazici.DiyaloguOnayla()
+                    Acilinca(Of PrintPreviewDialog)(Sub(p) onizlendi = p.Document IsNot Nothing)
+                    f.BtnPrintPreview.PerformClick()
+                    ' The pages the preview showed, drawn again the way the preview draws them.
+                    Dim onizleme As New Drawing.Printing.PreviewPrintController()
+                    f.Previewer.Document.PrintController = onizleme
+                    f.Previewer.Document.Print()
+                    sayfalar = onizleme.GetPreviewPageInfo().Select(Function(s) s.Image).ToArray()
+                End Sub)
             ' Printing on a screen that has not previewed: Mono's preview leaves its own print
             ' controller on the document, so a print after a preview on the same screen goes nowhere.
             Dim once = Yazici.Isler()
-            Ac(Sub(f)
-                   doldur(f)
-                   Yazici.DiyaloguOnayla()
-                   f.BtnPrint.PerformClick()
-                   isSayfasi = Yazici.SonIsinSayfaSayisi(once)
-               End Sub)
+            AnaSayfaAcikken(No,
+                Sub(f)
+                    doldur(f)
+                    Yazici.DiyaloguOnayla()
+                    f.BtnPrint.PerformClick()
+                    isSayfasi = Yazici.SonIsinSayfaSayisi(once)
+                End Sub)
             Assert.True(onizlendi)
             Assert.True(sayfalar.Length > 1)
             Assert.All(sayfalar, Sub(s) Assert.True(Yazici.KirmiziVar(s), "the title is on every page"))

@@ -38,30 +38,9 @@ Public Class ExcellTests
         Return acik
     End Function
 
-    ''' <summary>Runs the handler on the first visible dialog of the system (file and folder dialogs).</summary>
-    Private Shared Sub DiyalogAcilinca(ByVal handler As Action(Of Form))
-        Dim zamanlayici As New Timer With {.Interval = 100}
-        AddHandler zamanlayici.Tick,
-            Sub()
-                Dim d = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm")
-                If d Is Nothing Then Return
-                zamanlayici.Stop()
-                handler(d)
-            End Sub
-        zamanlayici.Start()
-    End Sub
-
     Private Shared Function Kontroller(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Kontroller(x)))
     End Function
-
-    Private Shared Sub Olana(ByVal kosul As Func(Of Boolean))
-        Dim bitis = Environment.TickCount + 30000
-        While Not kosul() AndAlso Environment.TickCount < bitis
-            Bekle(50)
-        End While
-        Assert.True(kosul())
-    End Sub
 
     Private Shared Function Satirlar(ByVal g As C1.Win.C1FlexGrid.C1FlexGrid) As String()
         Return Enumerable.Range(g.Rows.Fixed, g.Rows.Count - g.Rows.Fixed).Select(Function(r) CStr(g(r, 0))).ToArray()
@@ -100,12 +79,15 @@ Public Class ExcellTests
         dil.Save(dilDosyasi)
         Dim f = Ac()
         f.tabIsler.SelectedTab = f.tpSablon
-        DiyalogAcilinca(Sub(d)
-                            Assert.Equal("Excel şablonu", d.Text)
+        Dim baslik As String = Nothing
+        PencereAcilinca("DialogForm",
+                        Sub(d)
+                            baslik = d.Text
                             Kontroller(d).OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path.Combine(klasor, "ABCDEF.xlsx")
                             Kontroller(d).OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
-                        End Sub)
+                        End Sub, False)
         f.Btn_SablonSec.PerformClick()
+        Assert.Equal("Excel şablonu", baslik)
         Assert.Equal(Path.Combine(klasor, "ABCDEF.xlsx"), f.TB_dosyaAdi.Text)
         Assert.Equal({"ABCDEF"}, Satirlar(f.c1fgSablon))
         Assert.False(f.btn_yeni.Enabled)
@@ -119,12 +101,12 @@ Public Class ExcellTests
         Assert.True(f.btn_yeni.Enabled)
         f.btn_yeni.PerformClick()
         Dim bugun = "ABCDEF_" & Date.Today.ToString("ddMMyy") & ".xlsx"
-        Olana(Function() Satirlar(f.c1fgKayit).Contains(bugun))
+        Assert.True(Olana(Function() Satirlar(f.c1fgKayit).Contains(bugun), 30000))
         Assert.Equal("sablon", File.ReadAllText(Path.Combine(klasor, bugun)))
 
         f.c1fgKayit.Select(Array.IndexOf(Satirlar(f.c1fgKayit), "ABCDEF_010126.xlsx"), 0)
         f.btn_sil.PerformClick()
-        Olana(Function() Not Satirlar(f.c1fgKayit).Contains("ABCDEF_010126.xlsx"))
+        Assert.True(Olana(Function() Not Satirlar(f.c1fgKayit).Contains("ABCDEF_010126.xlsx"), 30000))
         Assert.False(File.Exists(Path.Combine(klasor, "ABCDEF_010126.xlsx")))
         Assert.True(File.Exists(Path.Combine(klasor, bugun)))
     End Sub
@@ -148,7 +130,7 @@ Public Class ExcellTests
         File.WriteAllText(Path.Combine(klasor, "ABCDEF.xlsx"), "sablon")
         Dim f = Ac()
         f.tabIsler.SelectedTab = f.tpSablon
-        DiyalogAcilinca(Sub(d) KlasorSec(d, klasor))
+        PencereAcilinca("DialogForm", Sub(d) KlasorSec(d, klasor), False)
         ' Dil_Ayarla reads the captions that the load reads through a hidden path after its stop.
         Dim hata = Assert.Throws(Of NullReferenceException)(Sub() f.Btn_KlasorSec.PerformClick())
         Assert.Contains("Dil_Ayarla", hata.StackTrace)
@@ -171,7 +153,7 @@ Public Class ExcellTests
         f.rbXls.Checked = Not xlsx
         f.btnReportOnExcel.PerformClick()
         Dim dosya = Path.Combine(klasor, "Yillik" & uzanti)
-        Olana(Function() f.pb1.Value = 100 AndAlso f.btnReportOnExcel.Enabled AndAlso Not f.UseWaitCursor)
+        Assert.True(Olana(Function() f.pb1.Value = 100 AndAlso f.btnReportOnExcel.Enabled AndAlso Not f.UseWaitCursor, 30000))
 
         Using fs As New FileStream(dosya, FileMode.Open, FileAccess.Read)
             Dim wb As IWorkbook = WorkbookFactory.Create(fs)

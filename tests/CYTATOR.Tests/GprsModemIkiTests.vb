@@ -92,10 +92,7 @@ Public Class GprsModemIkiTests
             Assert.False(calisiyor)
             Assert.Equal("Bağlantı durduruldu.", baslik)
             Assert.True(portAcik)
-            Dim bitis = Environment.TickCount + 3000
-            While modem.BagliIstemci > 0 AndAlso Environment.TickCount < bitis
-                Bekle(50)
-            End While
+            Olana(Function() modem.BagliIstemci = 0, 3000)
             Assert.Equal(0, modem.BagliIstemci)
         End Using
     End Sub
@@ -192,7 +189,7 @@ Public Class GprsModemIkiTests
         GprsAc(Sub(g)
                    Sekme(g, g.AyarSayfasi)
                    AddHandler g.MyPrintDocument.PrintPage, Sub() sayfalar += 1
-                   PencereAcilinca("DialogForm", Sub(d) d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick())
+                   Yazici.DiyaloguOnayla()
                    PencereAcilinca("PrintPreviewDialog", Sub(p)
                                                              onizlemeAcildi = True
                                                              Sonra(1000, AddressOf p.Close)

@@ -62,28 +62,4 @@ Public Module GprsModemIkiYardim
             End Sub
         zamanlayici.Start()
     End Sub
-
-    ''' <summary>Runs the handler on the first shown window whose type is named so (also the framework's dialogs), then closes it unless kapat is False.</summary>
-    Public Sub PencereAcilinca(ByVal tipAdi As String, ByVal handler As Action(Of Form), Optional ByVal kapat As Boolean = True)
-        Dim zamanlayici As New Timer With {.Interval = 100}
-        Dim bitis = Environment.TickCount + 15000
-        AddHandler zamanlayici.Tick,
-            Sub()
-                Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Name = tipAdi)
-                If f Is Nothing AndAlso Environment.TickCount < bitis Then Return
-                zamanlayici.Dispose()
-                If f Is Nothing Then Return
-                Try
-                    handler(f)
-                Finally
-                    If kapat AndAlso Not f.IsDisposed Then f.Close()
-                End Try
-            End Sub
-        zamanlayici.Start()
-    End Sub
-
-    ''' <summary>The text of a message box window.</summary>
-    Public Function MesajMetni(ByVal f As Form) As String
-        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f))
-    End Function
 End Module

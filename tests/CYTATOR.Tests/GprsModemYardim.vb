@@ -21,7 +21,7 @@ Friend NotInheritable Class Mesajlar
         For Each k In Application.OpenForms.Cast(Of Form)().ToArray()
             If k.GetType().Name <> "MessageBoxForm" OrElse Not gorulen.Add(k) Then Continue For
             SyncLock Metinler
-                Metinler.Add(CStr(k.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(k)))
+                Metinler.Add(MesajMetni(k))
             End SyncLock
             Dim tamam = DirectCast(k.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(k), Button())(0)
             k.BeginInvoke(New MethodInvoker(AddressOf tamam.PerformClick))
@@ -30,14 +30,11 @@ Friend NotInheritable Class Mesajlar
 
     ''' <summary>Pumps messages until a box with this text was shown and closed, or the time is up.</summary>
     Public Function Bekle(ByVal metin As String, Optional ByVal ms As Integer = 8000) As Boolean
-        Dim bitis = Environment.TickCount + ms
-        Do
-            SyncLock Metinler
-                If Metinler.Contains(metin) AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(k) k.GetType().Name = "MessageBoxForm") Then Return True
-            End SyncLock
-            Ekran.Bekle(50)
-        Loop While Environment.TickCount < bitis
-        Return False
+        Return Olana(Function()
+                         SyncLock Metinler
+                             Return Metinler.Contains(metin) AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(k) k.GetType().Name = "MessageBoxForm")
+                         End SyncLock
+                     End Function, ms)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

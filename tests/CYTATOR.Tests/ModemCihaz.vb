@@ -46,12 +46,7 @@ Public NotInheritable Class ModemCihaz
 
     ''' <summary>Pumps messages until the stand-in has received the text, or the time is up.</summary>
     Public Function Bekle(ByVal metin As String, Optional ByVal ms As Integer = 5000) As Boolean
-        Dim bitis = Environment.TickCount + ms
-        Do
-            If Alinan().Contains(metin) Then Return True
-            Ekran.Bekle(50)
-        Loop While Environment.TickCount < bitis
-        Return False
+        Return Olana(Function() Alinan().Contains(metin), ms)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

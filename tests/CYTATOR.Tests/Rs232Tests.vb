@@ -18,13 +18,6 @@ Public Class Rs232Tests
         Return port
     End Function
 
-    Private Shared Sub Gelene(ByVal port As Rs232, ByVal sayi As Integer)
-        Dim bitis = Environment.TickCount + 5000
-        While port.InBufferCount < sayi AndAlso Environment.TickCount < bitis
-            Bekle(20)
-        End While
-    End Sub
-
     <Fact>
     Public Sub Komut_cihaza_ulasir_yaniti_bayt_bayt_okunur()
         Using cihaz As New SeriCihaz(No, "ALRM => OK\x01\xFE\r")
@@ -32,7 +25,7 @@ Public Class Rs232Tests
             Assert.True(port.IsOpen)
             port.Write("ALRM")
             Assert.Equal("ALRM", cihaz.AlinanMetin("ALRM"))
-            Gelene(port, 5)
+            Olana(Function() port.InBufferCount >= 5)
             Assert.Equal(5, port.InBufferCount)
             Assert.Equal(5, port.Read(port.InBufferCount))
             Assert.Equal(New Byte() {79, 75, 1, 254, 13}, port.InputStream)
@@ -51,7 +44,7 @@ Public Class Rs232Tests
             port.Dtr = True
             port.Rts = True
             port.Write("ALRM")
-            Gelene(port, 4)
+            Olana(Function() port.InBufferCount >= 4)
             port.PurgeBuffer(Rs232.PurgeBuffers.RXClear Or Rs232.PurgeBuffers.TxClear)
             Assert.Equal(0, port.InBufferCount)
             port.Close()
@@ -67,7 +60,7 @@ Public Class Rs232Tests
             Assert.InRange(Environment.TickCount - basla, 250, 3000)
             ' a Read that gets part of what it asks for returns what came within Timeout
             port.Write("ALRM")
-            Gelene(port, 2)
+            Olana(Function() port.InBufferCount >= 2)
             Assert.Equal(2, port.Read(10))
             Assert.Equal("OK", port.InputStreamString)
             port.Close()

@@ -1,32 +1,14 @@
 ''' <summary>
-''' Printing in tests: the stand-in printer queue of stubs/printer (started when the machine has no
-''' printer), the print dialog's OK, the jobs the queue wrote, and what a drawn page holds.
+''' Printing in tests: the print dialog's OK, the jobs the stand-in printer queue of stubs/printer
+''' wrote (tests/run starts it when the machine has no printer), and what a drawn page holds.
 ''' </summary>
 Public Module Yazici
 
     Private Const Klasor As String = "/tmp/cytator-printer"
 
-    Public Sub Hazirla()
-        If Drawing.Printing.PrinterSettings.InstalledPrinters.Count > 0 Then Return
-        Dim betik = Path.GetFullPath(Path.Combine(ProgramKlasoru, "..", "..", "..", "..", "..", "stubs", "printer", "start"))
-        Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("bash", """" & betik & """ " & Klasor) With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
-    End Sub
-
     ''' <summary>Presses OK in the next print dialog that shows.</summary>
     Public Sub DiyaloguOnayla()
-        Dim zamanlayici As New Timer With {.Interval = 100}
-        Dim bitis = Environment.TickCount + 15000
-        AddHandler zamanlayici.Tick,
-            Sub()
-                Dim d = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.AcceptButton IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog"))
-                If d Is Nothing AndAlso Environment.TickCount < bitis Then Return
-                zamanlayici.Stop()
-                zamanlayici.Dispose()
-                If d IsNot Nothing Then d.AcceptButton.PerformClick()
-            End Sub
-        zamanlayici.Start()
+        Acilinca(Function(f) f.AcceptButton IsNot Nothing AndAlso f.GetType().FullName.Contains("CommonDialog"), Sub(d) d.AcceptButton.PerformClick(), False, 15000)
     End Sub
 
     Public Function Isler() As String()
