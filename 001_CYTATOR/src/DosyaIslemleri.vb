@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Text.RegularExpressions
-
 ''' <summary>
 ''' Workbook files of a template folder. A template is named by a six-letter code; its reports
 ''' are named by the code and a date: ABCDEF_ddMMyy.xls(x).

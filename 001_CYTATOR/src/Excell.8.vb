@@ -1,5 +1,3 @@
-Imports System.IO
-Imports System.Threading
 Partial Public Class Excell
     Inherits System.Windows.Forms.Form
 
@@ -9,7 +7,7 @@ Partial Public Class Excell
     ' Twelve monthly totals of the current account, month 1 at index 0, for its chart.
     Dim monthIndex(11) As Integer
     Dim monthTotal(11) As Decimal
-    Private threadExport As Thread
+    Private threadExport As Threading.Thread
     ' Chart preview (Excell.7): the text that view code shows, and the window that shows it.
     Friend ViewCodeText As String
     Friend windialog As New KodPenceresi(Me)
@@ -63,7 +61,7 @@ Partial Public Class Excell
     End Function
 
     Private Sub btnReportOnExcel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnReportOnExcel.Click
-        threadExport = New Thread(AddressOf ContoBanIns)
+        threadExport = New Threading.Thread(AddressOf ContoBanIns)
         threadExport.Start()
     End Sub
 

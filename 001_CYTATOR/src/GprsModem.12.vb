@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Members the pieces of GprsModem call but no piece defined: Receive's bookkeeping, the setters
 ''' it fills the screen through, the status outputs and the names under which the pieces reach the

@@ -1,5 +1,3 @@
-Imports System.IO.Ports
-
 ''' <summary>
 ''' Serial port of the field devices, over System.IO.Ports.SerialPort. Port is the port number;
 ''' the setting PortAdi in CYTATOR.exe.config (Windows: COM{0}) turns it into the port name. Failures of the channel

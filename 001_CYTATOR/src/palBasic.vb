@@ -1,5 +1,3 @@
-Imports System.Drawing.Drawing2D
-
 ''' <summary>A panel painted in a gradient from Color1 to Color2.</summary>
 Public Class palBasic
     Inherits Panel

@@ -1,9 +1,5 @@
 ' Stand-in for ComponentOne's C1.Win.C1Chart.C1Chart: keeps the series, axes and styles it is given
 ' and draws them plainly (bars or lines with symbols); SaveImage writes that drawing as a picture.
-Imports System.ComponentModel
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Imaging
-Imports System.IO
 
 Namespace C1.Win.C1Chart
 

@@ -1,10 +1,6 @@
 ' Stand-in for ComponentOne's C1.C1Excel: a workbook of sheets, cells, styles, merged ranges and
 ' pictures kept in memory; Save hands it on to NPOI, which writes a real .xls (Biff8) or .xlsx
 ' (OpenXml). Sizes are in twips, as in the program.
-Imports System.Drawing.Imaging
-Imports System.IO
-Imports NPOI.SS.UserModel
-Imports NPOI.SS.Util
 
 Namespace C1.C1Excel
 
@@ -248,15 +244,15 @@ Namespace C1.C1Excel
             Return Palette.FindSimilarColor(c.R, c.G, c.B).Indexed
         End Function
 
-        Private Shared Function Border(ByVal l As XLLineStyleEnum) As BorderStyle
+        Private Shared Function Border(ByVal l As XLLineStyleEnum) As NPOI.SS.UserModel.BorderStyle
             Select Case l
-                Case XLLineStyleEnum.Thin : Return BorderStyle.Thin
-                Case XLLineStyleEnum.Medium : Return BorderStyle.Medium
-                Case XLLineStyleEnum.Dashed : Return BorderStyle.Dashed
-                Case XLLineStyleEnum.Dotted : Return BorderStyle.Dotted
-                Case XLLineStyleEnum.Thick : Return BorderStyle.Thick
+                Case XLLineStyleEnum.Thin : Return NPOI.SS.UserModel.BorderStyle.Thin
+                Case XLLineStyleEnum.Medium : Return NPOI.SS.UserModel.BorderStyle.Medium
+                Case XLLineStyleEnum.Dashed : Return NPOI.SS.UserModel.BorderStyle.Dashed
+                Case XLLineStyleEnum.Dotted : Return NPOI.SS.UserModel.BorderStyle.Dotted
+                Case XLLineStyleEnum.Thick : Return NPOI.SS.UserModel.BorderStyle.Thick
             End Select
-            Return BorderStyle.None
+            Return NPOI.SS.UserModel.BorderStyle.None
         End Function
 
         Private Shared Function MakeStyle(ByVal wb As IWorkbook, ByVal x As XLStyle) As ICellStyle
@@ -277,9 +273,9 @@ Namespace C1.C1Excel
                 st.FillPattern = FillPattern.SolidForeground
             End If
             Select Case x.AlignHorz
-                Case XLAlignHorzEnum.Left : st.Alignment = HorizontalAlignment.Left
-                Case XLAlignHorzEnum.Center : st.Alignment = HorizontalAlignment.Center
-                Case XLAlignHorzEnum.Right : st.Alignment = HorizontalAlignment.Right
+                Case XLAlignHorzEnum.Left : st.Alignment = NPOI.SS.UserModel.HorizontalAlignment.Left
+                Case XLAlignHorzEnum.Center : st.Alignment = NPOI.SS.UserModel.HorizontalAlignment.Center
+                Case XLAlignHorzEnum.Right : st.Alignment = NPOI.SS.UserModel.HorizontalAlignment.Right
             End Select
             Select Case x.AlignVert
                 Case XLAlignVertEnum.Top : st.VerticalAlignment = VerticalAlignment.Top

@@ -1,7 +1,6 @@
 ' Stand-in for ComponentOne's C1.Win.C1FlexGrid.C1FlexGrid: a grid of cells addressed by row and
 ' column (fixed rows and columns counted in), drawn plainly, with row selection by mouse or keys,
 ' column sorting and the SelChange/RowColChange events.
-Imports System.ComponentModel
 
 Namespace C1.Win.C1FlexGrid
 

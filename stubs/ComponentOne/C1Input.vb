@@ -1,6 +1,5 @@
 ' Stand-in for ComponentOne's C1.Win.C1Input controls: each is the nearest Windows Forms control
 ' with the members the program sets.
-Imports System.ComponentModel
 
 Namespace C1.Win.C1Input
 

@@ -1,6 +1,5 @@
 ' Stand-in for ComponentOne's C1.Win.C1InputPanel: a panel that lays out its items one after the
 ' other; each item is a plain Windows Forms control (label, radio button, check box, progress bar).
-Imports System.ComponentModel
 
 Namespace C1.Win.C1InputPanel
 
@@ -136,7 +135,7 @@ Namespace C1.Win.C1InputPanel
 
         Public Sub New()
             Items = New InputComponentCollection(Me)
-            BorderStyle = BorderStyle.FixedSingle
+            BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -1,6 +1,5 @@
 ' Stand-in for ComponentOne's C1.Win.C1List.C1Combo: a Windows Forms ComboBox filled with AddItem,
 ' raising RowChange when another row is chosen.
-Imports System.ComponentModel
 
 Namespace C1.Win.C1List
 

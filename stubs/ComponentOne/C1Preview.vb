@@ -6,10 +6,6 @@
 ' the units Twips, Inch, Cm, Mm, Point, Pixel; a bare number is in twips. A string that holds no
 ' number is Auto: the default applies (margins of one inch, lines of one point, sizes from the
 ' content).
-Imports System.Collections.ObjectModel
-Imports System.ComponentModel
-Imports System.Drawing.Printing
-Imports System.Globalization
 
 Namespace C1.C1Preview
 
@@ -192,7 +188,7 @@ Namespace C1.C1Preview
         Friend MustOverride Function Place(ByVal layout As Layout, ByVal left As Single, ByVal top As Single, ByVal width As Single) As Single
 
         Friend Function MakeFont() As Font
-            Dim f = If(Style.Font, If(Document.Style.Font, New Font(FontFamily.GenericSansSerif, 10)))
+            Dim f = If(Style.Font, If(Document.Style.Font, New Font(Drawing.FontFamily.GenericSansSerif, 10)))
             Dim s = If(Style.FontBold, f.Style Or FontStyle.Bold, f.Style)
             Return New Font(f.FontFamily, f.SizeInPoints * 100 / 72, s, GraphicsUnit.World)
         End Function

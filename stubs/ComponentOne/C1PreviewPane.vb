@@ -1,9 +1,6 @@
 ' Stand-in for ComponentOne's C1.Win.C1Preview.C1PreviewPane: a control that shows the first
 ' generated page of its C1PrintDocument (scaled to the zoom mode) and prints the document's pages
 ' on the default printer through System.Drawing.Printing.
-Imports System.ComponentModel
-Imports System.Drawing.Printing
-Imports C1.C1Preview
 
 Namespace C1.Win.C1Preview
 
@@ -91,7 +88,7 @@ Namespace C1.Win.C1Preview
                 pd.DocumentName = If(_document.DocumentInfo.Creator, "")
                 pd.DefaultPageSettings.Landscape = _document.Settings.Landscape
                 If pd.PrinterSettings.PaperSizes IsNot Nothing Then
-                    Dim paper = pd.PrinterSettings.PaperSizes.Cast(Of PaperSize)().FirstOrDefault(Function(p) p.Kind = _document.Settings.PaperKind)
+                    Dim paper = pd.PrinterSettings.PaperSizes.Cast(Of Printing.PaperSize)().FirstOrDefault(Function(p) p.Kind = _document.Settings.PaperKind)
                     If paper IsNot Nothing Then pd.DefaultPageSettings.PaperSize = paper
                 End If
                 Dim index = 0

@@ -1,6 +1,5 @@
 ' Stand-in for ComponentOne's C1.Win.C1Input.C1TextBox: a Windows Forms TextBox with the members
 ' the program sets.
-Imports System.ComponentModel
 
 Namespace C1.Win.C1Input
 

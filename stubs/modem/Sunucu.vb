@@ -6,12 +6,6 @@
 '
 ' Log lines: "< text" for what it received, "> text" for what it sent; control characters are
 ' written as \r, \n, \xHH and a backslash as \\.
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Text
-Imports System.Text.RegularExpressions
-Imports System.Threading
 
 Public Class Sunucu
     Implements IDisposable

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports CYTATOR
-
 ''' <summary>AnaSayfa, part 2: the logger download, the parking terminal and the two pickers.</summary>
 Public Class AnaSayfaIkiTests
 

@@ -1,8 +1,3 @@
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
-Imports CYTATOR
-Imports CYTATOR.My
-
 ''' <summary>
 ''' Opens AnaSayfa as the program does (SelectFirma, the entry: "DataLogger" unless told otherwise)
 ''' on the stand-in device's port, runs the steps on the open screen and closes the message boxes it

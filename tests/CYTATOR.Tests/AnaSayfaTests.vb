@@ -1,5 +1,3 @@
-Imports CYTATOR
-
 ''' <summary>AnaSayfa, part 1: opening in both modes, closing, meter read, meter programming, digit boxes.</summary>
 Public Class AnaSayfaTests
 

@@ -1,6 +1,3 @@
-Imports CYTATOR
-Imports CYTATOR.My
-
 ''' <summary>
 ''' The stand-in device's port for AnaSayfa's part 1 tests (opened through AnaSayfaAcikken), typing
 ''' into its boxes, and what the system sees of the port.

@@ -1,10 +1,3 @@
-Imports System.Drawing
-Imports System.Globalization
-Imports System.Threading
-Imports C1.C1Preview
-Imports CYTATOR
-Imports CYTATOR.My
-
 ''' <summary>The daily-totals screen, opened from Form1 through SelectFirma as the program does,
 ''' in the Turkish culture the program runs in.</summary>
 Public Class ExcellGunTopTests
@@ -12,17 +5,17 @@ Public Class ExcellGunTopTests
 
     Private ReadOnly dilDosyasi As String = Path.Combine(ProgramKlasoru, "XML", "Dil.xml")
     Private ReadOnly ilkHali As String = File.ReadAllText(dilDosyasi)
-    Private ReadOnly ilkKultur As CultureInfo = Thread.CurrentThread.CurrentCulture
+    Private ReadOnly ilkKultur As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Public Sub New()
-        Thread.CurrentThread.CurrentCulture = New CultureInfo("tr-TR")
+        Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("tr-TR")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         MyProject.Forms.Excell_GunTop = Nothing
         MyProject.Forms.Form1 = Nothing
         File.WriteAllText(dilDosyasi, ilkHali)
-        Thread.CurrentThread.CurrentCulture = ilkKultur
+        Threading.Thread.CurrentThread.CurrentCulture = ilkKultur
     End Sub
 
     ''' <summary>Starts Form1 in the given language, picks the screen in SelectFirma and runs the handler on it.</summary>

@@ -1,7 +1,3 @@
-Imports System.Globalization
-Imports CYTATOR
-Imports NPOI.SS.UserModel
-
 ''' <summary>
 ''' Excell's load stops where it needs the real culture name of a hidden string; the other jobs are
 ''' driven on the screen as it stands behind that stop.

@@ -1,6 +1,3 @@
-Imports CYTATOR
-Imports CYTATOR.My
-
 Public Class Form1Tests
     Implements IDisposable
 

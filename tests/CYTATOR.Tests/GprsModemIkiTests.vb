@@ -1,6 +1,3 @@
-Imports System.Drawing
-Imports CYTATOR
-
 ''' <summary>GprsModem's station import, stop, settings upload and printing.</summary>
 Public Class GprsModemIkiTests
     Implements IDisposable

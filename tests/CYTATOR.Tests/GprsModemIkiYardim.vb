@@ -1,6 +1,3 @@
-Imports CYTATOR
-Imports CYTATOR.My
-
 ''' <summary>
 ''' Opens GprsModem as the program does and catches the dialogs its jobs open. The steps run from
 ''' timers of the screen's own message loop and never pump messages themselves: a nested pump there

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' What a user sees and does on GprsModem that the controls' own methods do not give a test:
 ''' the message boxes shown (on any thread), key presses and mouse clicks.

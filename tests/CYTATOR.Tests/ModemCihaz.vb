@@ -1,5 +1,3 @@
-Imports GprsModemSunucu
-
 ''' <summary>
 ''' Starts the stand-in modem (stubs/modem) on 127.0.0.1 for a test, sends it replies and reads
 ''' its log: what the program sent it and what it answered.

@@ -1,6 +1,3 @@
-Imports CYTATOR
-Imports CYTATOR.My
-
 Public Class ModemDilSecimiTests
 
     Private ReadOnly dosya As String = Path.Combine(ProgramKlasoru, "kaynak070")

@@ -1,5 +1,3 @@
-Imports CYTATOR
-
 ''' <summary>The rules the screens' serial jobs rest on, against the stand-in device at /dev/ttyUSB4.</summary>
 Public Class Rs232Tests
 
