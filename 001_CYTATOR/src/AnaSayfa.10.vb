@@ -94,9 +94,9 @@ Partial Public NotInheritable Class AnaSayfa
                 j = 0
                 k = 0
                 ' Each pass consumes six bytes, so one click reads up to 2001 groups (12006
-                ' bytes). k restarts at 0 on every click, while i carries on from the previous
-                ' click.
-                For j = 0 To 2000 Step 1
+                ' bytes), and no more whole groups than arrived. k restarts at 0 on every click,
+                ' while i carries on from the previous click.
+                For j = 0 To Math.Min(2000, OkunanBytes.Length \ 6 - 1) Step 1
                     Durum(k) = CDec(OkunanBytes(k).ToString)
                     Yazi(k) = OkunanBytes(k).ToString(My.Resources.FFF)
 
@@ -221,7 +221,7 @@ Partial Public NotInheritable Class AnaSayfa
 
         Try
             'Datayı dosyaya aktar
-            Dim MyStream As New FileStream(all, FileMode.OpenOrCreate, FileAccess.Write)
+            Dim MyStream As New FileStream(all, FileMode.Create, FileAccess.Write)
 
             Dim MyStreamWriter As New StreamWriter(MyStream, Encoding.UTF8)
 
@@ -297,8 +297,11 @@ Partial Public NotInheritable Class AnaSayfa
             End Try
             MyStreamWriter.Close()
             MyStream.Close()
-            ' Opens the saved file with the program associated with its extension.
-            Dim yol As Process = Process.Start(all)
+            ' Opens the saved file with the program associated with its extension, where there is one.
+            Try
+                Dim yol As Process = Process.Start(all)
+            Catch ex As Exception
+            End Try
             LabelSonuc.Visible = True
 			LabelDurum.Text = all
             LabelDurum.Visible = True

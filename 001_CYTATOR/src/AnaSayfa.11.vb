@@ -14,7 +14,7 @@ Partial Public NotInheritable Class AnaSayfa
     'dil dosyası
     Dim kmt As DilSecimi
     Dim satirsay As Integer
-    Dim tahsil_id As String
+    Dim tahsil_id As String = "-1"
 
     Private Sub EthernetSifreToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
         PortSeriAlDegistir.Enabled = False

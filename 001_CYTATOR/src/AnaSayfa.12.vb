@@ -24,7 +24,7 @@ Partial Public NotInheritable Class AnaSayfa
         txtM2SetDeger.ReadOnly = True
         txtM3SetDeger.ReadOnly = True
         txtKodSiraNo.ReadOnly = True
-        txtM1SetDeger.ReadOnly = True
+        txtM1Deger.ReadOnly = True
         txtM2Deger.ReadOnly = True
         txtM3Deger.ReadOnly = True
         txtM4Deger.ReadOnly = True
@@ -98,7 +98,7 @@ Partial Public NotInheritable Class AnaSayfa
         strHam = txtM4Deger.Text 'Makine Değerleri
         If strHam = "" Then strHam = ""
         If Len(strHam) = 1 Then strHam = "" & strHam
-        If Len(strHam) = 2 Then strHam = "000000" & strHam
+        If Len(strHam) = 2 Then strHam = "00000" & strHam
         If Len(strHam) = 3 Then strHam = "0000" & strHam
         strV11 = strHam
 
@@ -111,14 +111,14 @@ Partial Public NotInheritable Class AnaSayfa
         If Len(strHam) = 3 Then strHam = "" & strHam
         If Len(strHam) = 4 Then strHam = "" & strHam
         If Len(strHam) = 5 Then strHam = "" & strHam
-        If Len(strHam) = 6 Then strHam = "000000" & strHam
+        If Len(strHam) = 6 Then strHam = "00000" & strHam
         If Len(strHam) = 7 Then strHam = "0000" & strHam
         strV12 = strHam
 
         strHam = txtM2NetKg.Text
         If strHam = "" Then strHam = ""
         If Len(strHam) = 1 Then strHam = "" & strHam
-        If Len(strHam) = 2 Then strHam = "000000" & strHam
+        If Len(strHam) = 2 Then strHam = "00000" & strHam
         If Len(strHam) = 3 Then strHam = "0000" & strHam
         strV13 = strHam
 
@@ -126,7 +126,7 @@ Partial Public NotInheritable Class AnaSayfa
         ' the packet.
         strHam = txtM2Deger.Text 'Makine Değerleri
         If Len(txtM2Deger.Text) = 1 Then strHam = "0000" & txtM2Deger.Text
-        If Len(txtM2Deger.Text) = 0 Then strHam = "000000"
+        If Len(txtM2Deger.Text) = 0 Then strHam = "00000"
 
         strHamV14 = ("ABC")
         If chkM4YonTers.CheckState = CheckState.Checked And chkM5YonTers.CheckState = CheckState.Checked Then strHamV14 = ("EFG")
@@ -223,7 +223,7 @@ Partial Public NotInheritable Class AnaSayfa
             Threading.Thread.Sleep(100)
             sp.Write("dc10ab")
             sp.PurgeBuffer(Rs232.PurgeBuffers.RXClear Or Rs232.PurgeBuffers.TxClear)
-            tmrbekle.Enabled = True
+            tmrbekle.Enabled = False
             tmrMot.Enabled = False
             ' The serial timeout is raised to 30000 ms for the control phase started below.
             sp.Timeout = Integer.Parse("30000")
@@ -232,7 +232,7 @@ Partial Public NotInheritable Class AnaSayfa
             lblM1NetKg.Visible = False
             txtM1NetKgSonuc.Visible = False
             lblM1NetKgBirim.Visible = True
-        ElseIf Mid(txtVeri.Text, 3, 10) = "PARTILO" Then
+        ElseIf Mid(txtVeri.Text, 3, 7) = "PARTILO" Then
             txtSonDeger1.Text = kapak
 
             tmrMot.Enabled = False

@@ -146,7 +146,7 @@ Partial Public NotInheritable Class AnaSayfa
             If Mid(TXSN, 1, 1) = "U" Then
 
                 jj = 0
-                j = 1
+                j = 2
                 TXOK = False
 
                 For jj = 0 To 550
@@ -202,11 +202,12 @@ Partial Public NotInheritable Class AnaSayfa
                 TXTAlgoMod.Text = Mid(TXSN, i, 2)
 
                 ' Two steps skip the two-character algorithm mode. The eight-digit counter
-                ' follows, and CInt needs it to be numeric.
+                ' follows; a run of "U" marks it empty, which counts as 0.
                 i = i + 1
                 i = i + 1
                 TextBox15.Text = Mid(TXSN, i, 8)
-                sayacDegeri = CInt(TextBox15.Text)
+                If TextBox15.Text = "UUUUUUUU" Then TextBox15.Text = Nothing
+                sayacDegeri = Val(TextBox15.Text)
 
                 ' Val reads the leading number of the text. Example: text "2" and counter
                 ' "00000150" give "300", then the unit text is appended.

@@ -6,7 +6,8 @@ Public Class AnaSayfaIkiTests
     <Fact>
     Public Sub Kayitci_bloklari_okunur_ve_metin_dosyasina_yazilir()
         Dim dosya = Path.GetFullPath("LOG_CYT1A_120523.txt")
-        File.Delete(dosya)
+        ' A longer file from an earlier download of the same name is replaced whole.
+        File.WriteAllLines(dosya, Enumerable.Repeat("eski satır", 20))
         Using cihaz As New SeriCihaz(No, "RR => \x0C\x05\x17\x0A\x1E\x07\x0C\x05\x17\x0B\x00\x03\x7C\x00\x00\x00\x00\x00", "HH1 => <SDL>")
             AnaSayfaAcikken(No,
                 Sub(f)
@@ -31,6 +32,8 @@ Public Class AnaSayfaIkiTests
                     Bekle(500)
                     f.ButtonSonlandir.PerformClick()
                     Assert.Equal(f.ProgressBarOkuma.Maximum, f.ProgressBarOkuma.Value)
+                    ' No program opens the file here; the screen still names it.
+                    Assert.Equal("LOG_CYT1A_120523.txt", f.LabelDurum.Text)
                 End Sub)
         End Using
         Assert.Equal({"LOG_CYT1A_120523_bilgi.txt", "42", "DSİ", "CYT", "1A", "12.05.2023", "12.05.23",
@@ -59,9 +62,9 @@ Public Class AnaSayfaIkiTests
     End Sub
 
     <Fact>
-    Public Sub Bitmeyen_kisa_tampon_port_hatasi_gosterir()
+    Public Sub Bitmeyen_kisa_tampon_eksik_veri_bildirir()
         Dim mesajlar As List(Of String)
-        Using cihaz As New SeriCihaz(No, "RR => \x0C\x05\x17")
+        Using cihaz As New SeriCihaz(No, "RR => \x0C\x05\x17\x0A\x1E\x07\x0C\x05\x17")
             mesajlar = AnaSayfaAcikken(No,
                 Sub(f)
                     SekmesiniGoster(f.ButtonStart)
@@ -72,13 +75,14 @@ Public Class AnaSayfaIkiTests
                     Assert.True(f.ButtonSonlandir.Enabled)
                 End Sub)
         End Using
-        Assert.Equal({"Bağlantı hatası. Aktif COM port: " & vbLf & "Cihazdan cevap alınamadı."}, mesajlar.ToArray())
+        Assert.Equal({"Veri eksik geldi."}, mesajlar.ToArray())
     End Sub
 
     <Fact>
     Public Sub Park_terminali_komutlari_gonderir_ve_liste_satiri_silinir()
+        Dim mesajlar As List(Of String)
         Using cihaz As New SeriCihaz(No)
-            AnaSayfaAcikken(No,
+            mesajlar = AnaSayfaAcikken(No,
                 Sub(f)
                     SekmesiniGoster(f.BtnPortAc)
                     f.BtnPortAc.PerformClick()
@@ -98,6 +102,9 @@ Public Class AnaSayfaIkiTests
                     f.DataGridView.Rows.Add("1", "A1", "34AB1")
                     f.DataGridView.Rows.Add("2", "A2", "34AB2")
                     f.DataGridView.Rows.Add("3", "A3", "34AB3")
+                    ' Delete before any row was picked removes nothing.
+                    f.UrunListesiToolStripMenuItem.PerformClick()
+                    Assert.Equal(4, f.DataGridView.Rows.Count)
                     GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.DataGridView, {New DataGridViewCellEventArgs(1, 1)})
                     Assert.Equal("A2", f.ParkYeri.Text)
                     Assert.Equal("34AB2", f.PlakaNo.Text)
@@ -107,6 +114,7 @@ Public Class AnaSayfaIkiTests
                     Assert.Equal({1, 2}, kalan.Select(Function(r) CInt(r.Cells("STsNo").Value)).ToArray())
                 End Sub)
         End Using
+        Assert.Equal({"Satır silinemedi."}, mesajlar.ToArray())
     End Sub
 
     <Fact>

@@ -97,6 +97,22 @@ Public Class AnaSayfaTests
     End Sub
 
     <Fact>
+    Public Sub Sayac_okuma_bos_sayac_alanini_gecer()
+        Dim alanlar = ""
+        Using cihaz As New SeriCihaz(AnaSayfaYardim.No, "RCV => " & Dokum.Replace("A1" & "00000150", "A1" & "UUUUUUUU"))
+            AnaSayfaAcikken(AnaSayfaYardim.No,
+                Sub(a)
+                    a.Table_Para.SelectedTab = a.Table_Para.TabPages("sayfaSayac")
+                    Bekle(100)
+                    a.BtnSayacOku.PerformClick()
+                    Bekle(2000)
+                    alanlar = String.Join("|", a.TextBox15.Text, a.TextBox100.Text, a.Label201.Text)
+                End Sub)
+        End Using
+        Assert.Equal("|0003|15-12-26-10-30", alanlar)
+    End Sub
+
+    <Fact>
     Public Sub Sayac_okuma_hata_kodunun_mesajini_gosterir()
         Dim cihazAlani = "x"
         Using cihaz As New SeriCihaz(AnaSayfaYardim.No, "RCV => 5557123")

@@ -31,8 +31,8 @@ Public Class AnaSayfaYmbTests
                     f.txtKodSiraNo.Text = "12"
                     f.txtM1SetDeger.Text = "100"
                     f.txtM2SetDeger.Text = "200"
-                    f.txtM2Deger.Text = "5"
-                    f.txtM2NetKg.Text = "7"
+                    f.txtM2Deger.Text = ""
+                    f.txtM2NetKg.Text = "12"
                     f.txtM3SetDeger.Text = "300"
                     f.txtM3Deger.Text = "30"
                     f.txtM4Deger.Text = "45"
@@ -56,10 +56,11 @@ Public Class AnaSayfaYmbTests
                                 f.txtM2NetKg.ReadOnly, f.txtM3NetKg.ReadOnly}
                 End Sub)
             Assert.Equal({False, True}, secenek)
-            ' M2, M4/M5 direction, M4, M5, M3, count, M1 net kg (empty), weight, wipes, code, M1 set,
+            ' M2 (empty), M4/M5 direction, M4, M5, M3, count, M1 net kg (empty), weight, wipes, code, M1 set,
             ' M1 value (empty), M2 set, M3 set, M2 net kg, the weight-only mark, M2/M3 and M4/M5 direction.
-            Assert.EndsWith("con01500" & "start1011dc10ab" & "00005" & "EFC" & "00000045" & "000000123456" & "301111" & "251111" &
-                            "00001111" & "5001111" & "31111" & "121111" & "1001111" & "00001111" & "2001111" & "3001111" & "7" & "2" &
+            ' A padded field keeps its width whatever the number of digits typed.
+            Assert.EndsWith("con01500" & "start1011dc10ab" & "00000" & "EFC" & "0000045" & "00000123456" & "301111" & "251111" &
+                            "00001111" & "5001111" & "31111" & "121111" & "1001111" & "00001111" & "2001111" & "3001111" & "0000012" & "2" &
                             "EOG" & "EFC", gelen)
             Assert.True(gorunurdu)
             Assert.False(gorunur)
