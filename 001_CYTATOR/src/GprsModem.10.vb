@@ -114,15 +114,18 @@ Partial Public NotInheritable Class GprsModem
                 sw.Close()
                 TXTFile.Close()
                 Dim smessage As MsgBoxResult = MsgBox(_dilsecimi.Msg15, MsgBoxStyle.Exclamation)
+                Exit Sub
             End Try
 
             ' writer와 stream을 종료한다.
             sw.Close()
             TXTFile.Close()
             ' 파일 열기
-            Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(TXTYol)
-            ' These flags are only set, and the file only sent, when nothing in the outer block
-            ' threw.
+            Try
+                Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(TXTYol)
+            Catch ex As Exception
+            End Try
+            ' These flags are only set, and the file only sent, when the file was written whole.
             DosyaYazıldı = True
             XMLGonder(TXTYol)
             IslemDurum = True

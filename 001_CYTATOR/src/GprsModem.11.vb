@@ -37,7 +37,7 @@ Partial Public NotInheritable Class GprsModem
         TelYukleLabel4.ReadOnly = True
         txttel2ifaLabel.ReadOnly = True
         YukleIpTextBox.ReadOnly = True
-        Telyukle2Label.ReadOnly = True
+        txttel12ifaLabel.ReadOnly = True
         TelYukleLabel4.ReadOnly = True
         YukleKullaniciTextBox.ReadOnly = True
         YuklePortTextBox.ReadOnly = True

@@ -22,7 +22,10 @@ Partial Public NotInheritable Class GprsModem
                     recBytes = ModemSocket.Receive(bytes)
                     toplam_rec = Val(toplam_rec) + Val(recBytes)
                 Catch ex As Exception
+                    Exit Sub
                 End Try
+                ' No bytes: the modem closed the connection.
+                If recBytes = 0 Then Exit Sub
 
                 data = Encoding.ASCII.GetString(bytes, 0, recBytes)
                 veri_kesme = 0
@@ -68,6 +71,7 @@ Partial Public NotInheritable Class GprsModem
                                 recBytes = ModemSocket.Receive(bytes)
                                 toplam_rec = Val(toplam_rec) + Val(recBytes)
                             Catch ex As Exception
+                                Exit Sub
                             End Try
                             data = Encoding.ASCII.GetString(bytes, 0, recBytes)
                             Me.TeleMesaj(toplam_rec)
@@ -90,6 +94,7 @@ Partial Public NotInheritable Class GprsModem
                                     recBytes = ModemSocket.Receive(bytes)
                                     toplam_rec = Val(toplam_rec) + Val(recBytes)
                                 Catch ex As Exception
+                                    Exit Sub
                                 End Try
                                 data = Encoding.ASCII.GetString(bytes, 0, recBytes)
                                 Me.TeleMesaj(toplam_rec)
@@ -112,6 +117,7 @@ Partial Public NotInheritable Class GprsModem
                                         recBytes = ModemSocket.Receive(bytes)
                                         toplam_rec = Val(toplam_rec) + Val(recBytes)
                                     Catch ex As Exception
+                                        Exit Sub
                                     End Try
                                     data = Encoding.ASCII.GetString(bytes, 0, recBytes)
                                     Me.TeleMesaj(toplam_rec)
@@ -214,13 +220,13 @@ L1:
                     End Try
                 End If
 
-                If Mid(data, 1, 10) = Chr(65) & Chr(78) & Chr(83) & Chr(87) & Chr(69) & Chr(82) & Chr(32) Then
+                If Mid(data, 1, 7) = Chr(65) & Chr(78) & Chr(83) & Chr(87) & Chr(69) & Chr(82) & Chr(32) Then
                     sonuc_sayaci = 0
                     gelen_sonuc = False
                     MsgBox(Dil.Msg22, MsgBoxStyle.Information)
                 End If
 
-                If Mid(data, 1, 8) = Chr(65) & Chr(84) & Chr(68) & Chr(73) & Chr(83) & Chr(67) Then
+                If Mid(data, 1, 6) = Chr(65) & Chr(84) & Chr(68) & Chr(73) & Chr(83) & Chr(67) Then
                     If msg_ok = True Then
                         sonuc_sayaci = 0
                         gelen_sonuc = False
@@ -772,7 +778,7 @@ L1:
                     MsgBox(Dil.Msg9, vbInformation)
                 End If
 
-                If Mid(data, 1, 6) = Chr(70) & Chr(77) & Chr(84) & Chr(32) & Chr(111) Then
+                If Mid(data, 1, 5) = Chr(70) & Chr(77) & Chr(84) & Chr(32) & Chr(111) Then
                     sonuc_sayaci = 0
                     gelen_sonuc = False
                     Me.CWindow(True)

@@ -177,7 +177,7 @@ Partial Public Class GprsModem
                 KommTime = "0" & txtModemIp.Text
             End If
             If Len(txtModemIp.Text) = 3 Then
-                KommTime = "0" & txtModemIp.Text
+                KommTime = txtModemIp.Text
             End If
             ' One or two characters are padded to three with zeros, e.g. "5" becomes "005" and
             ' "42" becomes "042"; longer text passes unchanged.
@@ -321,9 +321,9 @@ Partial Public Class GprsModem
                 ' A failed send stops the sequence partway, so the device may hold only the
                 ' leading fields.
                 Dim mesaj1 As MsgBoxResult = MsgBox(Dil.Msg13, vbExclamation)
+                Return
             End Try
-            ' The fields are locked after the catch, so they lock whether or not sending
-            ' succeeded.
+            ' The fields are locked only after the whole sequence went out.
             txtClientIp.ReadOnly = True
             txtNetMask.ReadOnly = True
             txtClientGwIP.ReadOnly = True

@@ -143,6 +143,8 @@ Partial Public NotInheritable Class GprsModem
 
         Catch soe As Exception
             BaslikYaz(mesaj12)
+            ModemSocket.Close()
+            Buton_Kurulum.Enabled = True
         End Try
     End Sub
 
@@ -349,9 +351,8 @@ Partial Public NotInheritable Class GprsModem
     End Sub
 
     Private Sub TumMiktarGuncelle(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' Expects whole-number text within Integer range; CInt throws on empty or non-numeric
-        ' text.
-        TumMiktar = CInt(txt_miktar.Text)
+        ' Val reads the leading number of the text; empty or non-numeric text gives 0.
+        TumMiktar = Val(txt_miktar.Text)
     End Sub
 
 

@@ -82,6 +82,7 @@ Partial Public Class GprsModem
         If Text_UrlAddress.Text = Nothing And Text_GsmPasswd.Text = Nothing Then
             Dim result As MsgBoxResult
             result = MsgBox(portbirlestir, MsgBoxStyle.Information)
+            Buton_Kurulum.Enabled = True
             Exit Sub
         End If
         link = CInt(SelectedRowIndex)
@@ -92,13 +93,14 @@ Partial Public Class GprsModem
         Catch
             GprsModem_Information_Output(gsmbirlestir)
             ModemKapat()
+            Buton_Kurulum.Enabled = True
             Exit Sub
         End Try
     End Sub
     Public Sub ModemKapat()
         Try
-            ' Both directions are shut down before the socket is closed.
-            ModemSocket.Shutdown(System.Net.Sockets.SocketShutdown.Both)
+            ' Both directions of a connected socket are shut down before the socket is closed.
+            If ModemSocket.Connected Then ModemSocket.Shutdown(System.Net.Sockets.SocketShutdown.Both)
             ModemSocket.Close()
             th.Abort()
         Catch

@@ -70,14 +70,21 @@ Public Class GprsModemTests
     End Sub
 
     <Fact>
-    Public Sub Bos_istasyon_adresi_ve_sifresiyle_baglanmaz()
+    Public Sub Bos_istasyon_adresi_ve_sifresiyle_baglanmaz_kurulum_yeniden_denenir()
         Using modem As New ModemCihaz(47081), kutular As New Mesajlar()
+            Dim sonuc As Object() = Nothing
             Ac(Sub(g)
                    g.txt_IP.Text = "127.0.0.1"
                    g.txt_PORT.Text = CStr(modem.Port)
                    g.Buton_Kurulum.PerformClick()
-                   Assert.False(g.Buton_Kurulum.Enabled)
+                   Dim bosta = g.Buton_Kurulum.Enabled
+                   ' A port where nothing listens: the connection fails.
+                   g.txt_PORT.Text = CStr(modem.Port + 90)
+                   g.Text_UrlAddress.Text = "1234"
+                   g.Buton_Kurulum.PerformClick()
+                   sonuc = {bosta, g.Buton_Kurulum.Enabled, g.Text}
                End Sub)
+            Assert.Equal(New Object() {True, True, "Modeme bağlanılamadı."}, sonuc)
             Assert.Equal({"İstasyon adresi ve şifresi girilmedi."}, kutular.Metinler)
             Assert.Equal(0, modem.BagliIstemci)
             Assert.DoesNotContain("< ", modem.Log())
@@ -102,6 +109,13 @@ Public Class GprsModemTests
                    Assert.True(kutular.Bekle(d.Msg24))
                    modem.Gonder(cerceve)
                    Assert.True(kutular.Bekle(d.Msg11))
+                   ' Replies that go on after their keyword.
+                   modem.Gonder("ANSWER 1\r\n")
+                   Assert.True(kutular.Bekle(d.Msg22))
+                   modem.Gonder("ATDISCONNECT\r\n")
+                   Assert.True(kutular.Bekle(d.Msg8))
+                   modem.Gonder("FMT ok\r\n")
+                   Assert.True(kutular.Bekle(d.Msg10))
                    alanlar = {g.txtSno.Text, g.txtSsure.Text, g.txtSesik.Text, g.txtSisik.Text, g.txtSseri.Text, g.txtBaud.Text,
                               g.tumlimit.Text, g.txtSayicalis.Text, g.txtToplamLimit.Text, g.txtCarektor1.Text, g.txtTsetupmsn.Text,
                               g.txtClfotmsn.Text, g.txtZamanBilgisi1.Text, g.txtZamanBilgisi2.Text, g.txtOhsure.Text, g.txtOsure.Text,
@@ -117,9 +131,30 @@ Public Class GprsModemTests
     End Sub
 
     <Fact>
+    Public Sub Modem_baglantiyi_kapatinca_alma_biter()
+        Dim dinleyici As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        dinleyici.Start()
+        Dim bitti As Boolean
+        Ac(Sub(g)
+               g.txt_IP.Text = "127.0.0.1"
+               g.txt_PORT.Text = CStr(CType(dinleyici.LocalEndpoint, Net.IPEndPoint).Port)
+               g.Text_UrlAddress.Text = "1234"
+               g.Buton_Kurulum.PerformClick()
+               Dim modem = dinleyici.AcceptSocket()
+               modem.Send(System.Text.Encoding.ASCII.GetBytes("OK" & vbCrLf))
+               Bekle(500)
+               modem.Close()
+               bitti = Olana(Function() Not g.th.IsAlive, 3000)
+           End Sub)
+        dinleyici.Stop()
+        Assert.True(bitti)
+    End Sub
+
+    <Fact>
     Public Sub Dugmelerin_modem_komutlari_yazildigi_gibi_gider()
         Using modem As New ModemCihaz(47083)
             Dim kodHatasi As String = Nothing
+            Dim miktarHatasi As Exception = Nothing
             Ac(Sub(g)
                    Baglan(g, modem)
                    g.TabMenu.SelectedTab = g.Modem1
@@ -140,11 +175,15 @@ Public Class GprsModemTests
                    Yaz(g.txt_nufus_kodu, "12x34")
                    Assert.Equal("1234", g.txt_nufus_kodu.Text)
                    Assert.False(g.btn_list.Enabled)
+                   g.txt_miktar.Text = "12"
+                   miktarHatasi = Record.Exception(Sub() g.txt_miktar.Text = "")
                    FareTikla(g.GprsGonder)
                    Assert.False(g.GprsGonder.Enabled)
                    Assert.True(modem.Bekle("AT+CMGS=""""" & vbCr))
                End Sub)
             Assert.Equal(d.Hata3, kodHatasi)
+            ' Clearing the amount box is no error.
+            Assert.Null(miktarHatasi)
             Assert.Equal("ATS0=2" & vbCrLf & "AT+CFUN=1""superline2g""90555000000036304AT+CGDCONT=1,IP," & vbCrLf &
                          "AT#SGACT=1,1" & vbCrLf & "AT#SD=1,0,80,""www.ptt.gov.tr""" & vbCrLf &
                          "ATS0=2" & vbCrLf & "ATD05321112233" & vbCrLf &
@@ -166,7 +205,7 @@ Public Class GprsModemTests
                    g.txtClientGwIP.Text = "1"
                    g.txtNetMask.Text = "25"
                    g.txtClientIp.Text = "255"
-                   g.txtModemIp.Text = "7"
+                   g.txtModemIp.Text = "123"
                    g.txtAddress.Text = "ABC"
                    g.cmbMode.Text = "1"
                    zaman = Now
@@ -176,7 +215,7 @@ Public Class GprsModemTests
                    Assert.False(g.txtAddr.Visible)
                End Sub)
             Dim tarih = zaman.ToString("ddMMyyHHmm")
-            Assert.Equal("exitIPEKSMG1234007001025255ABC'1" & tarih & zaman.ToString("ss") & "0" & CInt(zaman.DayOfWeek) & "0exit",
+            Assert.Equal("exitIPEKSMG1234123001025255ABC'1" & tarih & zaman.ToString("ss") & "0" & CInt(zaman.DayOfWeek) & "0exit",
                          modem.Alinan().Substring(("AT#SGACT=1,1" & vbCrLf & "AT" & vbCrLf).Length))
         End Using
     End Sub
