@@ -22,15 +22,20 @@ Public NotInheritable Class DirectoryTreeview
         ' FullPath joins node texts from the drive root down with PathSeparator.
         Dim directory As New DirectoryInfo(parentNode.FullPath)
 
-        For Each subDirectory As DirectoryInfo In directory.GetDirectories()
-            'add this information to the child node
-            Dim subChildNode As New TreeNode(subDirectory.Name)
-            Dim i As Integer = parentNode.Nodes.Add(subChildNode)
+        ' A drive that is not ready, or a folder that cannot be read or is gone, is left empty.
+        Try
+            For Each subDirectory As DirectoryInfo In directory.GetDirectories()
+                'add this information to the child node
+                Dim subChildNode As New TreeNode(subDirectory.Name)
+                Dim i As Integer = parentNode.Nodes.Add(subChildNode)
 
-            ' The placeholder child gives the folder an expand glyph before its subfolders are
-            ' read; OnBeforeExpand swaps it for the real list.
-            Dim n As TreeNode = subChildNode.Nodes.Add("Loading...")
-        Next
+                ' The placeholder child gives the folder an expand glyph before its subfolders are
+                ' read; OnBeforeExpand swaps it for the real list.
+                Dim n As TreeNode = subChildNode.Nodes.Add("Loading...")
+            Next
+        Catch ex As UnauthorizedAccessException
+        Catch ex As IOException
+        End Try
     End Sub
 
     Protected Overrides Sub OnBeforeExpand(ByVal e As TreeViewCancelEventArgs)

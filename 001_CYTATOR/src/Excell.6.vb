@@ -406,6 +406,7 @@ Partial Public Class Excell
                             sumRow = sumRow + sumCol
                             sumCol = 0
                         Catch ex As Exception
+                            sumCol = 0
                             Dim msg As MsgBoxResult = MsgBox(ex.Message)
                         End Try
                     End If
@@ -541,6 +542,7 @@ Partial Public Class Excell
                             sumRow = sumRow + sumCol
                             sumCol = 0
                         Catch ex As Exception
+                            sumCol = 0
                             Dim msg As MsgBoxResult = MsgBox(ex.Message)
                         End Try
                     End If
@@ -895,8 +897,8 @@ Partial Public Class Excell
             chart.ChartArea.AxisY.Text = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(10).Value
             chart.ChartArea.AxisX.Min = 0.5
             chart.ChartArea.AxisX.Max = 12.5
-            chart.ChartArea.AxisX.AutoMax = True
-            chart.ChartArea.AxisX.AutoMin = True
+            chart.ChartArea.AxisX.AutoMax = False
+            chart.ChartArea.AxisX.AutoMin = False
             chart.ChartArea.AxisX.AutoMajor = False
             chart.ChartArea.AxisX.UnitMajor = 1
             chart.ChartArea.AxisX.UnitMinor = 0.5
@@ -951,12 +953,15 @@ Partial Public Class Excell
         End If
         ' The saved file is opened with the program Windows links to its extension.
         If chkOpenFile.Checked Then
-            If rbXls.Checked Then
-                Process.Start(txtFolder.Tag & "\" & gridReport(gridReport.Selection.r1, 0) & ".xls")
-            End If
-            If rbXlsx.Checked Then
-                Process.Start(txtFolder.Tag & "\" & gridReport(gridReport.Selection.r1, 0) & ".xlsx")
-            End If
+            Try
+                If rbXls.Checked Then
+                    Process.Start(txtFolder.Tag & "\" & gridReport(gridReport.Selection.r1, 0) & ".xls")
+                End If
+                If rbXlsx.Checked Then
+                    Process.Start(txtFolder.Tag & "\" & gridReport(gridReport.Selection.r1, 0) & ".xlsx")
+                End If
+            Catch ex As Exception
+            End Try
         End If
         ' Controls are turned back on and the waiting display is hidden before the export thread
         ' is ended.

@@ -48,7 +48,7 @@ Partial Public Class Excell
 
         c1ChartSheet.ChartGroups.ChartGroupsCollection(0).ChartData.SeriesList.Add(ser)
 
-        If Type2dRadioMnu.Checked = True Then
+        If Type3dRadioMnu.Checked = True Then
             c1ChartSheet.ChartGroups.ChartGroupsCollection(0).ChartType = C1.Win.C1Chart.Chart2DTypeEnum.Bar
             c1ChartSheet.ChartGroups.ChartGroupsCollection(0).Use3D = True
             c1ChartSheet.ChartArea.PlotArea.View3D.Depth = 4
@@ -59,7 +59,7 @@ Partial Public Class Excell
 
         ' This check is separate from the one above. If neither item is checked, the chart type
         ' from the previous call stays in place.
-        If Type3dRadioMnu.Checked = True Then
+        If Type2dRadioMnu.Checked = True Then
             c1ChartSheet.ChartGroups.ChartGroupsCollection(0).ChartType = C1.Win.C1Chart.Chart2DTypeEnum.XYPlot
             c1ChartSheet.ChartGroups.ChartGroupsCollection(0).Use3D = False
             c1ChartSheet.ChartGroups.ChartGroupsCollection(0).ChartData.SeriesList(0).LineStyle.Pattern = C1.Win.C1Chart.LinePatternEnum.Solid
@@ -75,8 +75,8 @@ Partial Public Class Excell
         c1ChartSheet.ChartArea.AxisY.Text = CStr(PLSheet.Elements("Header").Elements(LCase(PLSheet.Elements("Layout").Elements("ColumnName").Value.ToString())).Elements("Caption").ElementAtOrDefault(10).Value)
         c1ChartSheet.ChartArea.AxisX.Min = 0.5
         c1ChartSheet.ChartArea.AxisX.Max = 12.5
-        c1ChartSheet.ChartArea.AxisX.AutoMax = True
-        c1ChartSheet.ChartArea.AxisX.AutoMin = True
+        c1ChartSheet.ChartArea.AxisX.AutoMax = False
+        c1ChartSheet.ChartArea.AxisX.AutoMin = False
         ' AutoMajor must be off, or the chart picks its own interval and ignores UnitMajor, which
         ' gives one tick per month.
         c1ChartSheet.ChartArea.AxisX.AutoMajor = False

@@ -656,10 +656,10 @@ Partial Class Excell
         Me.Type2dRadioMnu.Checked = True
         Me.Type2dRadioMnu.CheckOnClick = True
         Me.Type2dRadioMnu.Name = "Type2dRadioMnu"
-        Me.Type2dRadioMnu.Text = "Çubuk"
+        Me.Type2dRadioMnu.Text = "2B Çizgi"
         Me.Type3dRadioMnu.CheckOnClick = True
         Me.Type3dRadioMnu.Name = "Type3dRadioMnu"
-        Me.Type3dRadioMnu.Text = "Çizgi"
+        Me.Type3dRadioMnu.Text = "3B Çubuk"
         Me.ViewCodeMnu.Name = "ViewCodeMnu"
         Me.ViewCodeMnu.Text = "Kodu Göster"
         Me.TxtDataSeries.Color1 = System.Drawing.Color.White

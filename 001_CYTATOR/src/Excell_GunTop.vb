@@ -52,10 +52,9 @@ Public NotInheritable Class Excell_GunTop
 
                         Exc_DayFlx.Rows.Count += 1
                         For tikla = 0 To SatirAdeti - 1 Step +1
-                            ' Dots become commas before the string is implicitly converted to
-                            ' Decimal, so this relies on a comma-decimal culture: "12.50" becomes
-                            ' "12,50", read as 12.5.
-                            GnTop = (GnTop + Replace(DayPara.Element("tarih").Elements("yil")(i3).Elements("ay")(i2).Elements("gun")(i1).Elements("degerler")(tikla).Value, ".", ",", 1, -1))
+                            ' The values are written with a decimal point and read so in every
+                            ' culture: "12.50" is 12.5.
+                            GnTop = (GnTop + Double.Parse(DayPara.Element("tarih").Elements("yil")(i3).Elements("ay")(i2).Elements("gun")(i1).Elements("degerler")(tikla).Value, Globalization.CultureInfo.InvariantCulture))
                         Next
                         Exc_DayFlx(i, 0) = i
                         Exc_DayFlx(i, 1) = i1 & "." & i2 & "." & DayPara.<tarih>.<yil>(i3).Nodes.OfType(Of XText).First.Value
@@ -65,6 +64,8 @@ Public NotInheritable Class Excell_GunTop
                         GnTop = 0
 
                     Catch ex As Exception
+                        GnTop = 0
+                        Exc_DayFlx.Rows.Count -= 1
                         MsgBox(ex.Message)
                     End Try
 sonra:

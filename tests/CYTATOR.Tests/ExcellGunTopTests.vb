@@ -39,6 +39,8 @@ Public Class ExcellGunTopTests
 
     <Fact>
     Public Sub Gunler_toplamlariyla_secilen_dilde_listelenir()
+        ' In English, and in a culture whose decimal separator is a point.
+        Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
         Dim satirlar As New List(Of String)
         Dim baslik As String = Nothing, yazdir As Boolean = True
         Ac(1, Sub(g)
@@ -50,8 +52,8 @@ Public Class ExcellGunTopTests
               End Sub)
         Assert.Equal("Daily Totals", baslik)
         Assert.False(yazdir)
-        Assert.Equal({"|Day|Total", "1|5.1.2026|19,75", "2|6.1.2026|3", "3|9.1.2026|26", "4|14.1.2026|8,75",
-                      "5|2.2.2026|17,5", "6|3.2.2026|6,6", "7|17.2.2026|11,11"}, satirlar.ToArray())
+        Assert.Equal({"|Day|Total", "1|5.1.2026|19.75", "2|6.1.2026|3", "3|9.1.2026|26", "4|14.1.2026|8.75",
+                      "5|2.2.2026|17.5", "6|3.2.2026|6.6", "7|17.2.2026|11.11"}, satirlar.ToArray())
     End Sub
 
     <Fact>

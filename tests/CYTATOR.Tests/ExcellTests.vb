@@ -194,19 +194,35 @@ Public Class ExcellTests
         For i = 0 To 11
             Assert.InRange(seri.Y(i), i + 1, 2 * (i + 1))
         Next
-        Assert.Equal(C1.Win.C1Chart.Chart2DTypeEnum.Bar, grup.ChartType)
+        ' The 2D item (checked at start) draws a flat line with diamonds, the 3D item 3D bars.
+        Assert.Equal(C1.Win.C1Chart.Chart2DTypeEnum.XYPlot, grup.ChartType)
+        Assert.False(grup.Use3D)
+        Assert.Equal(C1.Win.C1Chart.SymbolShapeEnum.Diamond, grup.ChartData.SeriesList(0).SymbolStyle.Shape)
         Assert.Equal("Ay", f.c1ChartSheet.ChartArea.AxisX.Text)
 
         f.Type2dRadioMnu.Checked = False
         f.Type3dRadioMnu.Checked = True
         f.GPL.PerformClick()
-        Assert.Equal(C1.Win.C1Chart.Chart2DTypeEnum.XYPlot, grup.ChartType)
-        Assert.Equal(C1.Win.C1Chart.SymbolShapeEnum.Diamond, grup.ChartData.SeriesList(0).SymbolStyle.Shape)
+        Assert.Equal(C1.Win.C1Chart.Chart2DTypeEnum.Bar, grup.ChartType)
+        Assert.True(grup.Use3D)
 
         Dim kod As String = Nothing
         Acilinca(Of KodPenceresi)(Sub(k) kod = k.Kod.Text)
         f.ViewCodeMnu.PerformClick()
         Assert.Equal(XElement.Load(Path.Combine(ProgramKlasoru, "XML", "Grafik.xml")).ToString(), kod)
+    End Sub
+
+    <Fact>
+    Public Sub Klasor_agaci_kaybolan_klasoru_acarken_bos_birakir()
+        Dim silinen = Path.Combine(klasor, "silinen")
+        Directory.CreateDirectory(Path.Combine(silinen, "alt"))
+        Using agac As New DirectoryTreeview
+            Dim dugum = agac.Nodes.Add(silinen)
+            dugum.Nodes.Add("Loading...")
+            Directory.Delete(silinen, True)
+            dugum.Expand()
+            Assert.Empty(dugum.Nodes)
+        End Using
     End Sub
 
     <Fact>
