@@ -101,21 +101,12 @@ Public Class GprsModemTests
             Dim isaretler As Boolean() = Nothing
             Ac(Sub(g)
                    Baglan(g, modem)
-                   modem.Gonder("TWU.")
-                   Assert.True(kutular.Bekle(d.Msg16))
-                   modem.Gonder("SEQ")
-                   Assert.True(kutular.Bekle(d.Msg21))
-                   modem.Gonder("\x15")
-                   Assert.True(kutular.Bekle(d.Msg24))
-                   modem.Gonder(cerceve)
-                   Assert.True(kutular.Bekle(d.Msg11))
-                   ' Replies that go on after their keyword.
-                   modem.Gonder("ANSWER 1\r\n")
-                   Assert.True(kutular.Bekle(d.Msg22))
-                   modem.Gonder("ATDISCONNECT\r\n")
-                   Assert.True(kutular.Bekle(d.Msg8))
-                   modem.Gonder("FMT ok\r\n")
-                   Assert.True(kutular.Bekle(d.Msg10))
+                   ' Each reply and the message it brings; the last three go on after their keyword.
+                   For Each yanit In {("TWU.", d.Msg16), ("SEQ", d.Msg21), ("\x15", d.Msg24), (cerceve, d.Msg11),
+                                      ("ANSWER 1\r\n", d.Msg22), ("ATDISCONNECT\r\n", d.Msg8), ("FMT ok\r\n", d.Msg10)}
+                       modem.Gonder(yanit.Item1)
+                       Assert.True(kutular.Bekle(yanit.Item2), yanit.Item1)
+                   Next
                    alanlar = {g.txtSno.Text, g.txtSsure.Text, g.txtSesik.Text, g.txtSisik.Text, g.txtSseri.Text, g.txtBaud.Text,
                               g.tumlimit.Text, g.txtSayicalis.Text, g.txtToplamLimit.Text, g.txtCarektor1.Text, g.txtTsetupmsn.Text,
                               g.txtClfotmsn.Text, g.txtZamanBilgisi1.Text, g.txtZamanBilgisi2.Text, g.txtOhsure.Text, g.txtOsure.Text,
