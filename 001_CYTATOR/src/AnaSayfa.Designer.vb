@@ -43,7 +43,7 @@ Partial Class AnaSayfa
     Friend WithEvents btn_YurtDisi As System.Windows.Forms.Button
     Friend WithEvents btn_KelimeBilgi As System.Windows.Forms.Button
     Friend WithEvents lbl_KotuSozluk As System.Windows.Forms.Label
-    ' Controls and components that AnaSayfa.3, .4, .5, .6 and .9 use.
+    ' Controls and components of opening and closing, the port, meter reading and programming, and the boxes.
     Friend WithEvents Timer6 As System.Windows.Forms.Timer
     Friend WithEvents ALINANVERI As System.Windows.Forms.Timer
     Friend WithEvents radrcvcont As System.Windows.Forms.Timer
@@ -297,7 +297,7 @@ Partial Class AnaSayfa
     Friend WithEvents Kontrol97 As System.Windows.Forms.Label
     Friend WithEvents Kontrol17b As System.Windows.Forms.Label
     Friend WithEvents Kontrol19b As System.Windows.Forms.Label
-    ' AnaSayfa.7, .8, .10, .11
+    ' Month and price-list choice, the logger download and the parking terminal.
     Friend WithEvents TextBoxDeviceNo As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxOwner As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxPrName As System.Windows.Forms.TextBox
@@ -381,7 +381,7 @@ Partial Class AnaSayfa
     Friend WithEvents Kontrol50b As System.Windows.Forms.Label
     Friend WithEvents KontrolTL As System.Windows.Forms.Label
     Friend WithEvents Tablo As System.Windows.Forms.DataGridView
-    ' AnaSayfa.12, .13
+    ' YMB run, calibration, label printing and the analysis grid.
     Friend WithEvents cmdBaslat As System.Windows.Forms.Button
     Friend WithEvents cmdDurdur As System.Windows.Forms.Button
     Friend WithEvents chkOtoYMBfirin As System.Windows.Forms.CheckBox
@@ -1904,7 +1904,7 @@ Partial Class AnaSayfa
         AddHandler Me.TmrVeriAl.Tick, AddressOf Me.TX
         AddHandler Me.params_rcvparams_btn.Tick, Sub() Portverisi()
         Me.Controls.Add(Me.Table_Para)
-        ' AnaSayfa.7, .8, .10, .11
+        ' Month and price-list choice, the logger download and the parking terminal.
         Dim sayfaKayitci As New System.Windows.Forms.TabPage()
         Dim sayfaSecim As New System.Windows.Forms.TabPage()
         Dim sayfaTerminal As New System.Windows.Forms.TabPage()
@@ -2364,7 +2364,7 @@ Partial Class AnaSayfa
         Me.Name = "AnaSayfa"
         Me.Text = "AnaSayfa"
         Me.ResumeLayout(False)
-        ' AnaSayfa.12, .13
+        ' YMB run, calibration, label printing and the analysis grid.
         Me.SuspendLayout()
         Dim sayfaYmb As New System.Windows.Forms.TabPage("YMB")
         Dim sayfaEtiket As New System.Windows.Forms.TabPage("Kalibrasyon / Analiz")
@@ -2421,7 +2421,7 @@ Partial Class AnaSayfa
         Me.Previewer = New System.Windows.Forms.PrintPreviewDialog()
         Me.Tmr_CalibrasyonTestGoster = New System.Windows.Forms.Timer(Me.components)
         Me.Tmr_AnalizBitis = New System.Windows.Forms.Timer(Me.components)
-        ' YMB run (.12): a caption beside each box, two columns of pairs.
+        ' YMB run: a caption beside each box, two columns of pairs.
         sayfaYmb.Name = "sayfaYmb"
         Me.Table_Para.TabPages.Add(sayfaYmb)
         akis_sayfaYmb.Dock = System.Windows.Forms.DockStyle.Fill
@@ -2481,7 +2481,7 @@ Partial Class AnaSayfa
         Me.cmdDurdur.Text = "Durdur"
         Me.cmdDurdur.Enabled = False
         akis_sayfaYmb.Controls.Add(Me.cmdDurdur)
-        ' Calibration test, label printing end and the analysis grid (.13).
+        ' Calibration test, label printing end and the analysis grid.
         sayfaEtiket.Name = "sayfaEtiket"
         Me.Table_Para.TabPages.Add(sayfaEtiket)
         Me.Tabs.Name = "Tabs"

@@ -156,7 +156,7 @@ Public Class AnaSayfaTests
         End Using
         Assert.Equal("En az 4 karakter girin", kisa)
         Assert.Equal(Enumerable.Repeat("Geçersiz değer", 4), sifir)
-        ' Good input runs to the setting read through blank names (AnaSayfa.6.vb:114), which stops it.
+        ' Good input runs to the setting read through blank names (xAyarlar.Elements("")), which stops it.
         Assert.IsType(Of ArgumentException)(hata)
         Assert.Contains("TbAyarlaveKaydet_Click", hata.StackTrace)
     End Sub

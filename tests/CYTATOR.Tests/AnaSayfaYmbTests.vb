@@ -1,7 +1,8 @@
 ''' <summary>
 ''' AnaSayfa's YMB run, calibration countdown, label-printing end and analysis-grid printing
-''' (AnaSayfa.12, .13), on the screen as SelectFirma opens it in DataLogger mode, its port opened on
-''' the stand-in device at /dev/ttyUSB7.
+''' (cmdBaslat, BtnCalibrasyonTest, BtnEtiketBaskiSonlandir, BtnPrintPreview, BtnPrint), on the
+''' screen as SelectFirma opens it in DataLogger mode, its port opened on the stand-in device at
+''' /dev/ttyUSB7.
 ''' </summary>
 Public Class AnaSayfaYmbTests
 
