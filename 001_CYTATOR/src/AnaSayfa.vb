@@ -4,7 +4,7 @@ Imports System.Threading
 Imports C1.Win.C1List
 Imports C1.Win.C1FlexGrid
 Imports C1.Win.C1Report
-Imports C1.Win.C1Excel
+Imports C1.C1Excel
 Imports System.Runtime.InteropServices
 Imports System.Data.OleDb
 
