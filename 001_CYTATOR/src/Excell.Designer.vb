@@ -505,7 +505,7 @@ Partial Class Excell
         Me.cPalNavigation1.Size = New System.Drawing.Size(374, 52)
         Me.cPalNavigation1.TabIndex = 46
         '
-        'tabIsler: the jobs of Excell.3 to Excell.7, one page per group
+        'tabIsler: the screen's jobs, one page per group
         '
         Me.tabIsler.Controls.Add(Me.tpAyar)
         Me.tabIsler.Controls.Add(Me.tpRapor)
@@ -671,12 +671,12 @@ Partial Class Excell
         Me.c1ChartSheet.Name = "c1ChartSheet"
         Me.c1ChartSheet.Size = New System.Drawing.Size(600, 235)
         '
-        'The same controls under the names that Excell.vb and Excell.2.vb read
+        'The same controls under the names that the code reads
         '
         Me.SplitContainer1 = Me.sp_ComboCode
         Me.C1FlexGrid1 = Me.cFlexGrid1
         '
-        'Handlers of Excell.3, Excell.5 and Excell.7
+        'Handlers of the year and month lists, the templates and the chart
         '
         AddHandler Me.Yil.SelectedIndexChanged, AddressOf Me.Yil_SelectedIndexChanged
         AddHandler Me.ay.SelectedIndexChanged, AddressOf Me.ay_SelectedIndexChanged

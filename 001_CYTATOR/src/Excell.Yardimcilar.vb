@@ -1,14 +1,14 @@
 Partial Public Class Excell
     Inherits System.Windows.Forms.Form
 
-    ' Account report export (Excell.6): captions and the accounts to report on.
+    ' Account report export: captions and the accounts to report on.
     Friend xmlLang As XElement
     Friend xmlParameter As XElement
     ' Twelve monthly totals of the current account, month 1 at index 0, for its chart.
     Dim monthIndex(11) As Integer
     Dim monthTotal(11) As Decimal
     Private threadExport As Threading.Thread
-    ' Chart preview (Excell.7): the text that view code shows, and the window that shows it.
+    ' Chart preview: the text that view code shows, and the window that shows it.
     Friend ViewCodeText As String
     Friend windialog As New KodPenceresi(Me)
 
