@@ -1,4 +1,4 @@
-''' <summary>AnaSayfa, part 1: opening in both modes, closing, meter read, meter programming, digit boxes.</summary>
+''' <summary>AnaSayfa: opening in both modes, closing, meter read, meter programming, digit boxes.</summary>
 Public Class AnaSayfaTests
 
     ' A meter dump laid out as the read expects: device, modes, serial, card number up to "U", pulse

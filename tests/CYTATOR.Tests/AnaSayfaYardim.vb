@@ -1,5 +1,5 @@
 ''' <summary>
-''' The stand-in device's port for AnaSayfa's part 1 tests (opened through AnaSayfaAcikken), typing
+''' The stand-in device's port for AnaSayfaTests (opened through AnaSayfaAcikken), typing
 ''' into its boxes, and what the system sees of the port.
 ''' </summary>
 Public NotInheritable Class AnaSayfaYardim

@@ -1,9 +1,9 @@
 ''' <summary>GprsModem's station import, stop, settings upload and printing.</summary>
-Public Class GprsModemIkiTests
+Public Class GprsModemIstasyonVeAyarTests
     Implements IDisposable
 
     Private ReadOnly eskiKlasor As String = Environment.CurrentDirectory
-    Private ReadOnly klasor As String = Path.Combine(Path.GetTempPath(), "gprs2-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly klasor As String = Path.Combine(Path.GetTempPath(), "gprs-istasyon-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Directory.CreateDirectory(klasor)

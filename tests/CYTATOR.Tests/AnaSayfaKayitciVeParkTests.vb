@@ -1,5 +1,5 @@
-''' <summary>AnaSayfa, part 2: the logger download, the parking terminal and the two pickers.</summary>
-Public Class AnaSayfaIkiTests
+''' <summary>AnaSayfa: the logger download, the parking terminal and the two pickers.</summary>
+Public Class AnaSayfaKayitciVeParkTests
 
     Private Const No As Integer = 6
 

@@ -3,7 +3,7 @@
 ''' on the stand-in device's port, runs the steps on the open screen and closes the message boxes it
 ''' shows, keeping their texts.
 ''' </summary>
-Public Module AnaSayfaIkiYardim
+Public Module AnaSayfaAcici
 
     Public Function AnaSayfaAcikken(ByVal no As Integer, ByVal adimlar As Action(Of AnaSayfa), Optional ByVal secim As String = "DataLogger") As List(Of String)
         Microsoft.Win32.Registry.CurrentUser.SetValue(If(secim = "DataLogger", "SERIALPORT10", "SERIALCN"), "/dev/ttyUSB" & no)
