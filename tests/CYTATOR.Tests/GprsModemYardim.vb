@@ -3,7 +3,7 @@
 ''' timers of the screen's own message loop and never pump messages themselves: a nested pump there
 ''' keeps the selection dialog open once the screen ends the program on closing.
 ''' </summary>
-Public Module GprsModemIkiYardim
+Public Module GprsModemYardim
 
     ''' <summary>Opens GprsModem modally from its entry in the program's forms, as the selection dialog does; the handler runs once it shows, then it is closed unless kapat is False.</summary>
     Public Sub GprsAc(ByVal handler As Action(Of GprsModem), Optional ByVal kapat As Boolean = True)
