@@ -2,15 +2,15 @@ Imports System.Data.OleDb
 Partial Public NotInheritable Class AnaSayfa
     Inherits System.Windows.Forms.Form
 
-    Private Sub Kutu1_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Kutu1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         ' Only the digits 0 to 9 and Backspace reach the box. Any other key is marked handled and
         ' never shows up in the text.
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
                 ' Escape is swallowed by the filter above. Here it also selects the whole text, so
                 ' the next digit replaces the entry.
-                If f.KeyChar = Chr(27) Then
+                If e.KeyChar = Chr(27) Then
                     Kutu1.Focus()
                     Kutu1.SelectAll()
                 End If
@@ -18,11 +18,11 @@ Partial Public NotInheritable Class AnaSayfa
         Else
         End If
     End Sub
-    Private Sub Kutu2_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu2.Focus()
                     Kutu2.SelectAll()
                 End If
@@ -30,11 +30,11 @@ Partial Public NotInheritable Class AnaSayfa
         Else
         End If
     End Sub
-    Private Sub Kutu3_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu3.Focus()
                     Kutu3.SelectAll()
                 End If
@@ -42,11 +42,11 @@ Partial Public NotInheritable Class AnaSayfa
         Else
         End If
     End Sub
-    Private Sub Kutu4_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu4_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu4.Focus()
                     Kutu4.SelectAll()
                 End If
@@ -54,13 +54,13 @@ Partial Public NotInheritable Class AnaSayfa
         Else
         End If
     End Sub
-    Private Sub BosIslem(ByVal e As Object, ByVal f As System.EventArgs)
+    Private Sub BosIslem(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub Kutu5_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu5_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu5.Focus()
                     Kutu5.SelectAll()
                 End If
@@ -75,11 +75,11 @@ Partial Public NotInheritable Class AnaSayfa
             End If
         End If
     End Sub
-    Private Sub Kutu6_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu6_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu6.Focus()
                     Kutu6.SelectAll()
                 End If
@@ -99,11 +99,11 @@ Partial Public NotInheritable Class AnaSayfa
             End If
         End If
     End Sub
-    Private Sub Kutu7_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu7_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu7.Focus()
                     Kutu7.SelectAll()
                 End If
@@ -118,11 +118,11 @@ Partial Public NotInheritable Class AnaSayfa
             End If
         End If
     End Sub
-    Private Sub Kutu8_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu8_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu8.Focus()
                     Kutu8.SelectAll()
                 End If
@@ -133,11 +133,11 @@ Partial Public NotInheritable Class AnaSayfa
             End If
         End If
     End Sub
-    Private Sub Kutu9_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu9_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu9.Focus()
                     Kutu9.SelectAll()
                 End If
@@ -145,11 +145,11 @@ Partial Public NotInheritable Class AnaSayfa
         Else
         End If
     End Sub
-    Private Sub Kutu10_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu10_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu10.Focus()
                     Kutu10.SelectAll()
                 End If
@@ -157,11 +157,11 @@ Partial Public NotInheritable Class AnaSayfa
         Else
         End If
     End Sub
-    Private Sub Kutu11_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu11_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu11.Focus()
                     Kutu11.SelectAll()
                 End If
@@ -169,11 +169,11 @@ Partial Public NotInheritable Class AnaSayfa
         Else
         End If
     End Sub
-    Private Sub Kutu12_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu12_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu12.Focus()
                     Kutu12.SelectAll()
                 End If
@@ -181,11 +181,11 @@ Partial Public NotInheritable Class AnaSayfa
         Else
         End If
     End Sub
-    Private Sub Kutu13_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu13_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu13.Focus()
                     Kutu13.SelectAll()
                 End If
@@ -193,11 +193,11 @@ Partial Public NotInheritable Class AnaSayfa
         Else
         End If
     End Sub
-    Private Sub Kutu14_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
-                If f.KeyChar = Chr(27) Then
+    Private Sub Kutu14_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
+                If e.KeyChar = Chr(27) Then
                     Kutu14.Focus()
                     Kutu14.SelectAll()
                 End If
@@ -205,16 +205,16 @@ Partial Public NotInheritable Class AnaSayfa
         Else
         End If
     End Sub
-    Private Sub Kutu15_KeyPress(ByVal e As Object, ByVal f As System.Windows.Forms.KeyPressEventArgs)
-        If (f.KeyChar < "0" Or f.KeyChar > "9") Then
-            If (f.KeyChar <> ControlChars.Back) Then
-                f.Handled = True
+    Private Sub Kutu15_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If (e.KeyChar < "0" Or e.KeyChar > "9") Then
+            If (e.KeyChar <> ControlChars.Back) Then
+                e.Handled = True
             End If
         Else
         End If
         ' The Escape test sits outside the filter here. The result is the same, since Escape is
         ' neither a digit nor Backspace.
-        If f.KeyChar = Chr(27) Then
+        If e.KeyChar = Chr(27) Then
             Kutu15.Focus()
             Kutu15.SelectAll()
         End If
