@@ -16,7 +16,7 @@ Partial Public NotInheritable Class AnaSayfa
     Friend PortBuffer10(2047) As String
     Dim portbuf As String
     Dim SecimYap As String
-    Dim portnumara As Integer
+    Dim kayitSayisi As Integer
     Dim portno As Integer
     Dim CFG, SeriPort, Rs232Tb As Rs232
     Private Sub AnaSayfa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -182,10 +182,10 @@ Partial Public NotInheritable Class AnaSayfa
                     Dim Okuyucu As New StreamReader("veriL.dkd")
                     Try
 
-                        portnumara = Okuyucu.ReadLine() ' dosyanınbir satırını okur
+                        kayitSayisi = Okuyucu.ReadLine() ' dosyanınbir satırını okur
                         Dim sonuc1 As String = "0"
 
-                        For i = 0 To portnumara
+                        For i = 0 To kayitSayisi
                             Dim sat As String = Okuyucu.ReadLine()
                             Dim sat2 As String = Okuyucu.ReadLine()
                             Dim sat3 As String = Okuyucu.ReadLine()
@@ -329,12 +329,12 @@ Partial Public NotInheritable Class AnaSayfa
         PortBuffer10(6) = 0
 
         Dim counter1 As Integer
-        Dim Lenght As String
+        Dim Length As String
         Dim mBuffer As Byte()
         Try
-            Lenght = CFG.InBufferCount.ToString
-            Dim received As Integer = CFG.Read(Integer.Parse(Lenght))
-            counter = Lenght + counter
+            Length = CFG.InBufferCount.ToString
+            Dim received As Integer = CFG.Read(Integer.Parse(Length))
+            counter = Length + counter
 
 
             portbuf = CFG.InputStreamString

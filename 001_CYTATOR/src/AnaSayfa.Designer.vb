@@ -1901,7 +1901,7 @@ Partial Class AnaSayfa
         AddHandler Me.Kutu13.KeyPress, AddressOf Me.Kutu13_KeyPress
         AddHandler Me.Kutu14.KeyPress, AddressOf Me.Kutu14_KeyPress
         AddHandler Me.Kutu15.KeyPress, AddressOf Me.Kutu15_KeyPress
-        AddHandler Me.TmrVeriAl.Tick, AddressOf Me.TX
+        AddHandler Me.TmrVeriAl.Tick, AddressOf Me.TmrVeriAl_Tick
         AddHandler Me.params_rcvparams_btn.Tick, Sub() Portverisi()
         Me.Controls.Add(Me.Table_Para)
         ' Month and price-list choice, the logger download and the parking terminal.

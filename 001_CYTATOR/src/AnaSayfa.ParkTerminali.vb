@@ -13,7 +13,7 @@ Partial Public NotInheritable Class AnaSayfa
     Dim _rm As XElement
     'dil dosyası
     Dim kmt As DilSecimi
-    Dim satirsay As Integer
+    Dim terminalPortNo As Integer
     Dim tahsil_id As String = "-1"
 
     Private Sub EthernetSifreToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
@@ -83,10 +83,10 @@ Partial Public NotInheritable Class AnaSayfa
 
 
         Rs232Port.Close()  ' RS232 için
-        ' The port number comes from satirsay, and the line settings are fixed at 9600 baud, 8
+        ' The port number comes from terminalPortNo, and the line settings are fixed at 9600 baud, 8
         ' data bits, no parity and 1 stop bit.
-        satirsay = portno
-        Rs232Port.Port = satirsay
+        terminalPortNo = portno
+        Rs232Port.Port = terminalPortNo
         Rs232Port.BaudRate = Integer.Parse("9600")
         Rs232Port.DataBit = 8
 

@@ -40,7 +40,7 @@ Partial Public NotInheritable Class AnaSayfa
     ''' order, each step moving i past the previous field, so adding, removing or resizing a
     ''' field shifts every field after it.
     ''' </summary>
-    Private Sub TX(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TmrVeriAl_Tick(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim ac As Integer
         ' Stops TmrVeriAl so this handler doesn't run again while the dump is parsed; nothing
         ' in this method restarts it.
