@@ -12,14 +12,14 @@ Partial Public NotInheritable Class Excell
     ''' Filled in Load and written back in FormClosing, so closing before Load has run would assign
     ''' Nothing to the separators.
     ''' </summary>
-    Dim sep_PositiveCurrency_Symbol, sep_CurrencyGroup, sep_PositiveDecimal, sep_NumberGroup, sep_Currencypercent, sep_PercentGroup As String
+    Dim sep_CurrencyDecimal, sep_CurrencyGroup, sep_NumberDecimal, sep_NumberGroup, sep_PercentDecimal, sep_PercentGroup As String
 
     Private Sub Excell_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.CurrencyDecimalSeparator = sep_PositiveCurrency_Symbol
+        System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.CurrencyDecimalSeparator = sep_CurrencyDecimal
         System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.CurrencyGroupSeparator = sep_CurrencyGroup
-        System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator = sep_PositiveDecimal
+        System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator = sep_NumberDecimal
         System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.NumberGroupSeparator = sep_NumberGroup
-        System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.PercentDecimalSeparator = sep_Currencypercent
+        System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.PercentDecimalSeparator = sep_PercentDecimal
         System.Threading.Thread.CurrentThread.CurrentCulture.NumberFormat.PercentGroupSeparator = sep_PercentGroup
     End Sub
 
@@ -42,11 +42,11 @@ Partial Public NotInheritable Class Excell
 
         ' These are read after the culture switch above, so closing restores this culture's own
         ' separators, not those of the thread's earlier culture.
-        sep_PositiveCurrency_Symbol = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator
+        sep_CurrencyDecimal = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyDecimalSeparator
         sep_CurrencyGroup = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.CurrencyGroupSeparator
-        sep_PositiveDecimal = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+        sep_NumberDecimal = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
         sep_NumberGroup = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberGroupSeparator
-        sep_Currencypercent = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.PercentDecimalSeparator
+        sep_PercentDecimal = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.PercentDecimalSeparator
         sep_PercentGroup = System.Globalization.CultureInfo.CurrentCulture.NumberFormat.PercentGroupSeparator
 
         ' Decimal and group separators are shared by currency, number and percent formatting so

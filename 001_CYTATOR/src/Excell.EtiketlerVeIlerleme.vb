@@ -36,11 +36,11 @@ Partial Public NotInheritable Class Excell
     ''' Sets progress bar pb1 from any thread. Background report or export work calls this instead
     ''' of setting Value directly.
     ''' </summary>
-    Private Sub SetBt1(ByVal e As Integer)
+    Private Sub SetPb1(ByVal e As Integer)
         ' pb1 is an item in a C1InputPanel rather than a Control, so the thread check goes through
         ' the panel that hosts it.
         If pb1.InputPanel.InvokeRequired Then
-            Dim d As New SetPb1Back(AddressOf SetBt1)
+            Dim d As New SetPb1Back(AddressOf SetPb1)
             ' Invoke waits until the UI thread has run this method again. Updates therefore arrive
             ' in order, and the Else branch only ever runs on the UI thread.
             Me.Invoke(d, New Object() {e})
@@ -48,9 +48,9 @@ Partial Public NotInheritable Class Excell
             pb1.Value = e
         End If
     End Sub
-    Private Sub SetBt2(ByVal e As Integer)
+    Private Sub SetPb2(ByVal e As Integer)
         If pb2.InputPanel.InvokeRequired Then
-            Dim d As New SetPb2Back(AddressOf SetBt2)
+            Dim d As New SetPb2Back(AddressOf SetPb2)
             Me.Invoke(d, New Object() {e})
         Else
             pb2.Value = e

@@ -149,7 +149,7 @@ Partial Public NotInheritable Class Excell
     Private Sub Btn_yeni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' A new Thread is a foreground thread by default, so the process keeps running until the
         ' thread finishes.
-        Dim oz_yeni_thread As New System.Threading.Thread(AddressOf BuGunYeniOlPostgre)
+        Dim oz_yeni_thread As New System.Threading.Thread(AddressOf BuGunYeniOl)
         oz_yeni_thread.Start()
     End Sub
 #Region "Sablonlari Sil"

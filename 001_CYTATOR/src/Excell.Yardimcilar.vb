@@ -32,7 +32,7 @@ Partial Public Class Excell
     End Function
 
     Private Sub pgsBarCustom(ByVal deger As Integer)
-        SetBt1(deger)
+        SetPb1(deger)
     End Sub
 
     ' False when an export starts, True when it failed: the controls come back and waiting ends.
@@ -84,7 +84,7 @@ Partial Public Class Excell
     ''' Today's report of the selected template: a copy of the template workbook named by its
     ''' six-letter code and today's date (ddMMyy), beside it.
     ''' </summary>
-    Private Sub BuGunYeniOlPostgre()
+    Private Sub BuGunYeniOl()
         Dim kod As String = CStr(c1fgSablon(c1fgSablon.Selection.r1, 0))
         Dim klasor As String = CStr(c1fgSablon.Tag)
         Dim sablon As String = Path.Combine(klasor, DosyaIslemleri.DosyaListesiGetir(klasor, kod & DosyaIslemleri.XlsDeseni).First(Function(d) Not DosyaIslemleri.RaporMu(d)))
