@@ -201,7 +201,7 @@ Partial Public NotInheritable Class GprsModem
     Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents Label49 As System.Windows.Forms.Label
-    ' Controls and components that the code uses but the first commit did not declare.
+    ' Controls and components that the code uses.
     Friend WithEvents TabEthernet As System.Windows.Forms.TabPage
     Friend WithEvents TabDurum As System.Windows.Forms.TabPage
     Friend WithEvents TabIstasyonlar As System.Windows.Forms.TabPage
@@ -526,7 +526,7 @@ Partial Public NotInheritable Class GprsModem
     Friend WithEvents TimerTMemo As System.Windows.Forms.Timer
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents incomingMessageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    ' GPRSModem.2, .3, .9, .11
+    ' Station import and stop, settings upload, printing, and the controls the setters write.
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents cmbPort As System.Windows.Forms.ComboBox
     Friend WithEvents CapitionNAme As System.Windows.Forms.Label
@@ -629,7 +629,7 @@ Partial Public NotInheritable Class GprsModem
 
     Public Sub New()
         InitializeComponent()
-        ' One loaded language instance under each name the pieces read it by.
+        ' One loaded language instance under each name the code reads it by.
         dil = New DilSecimi()
         DilSecimi = dil
         _Dil = dil
@@ -1728,7 +1728,7 @@ Partial Public NotInheritable Class GprsModem
         Me.TabMenu.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
-        ' GPRSModem.2, .3, .9, .11: station import and stop, settings upload, printing, and the controls the setters write
+        ' Station import and stop, settings upload, printing, and the controls the setters write
         Me.IstasyonSayfasi = New System.Windows.Forms.TabPage() : Me.IstasyonSayfasi.Name = "IstasyonSayfasi" : Me.IstasyonSayfasi.Text = "İstasyon Mesajları"
         Me.AyarSayfasi = New System.Windows.Forms.TabPage() : Me.AyarSayfasi.Name = "AyarSayfasi" : Me.AyarSayfasi.Text = "Ayar Yükleme"
         Me.DurumSayfasi = New System.Windows.Forms.TabPage() : Me.DurumSayfasi.Name = "DurumSayfasi" : Me.DurumSayfasi.Text = "Cihaz Durumu"
@@ -1736,7 +1736,7 @@ Partial Public NotInheritable Class GprsModem
         Me.AyarAkisi = New System.Windows.Forms.FlowLayoutPanel() : Me.AyarAkisi.Dock = System.Windows.Forms.DockStyle.Fill : Me.AyarAkisi.AutoScroll = True : Me.AyarSayfasi.Controls.Add(Me.AyarAkisi)
         Me.DurumAkisi = New System.Windows.Forms.FlowLayoutPanel() : Me.DurumAkisi.Dock = System.Windows.Forms.DockStyle.Fill : Me.DurumAkisi.AutoScroll = True : Me.DurumSayfasi.Controls.Add(Me.DurumAkisi)
         Me.TabMenu.TabPages.AddRange(New System.Windows.Forms.TabPage() {Me.IstasyonSayfasi, Me.AyarSayfasi, Me.DurumSayfasi})
-        ' station messages (GprsModem.9)
+        ' station messages
         Me.Button1 = New System.Windows.Forms.Button() : Me.Button1.Name = "Button1" : Me.Button1.Text = "Mesaj Al" : Me.Button1.AutoSize = True
         Me.Button2 = New System.Windows.Forms.Button() : Me.Button2.Name = "Button2" : Me.Button2.Text = "Durdur" : Me.Button2.AutoSize = True
         Me.cmbPort = New System.Windows.Forms.ComboBox() : Me.cmbPort.Name = "cmbPort" : Me.cmbPort.Enabled = False
@@ -1750,7 +1750,7 @@ Partial Public NotInheritable Class GprsModem
             Me.DataGridView1.Columns(i).Name = istasyonKolonlari(i)
             Me.DataGridView1.Columns(i).HeaderText = istasyonBasliklari(i)
         Next
-        ' settings upload and printing (GprsModem.11)
+        ' settings upload and printing
         Me.TelYukle = New System.Windows.Forms.Button() : Me.TelYukle.Name = "TelYukle" : Me.TelYukle.Text = "Telefon Yükle" : Me.TelYukle.AutoSize = True
         Me.VeriOkuButton = New System.Windows.Forms.Button() : Me.VeriOkuButton.Name = "VeriOkuButton" : Me.VeriOkuButton.Text = "Veri Oku" : Me.VeriOkuButton.AutoSize = True
         Me.ButtonYukle = New System.Windows.Forms.Button() : Me.ButtonYukle.Name = "ButtonYukle" : Me.ButtonYukle.Text = "Yükle" : Me.ButtonYukle.AutoSize = True
@@ -1797,7 +1797,7 @@ Partial Public NotInheritable Class GprsModem
         Me.YP4_time2 = New System.Windows.Forms.Timer(Me.components) : Me.YP4_time2.Interval = 1000
         Me.MyPrintDocument = New System.Drawing.Printing.PrintDocument()
         Me.PrintPreviewDialog1 = New System.Windows.Forms.PrintPreviewDialog()
-        ' what the thread-safe setters (GPRSModem.2, GprsModem.3) write
+        ' what the thread-safe setters write
         Me.Mesaj = New System.Windows.Forms.Label() : Me.Mesaj.Name = "Mesaj"
         Me.TxtDosyaAdi = New System.Windows.Forms.Label() : Me.TxtDosyaAdi.Name = "TxtDosyaAdi"
         Me.PilVoltaj = New System.Windows.Forms.Label() : Me.PilVoltaj.Name = "PilVoltaj"

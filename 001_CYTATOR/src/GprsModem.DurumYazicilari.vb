@@ -1,7 +1,6 @@
 ''' <summary>
-''' Members the pieces of GprsModem call but no piece defined: Receive's bookkeeping, the setters
-''' it fills the screen through, the status outputs and the names under which the pieces reach the
-''' tab control, the error icons and the selection.
+''' Receive's bookkeeping, the setters it fills the screen through, the status outputs and the
+''' names under which the code reaches the tab control, the error icons and the selection.
 ''' </summary>
 Partial Public NotInheritable Class GprsModem
     Inherits System.Windows.Forms.Form
@@ -43,7 +42,7 @@ Partial Public NotInheritable Class GprsModem
         End Get
     End Property
 
-    ' One tab control, one error provider: the names the pieces use for them.
+    ' One tab control, one error provider: the names the code uses for them.
     Friend ReadOnly Property TabControl As System.Windows.Forms.TabControl
         Get
             Return TabMenu
