@@ -5,10 +5,10 @@ Partial Public NotInheritable Class GprsModem
     Inherits System.Windows.Forms.Form
 
     '#############################
-    'TCP IP deÄียĞkİŸenleri 
+    'TCP IP değişkenleri
     Friend ModemSocket As Socket                   'WinSock Tank
-    Friend Host As IPHostEntry                     'WinSock IPHostEntery
-    Friend Ip As IPAddress                         'WinSock addres
+    Friend Host As IPHostEntry                     'WinSock IPHostEntry
+    Friend Ip As IPAddress                         'WinSock address
     Friend EndPoint As IPEndPoint
 
     Dim _Onay As XElement
