@@ -8,7 +8,7 @@ Partial Public NotInheritable Class GprsModem
     Friend vSocket As Socket
     Friend vArray(100) As String
     Dim UzakBaglanti As String
-    Dim portudinle As Integer
+    Dim kayitSayisi As Integer
     Dim baglantiAcik As Boolean
 
     Private Sub GprsModem_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
@@ -37,26 +37,26 @@ Partial Public NotInheritable Class GprsModem
             Dim yedek As Integer
             ' yedek starts at 0, so it becomes RowCount - 1, the index of the last row. With 5
             ' rows the file starts with 4 and rows 0 to 4 are written.
-            yedek = cnt6rys.RowCount + (yedek - 1)
+            yedek = KisiListesi.RowCount + (yedek - 1)
             sw.WriteLine(yedek)
             ' Each row takes exactly 15 lines in this fixed column order; the loader reads them
             ' back in the same order.
             For i = 0 To yedek
-                sw.WriteLine(cnt6rys.Rows(i).Cells(cAd.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(cSoyad.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(cTelefonNo.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(cEmail.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(cAciklama.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(cileti.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(STATE.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(cFirma.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(cAltFirma.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(c1.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(c2.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(c3.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(c4.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(c5.Index).Value)
-                sw.WriteLine(cnt6rys.Rows(i).Cells(c6.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(cAd.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(cSoyad.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(cTelefonNo.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(cEmail.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(cAciklama.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(cileti.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(STATE.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(cFirma.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(cAltFirma.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(c1.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(c2.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(c3.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(c4.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(c5.Index).Value)
+                sw.WriteLine(KisiListesi.Rows(i).Cells(c6.Index).Value)
             Next
             sw.Close()
         Catch ex As Exception
@@ -179,19 +179,19 @@ Partial Public NotInheritable Class GprsModem
             If File.Exists("backup.txt") Then
                 Dim oku As New StreamReader("backup.txt")
                 Try
-                    portudinle = CInt(oku.ReadLine())
+                    kayitSayisi = CInt(oku.ReadLine())
 
                     ' A stored count of 0 is treated as 1, so at least one record is read. With 3,
                     ' the loop runs i = 0 to 2 and reads 45 lines.
-                    If portudinle = 0 Then
-                        portudinle = 1
+                    If kayitSayisi = 0 Then
+                        kayitSayisi = 1
                     End If
 
-                    portudinle = portudinle - 1
+                    kayitSayisi = kayitSayisi - 1
                     Dim yedekokunan As String = 0
 
 
-                    For i = 0 To portudinle
+                    For i = 0 To kayitSayisi
                         Dim patientName As String = oku.ReadLine
                         Dim patientSurname As String = oku.ReadLine
                         Dim patientNo As String = oku.ReadLine
@@ -215,10 +215,10 @@ Partial Public NotInheritable Class GprsModem
                         c6 = oku.ReadLine
 
                         Dim rowArray As Object() = {patientName, patientSurname, patientNo, patientEmail, patientAdress, iletiIcindekiler, iletiState, iletiTipi, patientFirm, patientAltFirm, c1, c2, c3, c4, c5, c6}
-                        Dim num As Integer = cnt6rys.Rows.Add(rowArray)
+                        Dim num As Integer = KisiListesi.Rows.Add(rowArray)
                     Next
-                    cnt6rys.DefaultCellStyle.BackColor = Color.Empty
-                    cnt6rys.AlternatingRowsDefaultCellStyle.BackColor = Color.PaleGoldenrod
+                    KisiListesi.DefaultCellStyle.BackColor = Color.Empty
+                    KisiListesi.AlternatingRowsDefaultCellStyle.BackColor = Color.PaleGoldenrod
                 Catch ex As Exception
                     oku.Close()
                 Finally

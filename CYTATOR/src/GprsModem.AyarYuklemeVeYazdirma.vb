@@ -319,7 +319,7 @@ Partial Public NotInheritable Class GprsModem
     ''' Unlocks the editable fields and shows the entry panel. It also disables VeriOkuButton, which
     ''' ButtonOk_Click re-enables after the send.
     ''' </summary>
-    Private Sub Tel_yukle_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TelYukle_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         ButtonYukle.Enabled = True
         BtnVerAktar.Visible = False
         tel3ifaCheck.Enabled = True
@@ -421,7 +421,7 @@ Partial Public NotInheritable Class GprsModem
         Return True
     End Function
 
-    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, _
+    Private Sub MyPrintDocument_PrintPage(ByVal sender As System.Object, _
     ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
         Dim devamVar As Boolean
 

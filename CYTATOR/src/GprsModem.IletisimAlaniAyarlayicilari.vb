@@ -46,7 +46,7 @@ Partial Public NotInheritable Class GprsModem
     ''' <summary>
     ''' Takes a string like the other setters and converts it to Boolean when it reaches Enabled.
     ''' </summary>
-    Private Sub VeriOkuEnabedSetter(ByVal [text] As String)
+    Private Sub VeriOkuEnabledSetter(ByVal [text] As String)
         If Me.VeriOku.InvokeRequired Then
             Dim d As New VeriOkuEnabCallback(AddressOf SetVeriOkuEnabled)
             Me.Invoke(d, New Object() {[text]})

@@ -15,7 +15,7 @@ Partial Public NotInheritable Class GprsModem
     ''' Takes one station message per click from the first line of egprs.gpr, then updates the
     ''' matching grid row or adds a new one, and rewrites scope.bms.
     ''' </summary>
-    Private Sub Button1_Click(ByVal e As System.Object, ByVal f As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Dim vModem As String = ""
         Dim vComXX As String = ""
@@ -251,7 +251,7 @@ Partial Public NotInheritable Class GprsModem
 
     End Sub
 
-    Private Sub Button2_Click(ByVal e As System.Object, ByVal f As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim kode As String
 
         ' Index 147 takes the 148th _channel element under the lower-cased index setting.
@@ -263,7 +263,7 @@ Partial Public NotInheritable Class GprsModem
         kirim = False
 
 
-        CapitionNAme.Text = kode
+        CaptionName.Text = kode
 
         ' Stops the worker thread and the socket. Any exception, including from a thread or socket
         ' never set, is swallowed.

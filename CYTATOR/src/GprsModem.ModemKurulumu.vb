@@ -10,14 +10,14 @@ Partial Public Class GprsModem
     Dim ModemServerPort As Integer
     Dim PortInputControl As Boolean
     Dim UnitIdControl As Boolean
-    Dim ModemNetword As String
+    Dim ModemNetwork As String
     Dim link As Integer
     Dim SelectedRowIndex As String
 
     ''' <summary>
     ''' Clears the shown modem settings and status, and returns the fields to read-only.
     ''' </summary>
-    Private Sub Buton_Temizle(ByVal e As System.Object, ByVal f As System.EventArgs)
+    Private Sub Buton_Temizle(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Liste_GprsAyar.Clear()
         Text_IpAdres.ReadOnly = True
         Text_NetMask.ReadOnly = True
@@ -36,7 +36,7 @@ Partial Public Class GprsModem
         Buton_Sil.Text = ""
         Button_Save.Visible = False
         ModemServerPort = 0
-        ModemNetword = "PortNumberGsm"
+        ModemNetwork = "PortNumberGsm"
         PortInputControl = False
         NumericUpDown_URLPortu.Visible = False
         Text_PasswordAdm.Enabled = True
@@ -67,7 +67,7 @@ Partial Public Class GprsModem
         ComboBox_Gsm.Visible = False
     End Sub
 
-    Private Sub Buton_Kurulum_Click(ByVal e As System.Object, ByVal f As System.EventArgs)
+    Private Sub Buton_Kurulum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim portbirlestir As String
         Dim gsmbirlestir As String
         ' Messages come from the language element named by the lowercased Setups value. Entries
@@ -112,13 +112,13 @@ Partial Public Class GprsModem
     ''' so it changes only if all three cells were read. A non-numeric password cell throws, the
     ''' error is swallowed, and the fields may be left partly filled.
     ''' </summary>
-    Private Sub DataGridView_Gsm_CellMouseClick(ByVal e As System.Object, ByVal f As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView_Gsm_CellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         Try
-            Text_UrlAddress.Text = TryCast(datagrid.Rows(f.RowIndex).Cells("UrlAddress").Value, String)
-            Text_GsmNumber.Text = TryCast(datagrid.Rows(f.RowIndex).Cells("GsmNumber").Value, String)
+            Text_UrlAddress.Text = TryCast(datagrid.Rows(e.RowIndex).Cells("UrlAddress").Value, String)
+            Text_GsmNumber.Text = TryCast(datagrid.Rows(e.RowIndex).Cells("GsmNumber").Value, String)
             ' CInt requires the cell to hold a number.
-            Text_GsmPasswd.Text = (CInt(datagrid.Rows(f.RowIndex).Cells("GsmPasswd").Value))
-            SelectedRowIndex = CStr(f.RowIndex)
+            Text_GsmPasswd.Text = (CInt(datagrid.Rows(e.RowIndex).Cells("GsmPasswd").Value))
+            SelectedRowIndex = CStr(e.RowIndex)
         Catch
         End Try
 

@@ -467,7 +467,7 @@ Partial Public NotInheritable Class GprsModem
     Friend WithEvents chkGsmCinsi As System.Windows.Forms.CheckBox
     Friend WithEvents chkCWindow As System.Windows.Forms.CheckBox
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
-    Friend WithEvents cnt6rys As System.Windows.Forms.DataGridView
+    Friend WithEvents KisiListesi As System.Windows.Forms.DataGridView
     Friend WithEvents GprsFirmaAdi As System.Windows.Forms.ComboBox
     Friend WithEvents TelSayisi As System.Windows.Forms.TextBox
     Friend WithEvents GprsIMEI As System.Windows.Forms.TextBox
@@ -529,7 +529,7 @@ Partial Public NotInheritable Class GprsModem
     ' Station import and stop, settings upload, printing, and the controls the setters write.
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents cmbPort As System.Windows.Forms.ComboBox
-    Friend WithEvents CapitionNAme As System.Windows.Forms.Label
+    Friend WithEvents CaptionName As System.Windows.Forms.Label
     Friend WithEvents Tel_girPanel As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents VeriOkuButton As System.Windows.Forms.Button
     Friend WithEvents ButtonYukle As System.Windows.Forms.Button
@@ -922,7 +922,7 @@ Partial Public NotInheritable Class GprsModem
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         Me.TabIstasyonlar = New System.Windows.Forms.TabPage()
         Me.AkisIstasyonlar = New System.Windows.Forms.FlowLayoutPanel()
-        Me.cnt6rys = New System.Windows.Forms.DataGridView()
+        Me.KisiListesi = New System.Windows.Forms.DataGridView()
         Me.GprsFirmaAdi = New System.Windows.Forms.ComboBox()
         Me.TelSayisi = New System.Windows.Forms.TextBox()
         Me.GprsIMEI = New System.Windows.Forms.TextBox()
@@ -1572,10 +1572,10 @@ Partial Public NotInheritable Class GprsModem
         Me.AkisIstasyonlar.AutoScroll = True
         Me.AkisIstasyonlar.Dock = System.Windows.Forms.DockStyle.Fill
         Me.AkisIstasyonlar.Name = "AkisIstasyonlar"
-        Me.AkisIstasyonlar.Controls.AddRange(New System.Windows.Forms.Control() {Me.cnt6rys, Me.GprsFirmaAdi, Me.TelSayisi, Me.GprsIMEI, Me.GprsModel, Me.GprsNot, Me.iLkGPRSsaat, Me.iLkGPRStarih, Me.sonGPRSsaat, Me.SonGPRStarih, Me.sGPRSsaat1, Me.sGPRSdkk1, Me.sGPRSssn1, Me.sGPRSsaat2, Me.sGPRSdkk2, Me.sGPRSssn2, Me.beastsChannelLimit, Me.RealChannelAmount, Me.RealChannelFreq, Me.beatsYazi, Me.beastsTemp, Me.m24baudrate, Me.m18baudrate, Me.m96baudrate, Me.m10baudrate, Me.m24bit, Me.m18bit, Me.m96bit, Me.m10bit, Me.RSSI, Me.RSSIBit, Me.M24, Me.InternetBaglantisi, Me.BeatsPatientName, Me.BeatsPatientBirthDate, Me.BeatsPatientSocialInsurance, Me.BeatsBasalDoseRateTimer, Me.BeatsBasalDefaultDoseRate, Me.ExtendedBasalTimer})
-        Me.cnt6rys.Name = "cnt6rys"
-        Me.cnt6rys.Size = New System.Drawing.Size(760, 160)
-        Me.AkisIstasyonlar.SetFlowBreak(Me.cnt6rys, True)
+        Me.AkisIstasyonlar.Controls.AddRange(New System.Windows.Forms.Control() {Me.KisiListesi, Me.GprsFirmaAdi, Me.TelSayisi, Me.GprsIMEI, Me.GprsModel, Me.GprsNot, Me.iLkGPRSsaat, Me.iLkGPRStarih, Me.sonGPRSsaat, Me.SonGPRStarih, Me.sGPRSsaat1, Me.sGPRSdkk1, Me.sGPRSssn1, Me.sGPRSsaat2, Me.sGPRSdkk2, Me.sGPRSssn2, Me.beastsChannelLimit, Me.RealChannelAmount, Me.RealChannelFreq, Me.beatsYazi, Me.beastsTemp, Me.m24baudrate, Me.m18baudrate, Me.m96baudrate, Me.m10baudrate, Me.m24bit, Me.m18bit, Me.m96bit, Me.m10bit, Me.RSSI, Me.RSSIBit, Me.M24, Me.InternetBaglantisi, Me.BeatsPatientName, Me.BeatsPatientBirthDate, Me.BeatsPatientSocialInsurance, Me.BeatsBasalDoseRateTimer, Me.BeatsBasalDefaultDoseRate, Me.ExtendedBasalTimer})
+        Me.KisiListesi.Name = "KisiListesi"
+        Me.KisiListesi.Size = New System.Drawing.Size(760, 160)
+        Me.AkisIstasyonlar.SetFlowBreak(Me.KisiListesi, True)
         Me.GprsFirmaAdi.Name = "GprsFirmaAdi"
         Me.TelSayisi.Name = "TelSayisi"
         Me.GprsIMEI.Name = "GprsIMEI"
@@ -1635,7 +1635,7 @@ Partial Public NotInheritable Class GprsModem
         Me.ExtendedBasalTimer.Text = "ExtendedBasalTimer"
         Me.ExtendedBasalTimer.AutoSize = True
         '
-        'datagrid, Yuklemegrid, Tablo, DataGridView1, cnt6rys
+        'datagrid, Yuklemegrid, Tablo, DataGridView1, KisiListesi
         '
         Me.datagrid.Columns.Add("UrlAddress", "UrlAddress")
         Me.datagrid.Columns.Add("GsmNumber", "GsmNumber")
@@ -1677,9 +1677,9 @@ Partial Public NotInheritable Class GprsModem
         Me.C5.Name = "C5"
         Me.C6.HeaderText = "C6"
         Me.C6.Name = "C6"
-        Me.cnt6rys.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cAd, Me.cSoyad, Me.cTelefonNo, Me.cEmail, Me.cAciklama, Me.cileti, Me.STATE})
-        Me.cnt6rys.Columns.Add("cTip", "Tip")
-        Me.cnt6rys.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cFirma, Me.cAltFirma, Me.C1, Me.C2, Me.C3, Me.C4, Me.C5, Me.C6})
+        Me.KisiListesi.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cAd, Me.cSoyad, Me.cTelefonNo, Me.cEmail, Me.cAciklama, Me.cileti, Me.STATE})
+        Me.KisiListesi.Columns.Add("cTip", "Tip")
+        Me.KisiListesi.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cFirma, Me.cAltFirma, Me.C1, Me.C2, Me.C3, Me.C4, Me.C5, Me.C6})
         Me.Liste_GprsAyar.Multiline = True
         Me.Liste_GprsAyar.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.Liste_GprsAyar.Size = New System.Drawing.Size(400, 80)
@@ -1740,9 +1740,9 @@ Partial Public NotInheritable Class GprsModem
         Me.Button1 = New System.Windows.Forms.Button() : Me.Button1.Name = "Button1" : Me.Button1.Text = "Mesaj Al" : Me.Button1.AutoSize = True
         Me.Button2 = New System.Windows.Forms.Button() : Me.Button2.Name = "Button2" : Me.Button2.Text = "Durdur" : Me.Button2.AutoSize = True
         Me.cmbPort = New System.Windows.Forms.ComboBox() : Me.cmbPort.Name = "cmbPort" : Me.cmbPort.Enabled = False
-        Me.CapitionNAme = New System.Windows.Forms.Label() : Me.CapitionNAme.Name = "CapitionNAme" : Me.CapitionNAme.AutoSize = True : Me.CapitionNAme.Margin = New System.Windows.Forms.Padding(3, 6, 3, 0)
-        Me.IstasyonAkisi.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button1, Me.Button2, Me.cmbPort, Me.CapitionNAme, Me.DataGridView1})
-        Me.IstasyonAkisi.SetFlowBreak(Me.CapitionNAme, True)
+        Me.CaptionName = New System.Windows.Forms.Label() : Me.CaptionName.Name = "CaptionName" : Me.CaptionName.AutoSize = True : Me.CaptionName.Margin = New System.Windows.Forms.Padding(3, 6, 3, 0)
+        Me.IstasyonAkisi.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button1, Me.Button2, Me.cmbPort, Me.CaptionName, Me.DataGridView1})
+        Me.IstasyonAkisi.SetFlowBreak(Me.CaptionName, True)
         Me.DataGridView1.Size = New System.Drawing.Size(770, 420)
         Dim istasyonKolonlari As String() = {_no, _waterlevel, _kode, _hour, _data, _datetime, _rainfall, _ph, _temp, _tds, _salinity, _do, _param1, _param2, _param3, _tdate}
         Dim istasyonBasliklari As String() = {"No", "Su Seviyesi", "Kod", "Saat", "Veri", "İstasyon Zamanı", "Yağış", "pH", "Sıcaklık", "TDS", "Tuzluluk", "Çözünmüş O2", "Param 1", "Param 2", "Param 3", "Alınma Zamanı"}
@@ -1868,10 +1868,10 @@ Partial Public NotInheritable Class GprsModem
         AddHandler Me.ButtonOk.Click, AddressOf ButtonOk_Click
         AddHandler Me.GPRSsifrecheck.CheckedChanged, AddressOf GPRSsifrecheck_CheckedChanged
         AddHandler Me.GSMSifreCheck.CheckedChanged, AddressOf GSMSifreCheck_CheckedChanged
-        AddHandler Me.TelYukle.Click, AddressOf Tel_yukle_CheckedChanged
+        AddHandler Me.TelYukle.Click, AddressOf TelYukle_Click
         AddHandler Me.Sistem.Click, AddressOf Sistem_Click
         AddHandler Me.YP4_time2.Tick, AddressOf YP4_time2_Tick
-        AddHandler Me.MyPrintDocument.PrintPage, AddressOf PrintDocument1_PrintPage
+        AddHandler Me.MyPrintDocument.PrintPage, AddressOf MyPrintDocument_PrintPage
         AddHandler Me.PrintPreview.Click, AddressOf PrintPreview_Click
         AddHandler Me.PrintButton.Click, AddressOf PrintButton_Click
     End Sub

@@ -82,7 +82,7 @@ Public Class GprsModemIstasyonVeAyarTests
                        g.Button2.PerformClick()
                        g.th.Join(3000)
                        calisiyor = g.th.IsAlive
-                       baslik = g.CapitionNAme.Text
+                       baslik = g.CaptionName.Text
                        portAcik = g.cmbPort.Enabled
                    End Sub)
             Assert.True(calisiyordu)

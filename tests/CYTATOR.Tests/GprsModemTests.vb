@@ -51,7 +51,7 @@ Public Class GprsModemTests
         Dim sonuc As Object() = Nothing
         Ac(Sub(g)
                sonuc = {g.AnaMenu1.Text, g.Modem1.Text, g.Label247.Text, g.cmdDisConnect.Text, g.COMPortu.Text,
-                        g.cnt6rys.Rows(0).Cells(0).Value, g.cnt6rys.Rows(1).Cells(15).Value, g.cnt6rys.Rows(1).Cells(7).Value}
+                        g.KisiListesi.Rows(0).Cells(0).Value, g.KisiListesi.Rows(1).Cells(15).Value, g.KisiListesi.Rows(1).Cells(7).Value}
            End Sub)
         Assert.Equal(New Object() {d.Yazi68, d.Yazi69, d.Yazi1, d.Yazi18, "COM1", "d1", "d30", Nothing}, sonuc)
     End Sub
@@ -241,7 +241,7 @@ Public Class GprsModemTests
             Ac(Sub(g)
                    Baglan(g, modem)
                    g.COMPortu.Text = "COM3"
-                   g.cnt6rys.Rows.Add("Ali", "Yılmaz", "0532", "a@b", "Depo", "Seviye", "1", Nothing, "Su", "Kuzey", "1", "2", "3", "4", "5", "6")
+                   g.KisiListesi.Rows.Add("Ali", "Yılmaz", "0532", "a@b", "Depo", "Seviye", "1", Nothing, "Su", "Kuzey", "1", "2", "3", "4", "5", "6")
                End Sub)
             Assert.True(modem.Bekle("", 100))
             Assert.EndsWith("# baglanti kapandi" & vbLf, modem.Log())
