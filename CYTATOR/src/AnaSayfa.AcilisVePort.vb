@@ -248,14 +248,14 @@ Partial Public NotInheritable Class AnaSayfa
                 If SecimYap = "DataLogger" Then
                     ' The data logger talks at 9600 baud and the device at 19200, both 8 data
                     ' bits, 1 stop bit, no parity.
-                    .BaudRate = Integer.Parse("9600")
+                    .BaudRate = 9600
                 Else
-                    .BaudRate = Integer.Parse("19200")
+                    .BaudRate = 19200
                 End If
                 .DataBit = 8
                 .StopBit = Rs232.DataStopBit.StopBit_1
                 .Parity = Rs232.DataParity.Parity_None
-                .Timeout = Integer.Parse("1000")
+                .Timeout = 1000
                 .BufferSize = 2048
             End With
             CFG.Open()

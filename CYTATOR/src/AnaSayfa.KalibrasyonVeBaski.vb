@@ -12,7 +12,7 @@ Partial Public NotInheritable Class AnaSayfa
     Private Sub Tmr_CalibrasyonTestGoster_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Val makes the count numeric even when the label holds text; a non-numeric label counts
         ' on from 0.
-        L_SiraNo.Text = Val(L_SiraNo.Text) - Val(1)
+        L_SiraNo.Text = Val(L_SiraNo.Text) - 1
 
 
         ' Only an exact count of 0 ends the test, so a count that starts at or below zero keeps

@@ -17,11 +17,11 @@ Partial Public NotInheritable Class AnaSayfa
 
                 ' Values are written at the HKCU root, not under a subkey.
                 Microsoft.Win32.Registry.CurrentUser.SetValue("comportu", Comselect.Text)
-                SerialPort.Write("AT" + Chr(13))
+                SerialPort.Write("AT" + vbCr)
                 Threading.Thread.Sleep(500)
-                SerialPort.Write("ATz1020304050607080" + Chr(13))
+                SerialPort.Write("ATz1020304050607080" + vbCr)
                 Threading.Thread.Sleep(500)
-                SerialPort.Write("AT+IPR=115200" + Chr(13))
+                SerialPort.Write("AT+IPR=115200" + vbCr)
 
 
                 SerialPort.Dtr = False

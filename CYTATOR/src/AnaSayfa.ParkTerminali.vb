@@ -21,7 +21,7 @@ Partial Public NotInheritable Class AnaSayfa
         SeriPortToolStripMenuItem.Enabled = False
         EthernetPortToolStripMenuItem.Enabled = False
         Rs232Port.PurgeBuffer(Rs232.PurgeBuffers.RxClear Or Rs232.PurgeBuffers.TxClear) ' clean
-        Rs232Port.Write("H4.3 " + ParkYeri.Text + "" + Chr(13))
+        Rs232Port.Write("H4.3 " + ParkYeri.Text + "" + vbCr)
 
         BtnPortAc.Enabled = True
 
@@ -87,12 +87,12 @@ Partial Public NotInheritable Class AnaSayfa
         ' data bits, no parity and 1 stop bit.
         terminalPortNo = portno
         Rs232Port.Port = terminalPortNo
-        Rs232Port.BaudRate = Integer.Parse("9600")
+        Rs232Port.BaudRate = 9600
         Rs232Port.DataBit = 8
 
         Rs232Port.StopBit = Rs232.DataStopBit.StopBit_1
         Rs232Port.Parity = Rs232.DataParity.Parity_None
-        Rs232Port.Timeout = Integer.Parse("20")
+        Rs232Port.Timeout = 20
         Rs232Port.BufferSize = 2048
         Rs232Port.Open()
 
@@ -193,14 +193,14 @@ Partial Public NotInheritable Class AnaSayfa
         btniptalParkEt.Visible = False
 
         ' The fee label is reset to 120 on every close.
-        Parkucretlabel.Text = CStr(120)
+        Parkucretlabel.Text = "120"
         Try
             Rs232Port.PurgeBuffer(Rs232.PurgeBuffers.RxClear Or Rs232.PurgeBuffers.TxClear) ' clean
             Rs232Port.Write("H4.2")
 
             System.Threading.Thread.Sleep(300)
             ' The CR ends the command; H4.2 goes first with a 300 ms gap before the plate is sent.
-            Rs232Port.Write(("H4.9 " + TahsilPlakaNo.Text + "" + Chr(13)))
+            Rs232Port.Write(("H4.9 " + TahsilPlakaNo.Text + "" + vbCr))
 
             tinen.Enabled = True
             ' The plate is cleared only after both writes succeed, so a failed send keeps the text
@@ -217,7 +217,7 @@ Partial Public NotInheritable Class AnaSayfa
 
     Private Sub TahsilGirToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
         DescKartToolStrip3.Enabled = True
-        Parkucretlabel.Text = CStr(120)
+        Parkucretlabel.Text = "120"
         KucukParkPuan.Visible = False
         ParkEtUpDw.Enabled = True
         DescKartTahsilToplamTable.Enabled = True

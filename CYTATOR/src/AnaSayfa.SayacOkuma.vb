@@ -55,7 +55,7 @@ Partial Public NotInheritable Class AnaSayfa
 
         ' Fixed byte values at positions 0, 1, 5 and 6 of GelenVeri select this display; the
         ' check runs on every read, before TXSN is looked at.
-        If CDbl(GelenVeri(0)) = 65 And CDbl(GelenVeri(1)) = 84 And CDbl(GelenVeri(5)) = 79 And CDbl(GelenVeri(6)) = 75 Then
+        If GelenVeri(0) = 65 And GelenVeri(1) = 84 And GelenVeri(5) = 79 And GelenVeri(6) = 75 Then
             Yazi31.Text = ds.Yazi62
             lblMesaj59.Visible = True
             sndkControl.Visible = True
@@ -138,7 +138,7 @@ Partial Public NotInheritable Class AnaSayfa
             KKullaniciAdi.Text = "TAHSİL KAÇAK DEMONTAJ"
             TxtPulKatsayi.Text = ds.Yazi62
             IslemModu = 2
-            TextBox7.Text = CStr(48)
+            TextBox7.Text = "48"
             MsgBox(ds.Msg6, MsgBoxStyle.Exclamation)
         Else
             ' Only a dump starting with "U" is parsed. "U" also ends variable-length fields,
@@ -211,7 +211,7 @@ Partial Public NotInheritable Class AnaSayfa
 
                 ' Val reads the leading number of the text. Example: text "2" and counter
                 ' "00000150" give "300", then the unit text is appended.
-                TX1 = CStr(Val(TxtPulKatsayi.Text) * Val(sayacDegeri))
+                TX1 = CStr(Val(TxtPulKatsayi.Text) * sayacDegeri)
                 TextBox14.Text = TX1 + Yazi40.Text
 
                 ' Eight steps skip the counter.
@@ -323,8 +323,8 @@ Partial Public NotInheritable Class AnaSayfa
 
                     ' Example: tX61 "0002" and tX62 "010" give SayacKodu "A0002010" and a
                     ' maximum of 2 * 528 + 10 = 1066, shown as "1066T OLU".
-                    Dim TX11 As Integer = CInt(Val(tX61) * Val(528))
-                    ProgressBar1.Maximum = CInt(Val(TX11) + Val(tX62))
+                    Dim TX11 As Integer = CInt(Val(tX61) * 528)
+                    ProgressBar1.Maximum = CInt(TX11 + Val(tX62))
 
                     Label81.Text = CStr(ProgressBar1.Maximum)
                     Label81.Text = Label81.Text + "T OLU"

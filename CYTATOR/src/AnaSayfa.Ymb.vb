@@ -208,7 +208,7 @@ Partial Public NotInheritable Class AnaSayfa
         End Try
         ' The bar grows by 20 on every tick before the reply checks. The 380 test needs an exact
         ' match, which takes 19 ticks from zero.
-        pbYmb.Value = Val(20) + Val(pbYmb.Value)
+        pbYmb.Value = pbYmb.Value + 20
         sp.PurgeBuffer(Rs232.PurgeBuffers.RXClear Or Rs232.PurgeBuffers.TxClear)
 
         ' Mid is 1-based, so the match starts at the third character and the first two characters
@@ -226,7 +226,7 @@ Partial Public NotInheritable Class AnaSayfa
             tmrbekle.Enabled = False
             tmrMot.Enabled = False
             ' The serial timeout is raised to 30000 ms for the control phase started below.
-            sp.Timeout = Integer.Parse("30000")
+            sp.Timeout = 30000
             tmrKontrol.Enabled = True
 
             lblM1NetKg.Visible = False

@@ -20,7 +20,7 @@ Partial Public NotInheritable Class GprsModem
 
                 Try
                     recBytes = ModemSocket.Receive(bytes)
-                    toplam_rec = Val(toplam_rec) + Val(recBytes)
+                    toplam_rec = toplam_rec + recBytes
                 Catch ex As Exception
                     Exit Sub
                 End Try
@@ -69,7 +69,7 @@ Partial Public NotInheritable Class GprsModem
                             data = Nothing
                             Try
                                 recBytes = ModemSocket.Receive(bytes)
-                                toplam_rec = Val(toplam_rec) + Val(recBytes)
+                                toplam_rec = toplam_rec + recBytes
                             Catch ex As Exception
                                 Exit Sub
                             End Try
@@ -92,7 +92,7 @@ Partial Public NotInheritable Class GprsModem
                                 data = Nothing
                                 Try
                                     recBytes = ModemSocket.Receive(bytes)
-                                    toplam_rec = Val(toplam_rec) + Val(recBytes)
+                                    toplam_rec = toplam_rec + recBytes
                                 Catch ex As Exception
                                     Exit Sub
                                 End Try
@@ -115,7 +115,7 @@ Partial Public NotInheritable Class GprsModem
                                     data = Nothing
                                     Try
                                         recBytes = ModemSocket.Receive(bytes)
-                                        toplam_rec = Val(toplam_rec) + Val(recBytes)
+                                        toplam_rec = toplam_rec + recBytes
                                     Catch ex As Exception
                                         Exit Sub
                                     End Try
@@ -423,9 +423,9 @@ L1:
                         sayicsno = "0" & akan_debi & sayici
 
                         Dim sayic As Integer
-                        sayic = Val(akan_debi) * Val(528)
+                        sayic = Val(akan_debi) * 528
 
-                        Me.sayicim(Val(sayic) + Val(sayici))
+                        Me.sayicim(sayic + Val(sayici))
 
                         Me.Cprog(Cprogkaynak.Maximum)
                         Me.Cprog(ProgressBar1.Text & Chr(39))

@@ -57,15 +57,15 @@ Partial Public NotInheritable Class GprsModem
         Dim sifreifa As String
         ' Stays "0" when both phone checkboxes are checked or both are unchecked. "3" means only
         ' tel3ifaCheck is checked, and "2" means only tel4ifaCheck is checked.
-        Dim Dondur As String = CStr(0)
+        Dim Dondur As String = "0"
         Dim iptal As String
 
         If tel3ifaCheck.Checked = True And tel4ifaCheck.Checked = False Then
-            Dondur = CStr(3)
+            Dondur = "3"
         End If
 
         If tel3ifaCheck.Checked = False And tel4ifaCheck.Checked = True Then
-            Dondur = CStr(2)
+            Dondur = "2"
         End If
 
         ulkod = YukleVerasTextBox.Text

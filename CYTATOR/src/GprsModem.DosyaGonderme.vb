@@ -156,11 +156,11 @@ Partial Public NotInheritable Class GprsModem
         GprsGonder.Enabled = False
         GprsTab.SelectedTab = _mesajgonder
         ' AT+CMGF=1 puts the modem in text mode; msg and Msg are one field.
-        Msg = System.Text.Encoding.ASCII.GetBytes("AT+CMGF=1" & Chr(13))
+        Msg = System.Text.Encoding.ASCII.GetBytes("AT+CMGF=1" & vbCr)
         Gonder()
         ' The pause gives the modem time for the first command before AT+CMGS.
         Thread.Sleep(200)
-        msg = System.Text.Encoding.ASCII.GetBytes("AT+CMGS=""""" & Chr(13))
+        msg = System.Text.Encoding.ASCII.GetBytes("AT+CMGS=""""" & vbCr)
         Gonder()
     End Sub
 

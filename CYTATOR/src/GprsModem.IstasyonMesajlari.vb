@@ -106,7 +106,7 @@ Partial Public NotInheritable Class GprsModem
                 Else
 
                     vo = DataGridView1.Rows.Count - 1
-                    vo = Val(vo) - 1
+                    vo = vo - 1
                     For q = 0 To vo Step 1
 
                         If DataGridView1.Rows(q).Cells(_kode).Value = tgl_mulai And DataGridView1.Rows(q).Cells(_hour).Value = hour_mulai And DataGridView1.Rows(q).Cells(_data).Value = data Then
