@@ -32,7 +32,7 @@ Partial Public NotInheritable Class AnaSayfa
         If System.IO.Directory.Exists(tmp) Then
 
         Else
-            Dim dirInfo_same As DirectoryInfo = Directory.CreateDirectory(tmp)
+            Directory.CreateDirectory(tmp)
         End If
 
         Dim vers As String
@@ -55,7 +55,7 @@ Partial Public NotInheritable Class AnaSayfa
             If System.IO.Directory.Exists(yedek) Then
 
             Else
-                Dim dirInfo As DirectoryInfo = Directory.CreateDirectory(yedek)
+                Directory.CreateDirectory(yedek)
             End If
         Catch ex As Exception
 
@@ -153,8 +153,8 @@ Partial Public NotInheritable Class AnaSayfa
 
         ' Every port name goes into both combo boxes, so each mode's picker shows the same list.
         For i = 0 To (My.Computer.Ports.SerialPortNames.Count - 1)
-            Dim list As Integer = CB6.Items.Add(My.Computer.Ports.SerialPortNames(i))
-            Dim list10 As Integer = Combo1param.Items.Add(My.Computer.Ports.SerialPortNames(i))
+            CB6.Items.Add(My.Computer.Ports.SerialPortNames(i))
+            Combo1param.Items.Add(My.Computer.Ports.SerialPortNames(i))
         Next i
 
         Dim portnot As String
@@ -221,8 +221,7 @@ Partial Public NotInheritable Class AnaSayfa
         Catch ex As Exception
             ' A missing registry value lands here too, and the early exit means portkur is never
             ' called and no port is opened.
-            Dim msgs As MsgBoxResult
-            msgs = MsgBox(ds.Msg1, MsgBoxStyle.Information)
+            MsgBox(ds.Msg1, MsgBoxStyle.Information)
             Exit Sub
         End Try
         portkur()
@@ -290,8 +289,7 @@ Partial Public NotInheritable Class AnaSayfa
 
             End If
         Catch
-            Dim msg As MsgBoxResult
-            msg = MsgBox(ds.Msg2, MsgBoxStyle.Exclamation)
+            MsgBox(ds.Msg2, MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -354,8 +352,7 @@ Partial Public NotInheritable Class AnaSayfa
             params_rcvparams_btn.Enabled = False
             AnaLogoCiz1.Visible = False
             bekletimer.Enabled = True
-            Dim msgs As MsgBoxResult
-            msgs = MsgBox("Bağlantı hatası. Aktif COM port: " & CB6.Text & vbLf & ds.Msg4, MsgBoxStyle.Exclamation)
+            MsgBox("Bağlantı hatası. Aktif COM port: " & CB6.Text & vbLf & ds.Msg4, MsgBoxStyle.Exclamation)
         End Try
 
 

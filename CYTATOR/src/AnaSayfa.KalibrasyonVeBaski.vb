@@ -104,7 +104,7 @@ Partial Public NotInheritable Class AnaSayfa
     Private Sub BtnPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If BaskiHazirla() Then
             Previewer.Document = DocToPrint
-            Dim result As DialogResult = Previewer.ShowDialog()
+            Previewer.ShowDialog()
         End If
     End Sub
 

@@ -150,7 +150,7 @@ Partial Public NotInheritable Class AnaSayfa
             ' language file is shown.
             DataGridView.Rows.RemoveAt(tahsil_id)
         Catch ex As Exception
-            Dim h As MsgBoxResult = MsgBox(newfilelocation, MsgBoxStyle.Information, Nothing)
+            MsgBox(newfilelocation, MsgBoxStyle.Information, Nothing)
         End Try
 
         toplam = DataGridView.Rows.Count
@@ -209,7 +209,7 @@ Partial Public NotInheritable Class AnaSayfa
 
         Catch ex As System.Exception
 
-            Dim Mystr As MsgBoxResult = MsgBox(kmt.Msg13, MsgBoxStyle.Exclamation)
+            MsgBox(kmt.Msg13, MsgBoxStyle.Exclamation)
 
         End Try
 

@@ -25,8 +25,7 @@ Partial Public NotInheritable Class AnaSayfa
         ' rejected before anything is sent.
         If txbSayacNumarasi.Text = "" Or Len(txbSayacNumarasi.Text) = 3 Or Len(txbSayacNumarasi.Text) = 2 Or Len(txbSayacNumarasi.Text) = 1 Then
             Me.ErrorProviderTb.SetError(txbSayacNumarasi, dil.Hata2)
-            Dim e2 As MsgBoxResult
-            e2 = MsgBox(dil.Msg7, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+            MsgBox(dil.Msg7, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
         Else
 
             ' All four limits are checked before exiting, so every empty field gets its error
@@ -192,8 +191,7 @@ Partial Public NotInheritable Class AnaSayfa
             Rs232Tb.Write("")
             Timer1.Enabled = True
         Catch ex As Exception
-            Dim e2 As MsgBoxResult
-            e2 = MsgBox(dil.Msg13, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+            MsgBox(dil.Msg13, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
         End Try
     End Sub
 

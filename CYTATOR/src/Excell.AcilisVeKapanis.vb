@@ -28,14 +28,14 @@ Partial Public NotInheritable Class Excell
 
         If Directory.Exists(strFolder) Then
         Else
-            Dim di As DirectoryInfo = Directory.CreateDirectory(strFolder)
+            Directory.CreateDirectory(strFolder)
         End If
 
         Dim _ydil As String = Tools.strFolderNames(10033)
 
         If Directory.Exists(_ydil) Then
         Else
-            Dim adil As DirectoryInfo = Directory.CreateDirectory(_ydil)
+            Directory.CreateDirectory(_ydil)
         End If
 
         System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo(Tools.strFolderNames(10058))

@@ -102,7 +102,7 @@ Partial Public Class Excell
     Private Sub ViewCodeMnu_Click(sender As Object, e As EventArgs)
 
         ViewCodeText = ViewCode(SheetLayout)
-        Dim dd As DialogResult = windialog.ShowDialog()
+        windialog.ShowDialog()
 
     End Sub
 

@@ -407,7 +407,7 @@ Partial Public Class Excell
                             sumCol = 0
                         Catch ex As Exception
                             sumCol = 0
-                            Dim msg As MsgBoxResult = MsgBox(ex.Message)
+                            MsgBox(ex.Message)
                         End Try
                     End If
                 Next
@@ -543,7 +543,7 @@ Partial Public Class Excell
                             sumCol = 0
                         Catch ex As Exception
                             sumCol = 0
-                            Dim msg As MsgBoxResult = MsgBox(ex.Message)
+                            MsgBox(ex.Message)
                         End Try
                     End If
                 Next
@@ -621,7 +621,7 @@ Partial Public Class Excell
                                 sumCol = sumCol + CDec(Replace(aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
                                 comma = comma + 1
                             Catch ex As Exception
-                                Dim msg As MsgBoxResult = MsgBox(ex.Message)
+                                MsgBox(ex.Message)
                             End Try
                         Next
                         ' The subtotal label spans columns 1 and 2 so the amount lines up under
@@ -655,7 +655,7 @@ Partial Public Class Excell
                     grids(gi).Cols.Fixed = 0
                     grids(gi).Cols.Count = 3
                 Catch ex As Exception
-                    Dim msg As MsgBoxResult = MsgBox(ex.Message)
+                    MsgBox(ex.Message)
                 End Try
             Next
             sheet = book.Sheets(book.Sheets.Count - 1)
@@ -933,7 +933,7 @@ Partial Public Class Excell
             Try
                 book.Save(txtFolder.Tag & "\" & gridReport(gridReport.Selection.r1, 0) & ".xls", FileFormat.Biff8)
             Catch ex As Exception
-                Dim msg As MsgBoxResult = MsgBox(xmlLang.Elements("message").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("msg").ElementAtOrDefault(2).Value)
+                MsgBox(xmlLang.Elements("message").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("msg").ElementAtOrDefault(2).Value)
                 Call clearreference(True)
                 Call pgsBarCustom(0)
                 threadExport.Abort()
@@ -944,7 +944,7 @@ Partial Public Class Excell
             Try
                 book.Save(txtFolder.Tag & "\" & gridReport(gridReport.Selection.r1, 0) & ".xlsx", FileFormat.OpenXml)
             Catch ex As Exception
-                Dim msg As MsgBoxResult = MsgBox(xmlLang.Elements("message").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("msg").ElementAtOrDefault(2).Value)
+                MsgBox(xmlLang.Elements("message").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("msg").ElementAtOrDefault(2).Value)
                 Call clearreference(True)
                 Call pgsBarCustom(0)
                 threadExport.Abort()

@@ -73,14 +73,14 @@ Partial Public Class Form1
             Process.Start("http://www.vendor-homepage.example")
         Catch ex As Exception
         End Try
-        Dim dlg As DialogResult = DebugForm.ShowDialog()
+        DebugForm.ShowDialog()
         ' The program ends once the modal window closes, whatever its result.
         Application.Exit()
     End Sub
 
     Private Sub Main_Btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Main_Btn1.Click
         Me.SecimYap = "FIRMA"
-        Dim dlg As DialogResult = SelectFirma.ShowDialog()
+        SelectFirma.ShowDialog()
         Application.Exit()
     End Sub
 
@@ -88,12 +88,12 @@ Partial Public Class Form1
         Me.SecimYap = "PROJE"
         ' This opens the same dialog as Main_Btn1. Only SecimYap differs, and it is set before the
         ' dialog opens.
-        Dim dlg As DialogResult = SelectFirma.ShowDialog()
+        SelectFirma.ShowDialog()
         Application.Exit()
     End Sub
 
     Private Sub Main_Btn4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Main_Btn4.Click
-        Dim dlg As DialogResult = PasswordForm.ShowDialog()
+        PasswordForm.ShowDialog()
 
         Application.Exit()
     End Sub

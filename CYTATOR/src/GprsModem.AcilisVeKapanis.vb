@@ -215,7 +215,7 @@ Partial Public NotInheritable Class GprsModem
                         c6 = oku.ReadLine
 
                         Dim rowArray As Object() = {patientName, patientSurname, patientNo, patientEmail, patientAdress, iletiIcindekiler, iletiState, iletiTipi, patientFirm, patientAltFirm, c1, c2, c3, c4, c5, c6}
-                        Dim num As Integer = KisiListesi.Rows.Add(rowArray)
+                        KisiListesi.Rows.Add(rowArray)
                     Next
                     KisiListesi.DefaultCellStyle.BackColor = Color.Empty
                     KisiListesi.AlternatingRowsDefaultCellStyle.BackColor = Color.PaleGoldenrod
@@ -229,7 +229,7 @@ Partial Public NotInheritable Class GprsModem
         Catch ex As Exception
             ' This is reached only when opening the file fails. Errors while reading records are
             ' handled by the inner Try.
-            Dim msgalarm As MsgBoxResult = MsgBox(DilSecimi.Msg1, MsgBoxStyle.Information)
+            MsgBox(DilSecimi.Msg1, MsgBoxStyle.Information)
         End Try
 
     End Sub

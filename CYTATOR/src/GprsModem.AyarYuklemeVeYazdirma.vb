@@ -375,8 +375,7 @@ Partial Public NotInheritable Class GprsModem
             If sayYP4 = 10 Then
                 YP4_time2.Enabled = False
                 sayYP4 = 0
-                Dim MyAnswer As MsgBoxResult
-                MyAnswer = MsgBox(gosterge_veri.Msg4, MsgBoxStyle.Information)
+                MsgBox(gosterge_veri.Msg4, MsgBoxStyle.Information)
             End If
         End If
     End Sub
@@ -440,8 +439,7 @@ Partial Public NotInheritable Class GprsModem
 
         If print_hazirlik() Then
             PrintPreviewDialog1.Document = MyPrintDocument
-            Dim intResult As DialogResult
-            intResult = PrintPreviewDialog1.ShowDialog()
+            PrintPreviewDialog1.ShowDialog()
         End If
 
     End Sub

@@ -113,7 +113,7 @@ Partial Public NotInheritable Class GprsModem
             Catch ex As Exception
                 sw.Close()
                 TXTFile.Close()
-                Dim smessage As MsgBoxResult = MsgBox(_dilsecimi.Msg15, MsgBoxStyle.Exclamation)
+                MsgBox(_dilsecimi.Msg15, MsgBoxStyle.Exclamation)
                 Exit Sub
             End Try
 
@@ -130,7 +130,7 @@ Partial Public NotInheritable Class GprsModem
             XMLGonder(TXTYol)
             IslemDurum = True
         Catch ex As Exception
-            Dim ssmessage As MsgBoxResult = MsgBox(_dilsecimi.Msg20, MsgBoxStyle.Exclamation)
+            MsgBox(_dilsecimi.Msg20, MsgBoxStyle.Exclamation)
         End Try
 
 
@@ -141,7 +141,7 @@ Partial Public NotInheritable Class GprsModem
         Try
             Yuklemegrid.Rows.RemoveAt(_secilenkisileradı)
         Catch ex As Exception
-            Dim smessage As MsgBoxResult = MsgBox(_xmlServerProfil.Elements("messages").Elements(LCase(_xmlServerProfil.Elements("ayarlar").Elements("lojistik").Value.ToString())).Elements("msg").ElementAtOrDefault(148).Value, MsgBoxStyle.Information)
+            MsgBox(_xmlServerProfil.Elements("messages").Elements(LCase(_xmlServerProfil.Elements("ayarlar").Elements("lojistik").Value.ToString())).Elements("msg").ElementAtOrDefault(148).Value, MsgBoxStyle.Information)
         End Try
         Dim i, j As Integer
         j = Yuklemegrid.Rows.Count

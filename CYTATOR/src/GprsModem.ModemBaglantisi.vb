@@ -158,7 +158,7 @@ Partial Public NotInheritable Class GprsModem
         Catch ex As Exception
             ' The error is shown and not rethrown, so callers carry on with the next command, and
             ' their own Catch blocks do not see send failures.
-            Dim result As DialogResult = MessageBox.Show(ex.Message)
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub

@@ -80,8 +80,7 @@ Partial Public Class GprsModem
         ' A VB string compared with Nothing is equal when it is empty, so this stops only when
         ' both fields are blank.
         If Text_UrlAddress.Text = Nothing And Text_GsmPasswd.Text = Nothing Then
-            Dim result As MsgBoxResult
-            result = MsgBox(portbirlestir, MsgBoxStyle.Information)
+            MsgBox(portbirlestir, MsgBoxStyle.Information)
             Buton_Kurulum.Enabled = True
             Exit Sub
         End If
