@@ -35,13 +35,10 @@ Partial Public NotInheritable Class AnaSayfa
             Directory.CreateDirectory(tmp)
         End If
 
-        Dim vers As String
-
         Try
             ' GetValue returns Nothing when the value is missing, so ToString throws and the catch
             ' shows "1.0" instead.
-            vers = Registry.CurrentUser.GetValue("DKVERSIYON").ToString()
-            kdiver.Text = vers
+            kdiver.Text = Registry.CurrentUser.GetValue("DKVERSIYON").ToString()
         Catch ex As Exception
             kdiver.Text = "1.0"
         End Try
@@ -157,23 +154,17 @@ Partial Public NotInheritable Class AnaSayfa
             Combo1param.Items.Add(My.Computer.Ports.SerialPortNames(i))
         Next i
 
-        Dim portnot As String
-
         Try
-            portnot = Registry.CurrentUser.GetValue("SERIALPORT").ToString()
-            PRTDNME.Text = portnot
+            PRTDNME.Text = Registry.CurrentUser.GetValue("SERIALPORT").ToString()
         Catch ex As Exception
 
         End Try
-
-        Dim portnot10 As String
 
         Try
             If SecimYap = "DataLogger" Then
                 ' DataLogger mode replaces the 1100 interval set above with 2400.
                 params_ALRM1_btn.Interval = 2400
-                portnot10 = Registry.CurrentUser.GetValue("SERIALPORT10").ToString()
-                Combo1param.Text = portnot10
+                Combo1param.Text = Registry.CurrentUser.GetValue("SERIALPORT10").ToString()
                 tmspA.Text = ds.Yazi70
                 ' The file is looked up in the working directory. Its first line holds the count;
                 ' the loop runs 0 To that count inclusive, so a first line of 2 reads 3 rows of
@@ -213,8 +204,7 @@ Partial Public NotInheritable Class AnaSayfa
                     End Try
                 End If
             Else
-                portnot10 = Registry.CurrentUser.GetValue("SERIALCN").ToString()
-                CB6.Text = portnot10
+                CB6.Text = Registry.CurrentUser.GetValue("SERIALCN").ToString()
             End If
 
 

@@ -71,8 +71,7 @@ Partial Public NotInheritable Class AnaSayfa
         PrintDialog1.ShowHelp = False
         PrintDialog1.ShowNetwork = False
 
-        Dim dr As DialogResult = PrintDialog1.ShowDialog()
-        If dr = Windows.Forms.DialogResult.OK Then
+        If PrintDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             DocToPrint.DocumentName = DocumentName
 
             DocToPrint.PrinterSettings = PrintDialog1.PrinterSettings

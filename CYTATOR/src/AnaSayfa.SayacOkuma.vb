@@ -24,8 +24,7 @@ Partial Public NotInheritable Class AnaSayfa
     ''' seven entries (zero where nothing came).
     ''' </summary>
     Private Sub SeriVeriAl()
-        Dim n As Integer = SeriPort.InBufferCount
-        SeriPort.Read(n)
+        SeriPort.Read(SeriPort.InBufferCount)
         TXSN = SeriPort.InputStreamString
         Dim gelen As Byte() = SeriPort.InputStream
         ReDim GelenVeri(Math.Max(gelen.Length, 7) - 1)

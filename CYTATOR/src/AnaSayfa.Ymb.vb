@@ -157,7 +157,6 @@ Partial Public NotInheritable Class AnaSayfa
     End Sub
     Private Sub tmrbekle_Tick(sender As Object, e As EventArgs)
 
-        Dim stroku As String
         Dim l As Integer
 
         ' Texts 139 and 140 of the current language section are used. The language file order must
@@ -188,8 +187,7 @@ Partial Public NotInheritable Class AnaSayfa
         Try
             txtVeri.Text = Nothing
             strRxVeriTemiz = Nothing
-            stroku = sp.InBufferCount.ToString
-            sp.Read(Integer.Parse(stroku))
+            sp.Read(sp.InBufferCount)
             Threading.Thread.Sleep(100)
             strRxVeriTemiz = sp.InputStreamString
             txtVeri.Text = strRxVeriTemiz
