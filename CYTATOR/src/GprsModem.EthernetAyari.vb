@@ -118,14 +118,14 @@ Partial Public Class GprsModem
         txtTel.Enabled = True
         Forme = True
         Dim count As Integer
-        Dim Encode As String
-        Dim dooz As String
-        Dim KommTime As String
+        Dim modNo As String
+        Dim gecitAdresi As String
+        Dim modemAdresi As String
 
         Dim UniqueCode As String
         Dim check As Boolean = False
-        Dim Encod As String
-        Dim Encod1 As String
+        Dim agMaskesi As String
+        Dim istemciAdresi As String
         Dim error5 As Boolean
         Dim Dd As String
         Dim Mm As String
@@ -169,44 +169,44 @@ Partial Public Class GprsModem
             If error5 Then
                 Return
             End If
-            KommTime = txtModemIp.Text
+            modemAdresi = txtModemIp.Text
             If Len(txtModemIp.Text) = 1 Then
-                KommTime = "00" & txtModemIp.Text
+                modemAdresi = "00" & txtModemIp.Text
             End If
             If Len(txtModemIp.Text) = 2 Then
-                KommTime = "0" & txtModemIp.Text
+                modemAdresi = "0" & txtModemIp.Text
             End If
             If Len(txtModemIp.Text) = 3 Then
-                KommTime = txtModemIp.Text
+                modemAdresi = txtModemIp.Text
             End If
             ' One or two characters are padded to three with zeros, e.g. "5" becomes "005" and
             ' "42" becomes "042"; longer text passes unchanged.
-            dooz = txtClientGwIP.Text
+            gecitAdresi = txtClientGwIP.Text
             If Len(txtClientGwIP.Text) = 1 Then
-                dooz = "00" & txtClientGwIP.Text
+                gecitAdresi = "00" & txtClientGwIP.Text
             End If
             If Len(txtClientGwIP.Text) = 2 Then
-                dooz = "0" & txtClientGwIP.Text
+                gecitAdresi = "0" & txtClientGwIP.Text
             End If
-            Encod = txtNetMask.Text
+            agMaskesi = txtNetMask.Text
             If Len(txtNetMask.Text) = 1 Then
-                Encod = "00" & txtNetMask.Text
+                agMaskesi = "00" & txtNetMask.Text
             End If
             If Len(txtNetMask.Text) = 2 Then
-                Encod = "0" & txtNetMask.Text
+                agMaskesi = "0" & txtNetMask.Text
             End If
-            Encod1 = txtClientIp.Text
+            istemciAdresi = txtClientIp.Text
             If Len(txtClientIp.Text) = 1 Then
-                Encod1 = "00" & txtClientIp.Text
+                istemciAdresi = "00" & txtClientIp.Text
             End If
             If Len(txtClientIp.Text) = 2 Then
-                Encod1 = "0" & txtClientIp.Text
+                istemciAdresi = "0" & txtClientIp.Text
             End If
             ' Only "1" gives mode 1; any other text, including empty, gives 2.
             If cmbMode.Text = "1" Then
-                Encode = 1
+                modNo = 1
             Else
-                Encode = 2
+                modNo = 2
             End If
 
 
@@ -287,17 +287,17 @@ Partial Public Class GprsModem
                 msg = System.Text.Encoding.ASCII.GetBytes(txtAddr.Text)
 
                 Gonder()
-                msg = System.Text.Encoding.ASCII.GetBytes(KommTime)
+                msg = System.Text.Encoding.ASCII.GetBytes(modemAdresi)
                 Gonder()
-                msg = System.Text.Encoding.ASCII.GetBytes(dooz)
+                msg = System.Text.Encoding.ASCII.GetBytes(gecitAdresi)
                 Gonder()
-                msg = System.Text.Encoding.ASCII.GetBytes(Encod)
+                msg = System.Text.Encoding.ASCII.GetBytes(agMaskesi)
                 Gonder()
-                msg = System.Text.Encoding.ASCII.GetBytes(Encod1)
+                msg = System.Text.Encoding.ASCII.GetBytes(istemciAdresi)
                 Gonder()
                 msg = System.Text.Encoding.ASCII.GetBytes(UniqueCode)
                 Gonder()
-                msg = System.Text.Encoding.ASCII.GetBytes(Encode)
+                msg = System.Text.Encoding.ASCII.GetBytes(modNo)
                 Gonder()
                 msg = System.Text.Encoding.ASCII.GetBytes(Dd)    'dd
                 Gonder()
@@ -305,7 +305,7 @@ Partial Public Class GprsModem
                 Gonder()
                 msg = System.Text.Encoding.ASCII.GetBytes(Yy)   'yy
                 Gonder()
-                msg = System.Text.Encoding.ASCII.GetBytes(Ts)   'ss
+                msg = System.Text.Encoding.ASCII.GetBytes(Ts)   'hh
                 Gonder()
                 msg = System.Text.Encoding.ASCII.GetBytes(Tt)   'mm
                 Gonder()
