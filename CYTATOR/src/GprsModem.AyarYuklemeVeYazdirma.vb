@@ -52,9 +52,9 @@ Partial Public NotInheritable Class GprsModem
         Me.YukleTelifaTextBox.ReadOnly = True
         Me.YukleMesajTextBox.ReadOnly = True
         Me.YukleSifreTextBox.ReadOnly = True
-        Dim ulkod As String
-        Dim sure, cikis, mesaj, adet As String
-        Dim sifreifa As String
+        Dim alan As String
+        Dim veras, birim, mesaj, pinKodu As String
+        Dim telIfa As String
         ' Stays "0" when both phone checkboxes are checked or both are unchecked. "3" means only
         ' tel3ifaCheck is checked, and "2" means only tel4ifaCheck is checked.
         Dim Dondur As String = "0"
@@ -68,22 +68,22 @@ Partial Public NotInheritable Class GprsModem
             Dondur = "2"
         End If
 
-        ulkod = YukleVerasTextBox.Text
+        alan = YukleVerasTextBox.Text
 
         ' An empty text field is replaced by the Al(5649) resource string, so the command keeps a
         ' value in that position. The same rule applies to every field below that gets the
         ' Al(5610) suffix.
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5649)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5649)
         End If
-        sure = ulkod & MetinKaynagi.Al(5610)
+        veras = alan & MetinKaynagi.Al(5610)
 
-        ulkod = YukleTelifaTextBox.Text
+        alan = YukleTelifaTextBox.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5649)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5649)
         End If
-        sifreifa = ulkod & MetinKaynagi.Al(5610)
+        telIfa = alan & MetinKaynagi.Al(5610)
 
         ' The default covers any CheckState the four branches below do not match, such as
         ' Indeterminate.
@@ -115,147 +115,147 @@ Partial Public NotInheritable Class GprsModem
 
         End If
 
-        Dim yatay As String
-        ulkod = TelYukleLabel.Text
+        Dim tel1 As String
+        alan = TelYukleLabel.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5649)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5649)
         End If
-        yatay = ulkod & MetinKaynagi.Al(5610)
-        ulkod = Txttel1ifaLabel.Text
+        tel1 = alan & MetinKaynagi.Al(5610)
+        alan = Txttel1ifaLabel.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5649)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5649)
         End If
-        Dim tel1ifa As String = ulkod & MetinKaynagi.Al(5610)
-        ulkod = Telyukle2Label.Text
+        Dim tel1ifa As String = alan & MetinKaynagi.Al(5610)
+        alan = Telyukle2Label.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5649)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5649)
         End If
-        Dim tel2 As String = ulkod & MetinKaynagi.Al(5610)
-        ulkod = TelYukleLabel4.Text
+        Dim tel2 As String = alan & MetinKaynagi.Al(5610)
+        alan = TelYukleLabel4.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5649)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5649)
         End If
-        Dim tel12 As String = ulkod & MetinKaynagi.Al(5610)
-        ulkod = txttel12ifaLabel.Text
+        Dim tel12 As String = alan & MetinKaynagi.Al(5610)
+        alan = txttel12ifaLabel.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5649)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5649)
         End If
-        Dim tel12ifa As String = ulkod & MetinKaynagi.Al(5610)
-        ulkod = txttel2ifaLabel.Text
+        Dim tel12ifa As String = alan & MetinKaynagi.Al(5610)
+        alan = txttel2ifaLabel.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5649)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5649)
         End If
-        Dim tel2ifa As String = ulkod & MetinKaynagi.Al(5610)
+        Dim tel2ifa As String = alan & MetinKaynagi.Al(5610)
 
-        Dim yen, resifa As String
+        Dim portNo, ipAdresi As String
 
-        ulkod = YukleIpTextBox.Text
+        alan = YukleIpTextBox.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5649)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5649)
         End If
 
-        resifa = ulkod & MetinKaynagi.Al(5610)
+        ipAdresi = alan & MetinKaynagi.Al(5610)
 
-        ulkod = YuklePortTextBox.Text
+        alan = YuklePortTextBox.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5649)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5649)
         End If
-        yen = ulkod & MetinKaynagi.Al(5610)
+        portNo = alan & MetinKaynagi.Al(5610)
 
-        ulkod = YukleBirimTextBox.Text
+        alan = YukleBirimTextBox.Text
 
         ' The unit code falls back to Al(5620), not Al(5649), and gets no Al(5610) suffix.
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5620)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5620)
         End If
 
         ' These checks run one after another on the updated value. A value that has just been
         ' prefixed is tested again by the later length checks. Values of four or more characters
         ' are left unchanged.
-        If Len(ulkod) = 1 Then
-            ulkod = MetinKaynagi.Al(5777) & ulkod
+        If Len(alan) = 1 Then
+            alan = MetinKaynagi.Al(5777) & alan
         End If
-        If Len(ulkod) = 2 Then
-            ulkod = MetinKaynagi.Al(1846) & ulkod
+        If Len(alan) = 2 Then
+            alan = MetinKaynagi.Al(1846) & alan
         End If
-        If Len(ulkod) = 3 Then
-            ulkod = MetinKaynagi.Al(5676) & ulkod
+        If Len(alan) = 3 Then
+            alan = MetinKaynagi.Al(5676) & alan
         End If
 
-        cikis = ulkod
-        ulkod = TxtPin1TextBox.Text
+        birim = alan
+        alan = TxtPin1TextBox.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5620)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5620)
         End If
-        ulkod = TxtPin1TextBox.Text
+        alan = TxtPin1TextBox.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5629)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5629)
         End If
         ' The PIN can be lengthened by any of seven length-specific prefixes. The checks run in
         ' sequence, so a prefixed value can match a later check and gain another prefix.
-        If Len(ulkod) = 1 Then
-            ulkod = MetinKaynagi.Al(7111) & ulkod
+        If Len(alan) = 1 Then
+            alan = MetinKaynagi.Al(7111) & alan
         End If
-        If Len(ulkod) = 2 Then
-            ulkod = MetinKaynagi.Al(7126) & ulkod
+        If Len(alan) = 2 Then
+            alan = MetinKaynagi.Al(7126) & alan
         End If
-        If Len(ulkod) = 3 Then
-            ulkod = MetinKaynagi.Al(7139) & ulkod
+        If Len(alan) = 3 Then
+            alan = MetinKaynagi.Al(7139) & alan
         End If
 
-        If Len(ulkod) = 4 Then
-            ulkod = MetinKaynagi.Al(7150) & ulkod
+        If Len(alan) = 4 Then
+            alan = MetinKaynagi.Al(7150) & alan
         End If
-        If Len(ulkod) = 5 Then
-            ulkod = MetinKaynagi.Al(5777) & ulkod
+        If Len(alan) = 5 Then
+            alan = MetinKaynagi.Al(5777) & alan
         End If
-        If Len(ulkod) = 6 Then
-            ulkod = MetinKaynagi.Al(1846) & ulkod
+        If Len(alan) = 6 Then
+            alan = MetinKaynagi.Al(1846) & alan
         End If
-        If Len(ulkod) = 7 Then
-            ulkod = MetinKaynagi.Al(5676) & ulkod
+        If Len(alan) = 7 Then
+            alan = MetinKaynagi.Al(5676) & alan
         End If
-        adet = ulkod
+        pinKodu = alan
 
-        ulkod = YukleMesajTextBox.Text
+        alan = YukleMesajTextBox.Text
 
-        If ulkod = "" Then
-            ulkod = MetinKaynagi.Al(5620)
+        If alan = "" Then
+            alan = MetinKaynagi.Al(5620)
         End If
 
         ' Uses the same sequential prefixing as the unit code. Values of four or more characters
         ' pass through unchanged.
-        If Len(ulkod) = 1 Then
-            ulkod = MetinKaynagi.Al(5777) & ulkod
+        If Len(alan) = 1 Then
+            alan = MetinKaynagi.Al(5777) & alan
         End If
-        If Len(ulkod) = 2 Then
-            ulkod = MetinKaynagi.Al(1846) & ulkod
+        If Len(alan) = 2 Then
+            alan = MetinKaynagi.Al(1846) & alan
         End If
-        If Len(ulkod) = 3 Then
-            ulkod = MetinKaynagi.Al(5676) & ulkod
+        If Len(alan) = 3 Then
+            alan = MetinKaynagi.Al(5676) & alan
         End If
 
-        mesaj = ulkod
+        mesaj = alan
 
-        ulkod = YukleKullaniciTextBox.Text
+        alan = YukleKullaniciTextBox.Text
 
         ' A one-character user value gets Al(5676) in front, and an empty one becomes Al(1846).
         ' Every other length is sent as typed, with no suffix.
         If Len(YukleKullaniciTextBox.Text) = 1 Then
-            ulkod = MetinKaynagi.Al(5676) & YukleKullaniciTextBox.Text
+            alan = MetinKaynagi.Al(5676) & YukleKullaniciTextBox.Text
         End If
         If Len(YukleKullaniciTextBox.Text) = 0 Then
-            ulkod = MetinKaynagi.Al(1846)
+            alan = MetinKaynagi.Al(1846)
         End If
 
         ' Builds the GPRS/GSM selection from the gprs and gsm boxes, using the same four-way
@@ -288,7 +288,7 @@ Partial Public NotInheritable Class GprsModem
 
         ' The field order here is the order the device receives them. Reordering or dropping a
         ' term shifts every following field.
-        msg = System.Text.Encoding.ASCII.GetBytes(MetinKaynagi.Al(7159) & ulkod & tel3ifa & cikis & adet & yen & sure & sifreifa & yatay & tel1ifa & tel2 & tel12 & tel12ifa & tel2ifa & resifa & mesaj & Dondur & iptal & tel3ifa & MetinKaynagi.Al(5607))
+        msg = System.Text.Encoding.ASCII.GetBytes(MetinKaynagi.Al(7159) & alan & tel3ifa & birim & pinKodu & portNo & veras & telIfa & tel1 & tel1ifa & tel2 & tel12 & tel12ifa & tel2ifa & ipAdresi & mesaj & Dondur & iptal & tel3ifa & MetinKaynagi.Al(5607))
 
         Gonder()
         Tel_yukle = True

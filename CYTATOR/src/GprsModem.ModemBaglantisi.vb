@@ -89,14 +89,14 @@ Partial Public NotInheritable Class GprsModem
         lbl_kodkodu.Visible = False
         lbl_listeismi.Visible = False
 
-        Dim Hzno As String = "90555000000036304AT+CGDCONT=1,IP,"
-        Dim Ftsio As String = """superline2g"""
+        Dim pdpKomutu As String = "90555000000036304AT+CGDCONT=1,IP,"
+        Dim apn As String = """superline2g"""
 
         Try
             msg = System.Text.Encoding.ASCII.GetBytes("ATS0=2" & ControlChars.CrLf)
             Gonder()
             System.Threading.Thread.Sleep(100)
-            msg = System.Text.Encoding.ASCII.GetBytes("AT+CFUN=1" & Ftsio & Hzno & ControlChars.CrLf)
+            msg = System.Text.Encoding.ASCII.GetBytes("AT+CFUN=1" & apn & pdpKomutu & ControlChars.CrLf)
             Gonder()
         Catch ex As Exception
             MsgBox(_Dil.Msg13, MsgBoxStyle.Exclamation)

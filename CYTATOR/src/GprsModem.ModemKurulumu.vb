@@ -68,19 +68,19 @@ Partial Public Class GprsModem
     End Sub
 
     Private Sub Buton_Kurulum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim portbirlestir As String
-        Dim gsmbirlestir As String
+        Dim bosAlanMesaji As String
+        Dim baglantiHataMesaji As String
         ' Messages come from the language element named by the lowercased Setups value. Entries
         ' 142 to 144 are fixed message slots.
         GprsModem_Information_Output(XMLDoc.<Setups>.Elements(LCase(XMLDoc.<Setups>.<Setups>.Value.ToString)).<Name>(142).Value)
-        portbirlestir = XMLDoc.<Setups>.Elements(LCase(XMLDoc.<Setups>.<Setups>.Value.ToString)).<Name>(143).Value
-        gsmbirlestir = XMLDoc.<Setups>.Elements(LCase(XMLDoc.<Setups>.<Setups>.Value.ToString)).<Name>(144).Value
+        bosAlanMesaji = XMLDoc.<Setups>.Elements(LCase(XMLDoc.<Setups>.<Setups>.Value.ToString)).<Name>(143).Value
+        baglantiHataMesaji = XMLDoc.<Setups>.Elements(LCase(XMLDoc.<Setups>.<Setups>.Value.ToString)).<Name>(144).Value
         Buton_Kurulum.Enabled = False
 
         ' A VB string compared with Nothing is equal when it is empty, so this stops only when
         ' both fields are blank.
         If Text_UrlAddress.Text = Nothing And Text_GsmPasswd.Text = Nothing Then
-            MsgBox(portbirlestir, MsgBoxStyle.Information)
+            MsgBox(bosAlanMesaji, MsgBoxStyle.Information)
             Buton_Kurulum.Enabled = True
             Exit Sub
         End If
@@ -90,7 +90,7 @@ Partial Public Class GprsModem
         Try
             Connect()
         Catch
-            GprsModem_Information_Output(gsmbirlestir)
+            GprsModem_Information_Output(baglantiHataMesaji)
             ModemKapat()
             Buton_Kurulum.Enabled = True
             Exit Sub
