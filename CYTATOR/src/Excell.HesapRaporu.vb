@@ -14,7 +14,7 @@ Partial Public Class Excell
         Dim sumPeriod As Decimal = 0
         Dim sumall As Decimal = 0
         Dim book As C1XLBook
-        Dim indexclm As Integer = 0
+        Dim girisSayisi As Integer = 0
         Dim acNumber(14) As Decimal
         Dim incr As Integer = 0
         Dim grids(14) As C1FlexGrid
@@ -24,7 +24,7 @@ Partial Public Class Excell
         Dim grpmcr(14) As Integer
         Dim lineIdx As Integer
         Dim mnth, dy, idx As Integer
-        Dim imgbs2 As Image = My.Resources.rendadex
+        Dim logoResmi As Image = My.Resources.rendadex
         Dim ie As Integer
         Dim col As Integer
         Dim imgHead As XLPictureShape
@@ -35,12 +35,12 @@ Partial Public Class Excell
         Dim series As New ChartDataSeries
 
         If xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("logo").Value.ToString = "1" Then
-            imgbs2 = My.Resources.rendadex
+            logoResmi = My.Resources.rendadex
         End If
         ' One picture shape is made here and placed at row 1, column 11 of every header sheet.
-        imgHead = New XLPictureShape(imgbs2, 3, 3, 2475, 1016)
+        imgHead = New XLPictureShape(logoResmi, 3, 3, 2475, 1016)
         Call pgsBarCustom(5)
-        Dim aPIData As XElement = getDatabase(xmlParameter)
+        Dim hesapVerisi As XElement = getDatabase(xmlParameter)
         book = New C1XLBook
         book.Clear()
         ' The new book comes with one sheet. Removing it makes the summary sheet added below the
@@ -309,7 +309,7 @@ Partial Public Class Excell
         'First Sheet
         book.Sheets.Add(xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(4).Value)
         comma = 1
-        indexclm = 0
+        girisSayisi = 0
         sumCol = 0
         sumRow = 0
         sumPeriod = 0
@@ -361,16 +361,16 @@ Partial Public Class Excell
         sheet(comma, 11).Value = imgHead
         ' With no lines this loop does nothing and no total label row is made. The grand total of
         ' 0 below is still written to row 8.
-        For ie = 0 To aPIData.Elements("lines").Elements("line").Count - 1
+        For ie = 0 To hesapVerisi.Elements("lines").Elements("line").Count - 1
 
             Dim key7 As XLCellRange = sheet.MergedCells.Add(comma + ie + 7, 2, 1, 2)
             sheet(comma + ie + 7, 1).Style = s3
             sheet(comma + ie + 7, 2).Style = s9
             sheet(comma + ie + 7, 3).Style = s10
-            sheet(comma + ie + 7, 1).Value = aPIData.Elements("lines").Elements("line").ElementAtOrDefault(ie).Value 'name
+            sheet(comma + ie + 7, 1).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(ie).Value 'name
             ' The total label goes in the row after the last name, and only once, when the last
             ' line is reached.
-            If ie = aPIData.Elements("lines").Elements("line").Count - 1 Then
+            If ie = hesapVerisi.Elements("lines").Elements("line").Count - 1 Then
                 Dim key8 As XLCellRange = sheet.MergedCells.Add(comma + ie + 8, 2, 1, 2)
                 sheet(comma + ie + 8, 1).Style = s3
                 sheet(comma + ie + 8, 2).Style = s9
@@ -381,10 +381,10 @@ Partial Public Class Excell
         sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(30).Value
         sheet(comma + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
         sheet(comma + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
-        sheet(comma + 1, 4).Value = aPIData.Elements("Monthly").Elements("CurrencyCode").Value
-        sheet(comma + 2, 4).Value = aPIData.Elements("Monthly").Elements("CurrencyName").Value & " " & aPIData.Elements("Monthly").Elements("ConvertName").Value & " " & aPIData.Elements("Monthly").Elements("Monthly").Value
+        sheet(comma + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
+        sheet(comma + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
         sheet(comma + 5, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
-        For lineIdx = 0 To aPIData.Elements("lines").Elements("line").Count - 1
+        For lineIdx = 0 To hesapVerisi.Elements("lines").Elements("line").Count - 1
             For mnth = 1 To 12
                 For dy = 1 To 31
                     ' Months are read from row elements 1 to 12 and days from column elements 1 to
@@ -392,16 +392,16 @@ Partial Public Class Excell
                     ' to index 12, each with columns up to index 31. ElementAtOrDefault gives
                     ' Nothing past the end, and the Elements call on it then throws outside the
                     ' Try.
-                    indexclm = aPIData.Elements("rows").Elements("line").ElementAtOrDefault(lineIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").Count
-                    If indexclm = 0 Then
+                    girisSayisi = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(lineIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").Count
+                    If girisSayisi = 0 Then
                     Else
                         Try
-                            For idx = 0 To indexclm - 1
+                            For idx = 0 To girisSayisi - 1
                                 ' The dots are removed before conversion, so a value written as
                                 ' 1.250 is added as 1250. Any other separator is left for CDec to
                                 ' read with the current culture. If a value fails to convert, the
                                 ' message is shown and the loop goes on to the next day.
-                                sumCol = sumCol + CDec(Replace(aPIData.Elements("rows").Elements("line").ElementAtOrDefault(lineIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
+                                sumCol = sumCol + CDec(Replace(hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(lineIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
                             Next
                             sumRow = sumRow + sumCol
                             sumCol = 0
@@ -428,7 +428,7 @@ Partial Public Class Excell
         Call pgsBarCustom(15)
 
         ' The account list is taken from xmlParameter, but the data for account sheetIdx is read
-        ' from aPIData at the same index. The two line lists must therefore be in the same order
+        ' from hesapVerisi at the same index. The two line lists must therefore be in the same order
         ' and have the same length.
         For sheetIdx = 0 To xmlParameter.Elements("lines").Elements("line").Count - 1
             ' Progress runs from 15 toward 95 over all accounts, in fifths per account. For
@@ -437,7 +437,7 @@ Partial Public Class Excell
             Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 1 / 5)))
             book.Sheets.Add(xmlParameter.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value.ToString & "_" & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(3).Value)
             comma = 1
-            indexclm = 0
+            girisSayisi = 0
             sumCol = 0
             sumRow = 0
             sumPeriod = 0
@@ -518,23 +518,23 @@ Partial Public Class Excell
             sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(31).Value
             sheet(comma + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
             sheet(comma + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
-            sheet(comma + 1, 4).Value = aPIData.Elements("Monthly").Elements("CurrencyCode").Value
-            sheet(comma + 2, 4).Value = aPIData.Elements("Monthly").Elements("CurrencyName").Value & " " & aPIData.Elements("Monthly").Elements("ConvertName").Value & " " & aPIData.Elements("Monthly").Elements("Monthly").Value
+            sheet(comma + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
+            sheet(comma + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
             sheet(comma + 3, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
             sheet(comma + 5, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(19).Value 'columnheader
             sheet(comma + 5, 2).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(20).Value 'column header
             sheet(comma + 39, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(3).Value
             sheet(comma + 41, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(4).Value & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(5).Value & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(21).Value
-            sheet(comma + 3, 4).Value = aPIData.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
+            sheet(comma + 3, 4).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
             sheet(comma + 43, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(17).Value & ": " & txtPeriod.Text & " " & txtPeriod.Text & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(18).Value
             For mnth = 1 To 12
                 For dy = 1 To 31
-                    indexclm = aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").Count
-                    If indexclm = 0 Then
+                    girisSayisi = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").Count
+                    If girisSayisi = 0 Then
                     Else
                         Try
-                            For idx = 0 To indexclm - 1
-                                sumCol = sumCol + CDec(Replace(aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
+                            For idx = 0 To girisSayisi - 1
+                                sumCol = sumCol + CDec(Replace(hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
                             Next
                             ' Only days that have entries get a value; other cells in the matrix
                             ' stay empty but keep their border style.
@@ -583,8 +583,8 @@ Partial Public Class Excell
             comma = 3
             For mnth = 1 To 12
                 For dy = 1 To 31
-                    indexclm = aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").Count
-                    If indexclm = 0 Then
+                    girisSayisi = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").Count
+                    If girisSayisi = 0 Then
                     Else
                         sheet(comma, 1).Style = s15
                         sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(8).Value
@@ -593,7 +593,7 @@ Partial Public Class Excell
                         sheet(comma, 3).Style = s16
                         sheet(comma, 3).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(10).Value
                         comma = comma + 1
-                        For idx = 0 To indexclm - 1
+                        For idx = 0 To girisSayisi - 1
                             Try
                                 ' Select Case takes the first matching case, so a day with one
                                 ' entry matches Case 0 and gets the top-edge styles rather than
@@ -603,7 +603,7 @@ Partial Public Class Excell
                                         sheet(comma, 1).Style = s14
                                         sheet(comma, 2).Style = s17w
                                         sheet(comma, 3).Style = s17o
-                                    Case indexclm - 1
+                                    Case girisSayisi - 1
                                         sheet(comma, 1).Style = s17h
                                         sheet(comma, 2).Style = s17v
                                         sheet(comma, 3).Style = s17q
@@ -615,10 +615,10 @@ Partial Public Class Excell
                                 ' The date label is built as day, dot, month, dot, then the line
                                 ' text, with no zero padding. For example, day 5 of month 3 gives
                                 ' 5.3. followed by the line text.
-                                sheet(comma, 1).Value = dy & "." & mnth & "." & aPIData.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
-                                sheet(comma, 2).Value = aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").ElementAtOrDefault(idx).Value
-                                sheet(comma, 3).Value = CDec(Replace(aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
-                                sumCol = sumCol + CDec(Replace(aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
+                                sheet(comma, 1).Value = dy & "." & mnth & "." & hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
+                                sheet(comma, 2).Value = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").ElementAtOrDefault(idx).Value
+                                sheet(comma, 3).Value = CDec(Replace(hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
+                                sumCol = sumCol + CDec(Replace(hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
                                 comma = comma + 1
                             Catch ex As Exception
                                 MsgBox(ex.Message)
@@ -710,10 +710,10 @@ Partial Public Class Excell
             sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(33).Value
             sheet(comma + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
             sheet(comma + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
-            sheet(comma + 1, 4).Value = aPIData.Elements("Monthly").Elements("CurrencyCode").Value
-            sheet(comma + 2, 4).Value = aPIData.Elements("Monthly").Elements("CurrencyName").Value & " " & aPIData.Elements("Monthly").Elements("ConvertName").Value & " " & aPIData.Elements("Monthly").Elements("Monthly").Value
+            sheet(comma + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
+            sheet(comma + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
             sheet(comma + 3, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
-            sheet(comma + 3, 4).Value = aPIData.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
+            sheet(comma + 3, 4).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
             sheet(comma + 5, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(23).Value
             sheet(comma + 5, 3).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(24).Value
             sheet(comma + 5, 4).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(26).Value
@@ -731,17 +731,17 @@ Partial Public Class Excell
             Next
             For mnth = 1 To 12
                 For dy = 1 To 31
-                    indexclm = aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").Count
-                    If indexclm = 0 Then
+                    girisSayisi = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").Count
+                    If girisSayisi = 0 Then
                     Else
                         ' A day with a single entry skips grouping and adds that entry unchanged
                         ' to all 14 grids.
-                        If indexclm = 1 Then
+                        If girisSayisi = 1 Then
                             For gi = 1 To 14
                                 grids(gi).Rows.Count = grids(gi).Rows.Count + 1
-                                grids(gi)(grids(gi).Rows.Count - 1, 0) = CDec(Replace(aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(0).Value, ".", ""))
-                                grids(gi)(grids(gi).Rows.Count - 1, 1) = dy & "." & mnth & "." & aPIData.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
-                                grids(gi)(grids(gi).Rows.Count - 1, 2) = aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").ElementAtOrDefault(0).Value
+                                grids(gi)(grids(gi).Rows.Count - 1, 0) = CDec(Replace(hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(0).Value, ".", ""))
+                                grids(gi)(grids(gi).Rows.Count - 1, 1) = dy & "." & mnth & "." & hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
+                                grids(gi)(grids(gi).Rows.Count - 1, 2) = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").ElementAtOrDefault(0).Value
                             Next
                         Else
                             ' The grouping loop below adds exactly one row per entry of the day to
@@ -753,14 +753,14 @@ Partial Public Class Excell
                                 acNumber(gi) = 0
                                 grpmcr(gi) = 0
                                 dataIdx = 0
-                                For idx = 0 To indexclm - 1
-                                    If idx < indexclm - 1 Then
+                                For idx = 0 To girisSayisi - 1
+                                    If idx < girisSayisi - 1 Then
                                         ' The amount added when entry idx joins a run is the count
                                         ' stored at position idx + 1. So each day needs a numeric
                                         ' count element after every entry except the last. This
                                         ' line is outside any Try, so a missing or non-numeric
                                         ' count ends the whole export with an exception.
-                                        incr = CInt(aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("count").ElementAtOrDefault(idx + 1).Value)
+                                        incr = CInt(hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("count").ElementAtOrDefault(idx + 1).Value)
                                     Else
                                         ' The last entry always closes the current run: grpmcr is
                                         ' set to the limit, and adding incr = 1 pushes it past the
@@ -770,13 +770,13 @@ Partial Public Class Excell
                                         grpmcr(gi) = GetGroupLimit(gi)
                                         incr = 1
                                     End If
-                                    acNumber(gi) = acNumber(gi) + CDec(Replace(aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
+                                    acNumber(gi) = acNumber(gi) + CDec(Replace(hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
                                     grpmcr(gi) = grpmcr(gi) + incr
                                     If grpmcr(gi) > GetGroupLimit(gi) Then
                                         grids(gi).Rows.Count = grids(gi).Rows.Count + 1
                                         grids(gi)(grids(gi).Rows.Count - 1, 0) = acNumber(gi)
-                                        grids(gi)(grids(gi).Rows.Count - 1, 1) = dy & "." & mnth & "." & aPIData.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
-                                        grids(gi)(grids(gi).Rows.Count - 1, 2) = aPIData.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").ElementAtOrDefault(dataIdx).Value
+                                        grids(gi)(grids(gi).Rows.Count - 1, 1) = dy & "." & mnth & "." & hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
+                                        grids(gi)(grids(gi).Rows.Count - 1, 2) = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").ElementAtOrDefault(dataIdx).Value
                                         grpmcr(gi) = 0
                                         acNumber(gi) = 0
                                         ' The For loop adds one to idx after this assignment, so
@@ -814,7 +814,7 @@ Partial Public Class Excell
             Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 4 / 5)))
             book.Sheets.Add(xmlParameter.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value.ToString & "_" & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(28).Value)
             comma = 1
-            indexclm = 0
+            girisSayisi = 0
             sumCol = 0
             sumRow = 0
             sumPeriod = 0
@@ -858,10 +858,10 @@ Partial Public Class Excell
             sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(34).Value
             sheet(comma + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
             sheet(comma + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
-            sheet(comma + 1, 4).Value = aPIData.Elements("Monthly").Elements("CurrencyCode").Value
-            sheet(comma + 2, 4).Value = aPIData.Elements("Monthly").Elements("CurrencyName").Value & " " & aPIData.Elements("Monthly").Elements("ConvertName").Value & " " & aPIData.Elements("Monthly").Elements("Monthly").Value
+            sheet(comma + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
+            sheet(comma + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
             sheet(comma + 3, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
-            sheet(comma + 3, 4).Value = aPIData.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
+            sheet(comma + 3, 4).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
             ' The same chart and series objects are used for every account, so the series list is
             ' cleared before the current account's series is added.
             chart.ChartGroups.ChartGroupsCollection(0).ChartData.SeriesList.Clear()
