@@ -218,7 +218,7 @@ Namespace C1.Win.C1FlexGrid
                 Cols.Fixed = CInt(n(1))
                 If n.Length > 5 AndAlso n(5) <> "" Then Cols.DefaultSize = CInt(n(5))
                 If head.Length > 1 Then
-                    For Each part As String In head(1).Split(ChrW(9))
+                    For Each part As String In head(1).Split(ControlChars.Tab)
                         Dim m = System.Text.RegularExpressions.Regex.Match(part, "^\s*(\d+)\{.*Width:(\d+);")
                         If m.Success AndAlso CInt(m.Groups(1).Value) < Cols.Count Then
                             Cols(CInt(m.Groups(1).Value)).Width = CInt(m.Groups(2).Value)

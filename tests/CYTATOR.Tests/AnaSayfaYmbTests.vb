@@ -150,13 +150,13 @@ Public Class AnaSayfaYmbTests
                 End Sub)
             ' Printing on a screen that has not previewed: Mono's preview leaves its own print
             ' controller on the document, so a print after a preview on the same screen goes nowhere.
-            Dim once = Yazici.Isler()
+            Dim oncekiIsler = Yazici.Isler()
             AnaSayfaAcikken(No,
                 Sub(f)
                     doldur(f)
                     Yazici.DiyaloguOnayla()
                     f.BtnPrint.PerformClick()
-                    isSayfasi = Yazici.SonIsinSayfaSayisi(once)
+                    isSayfasi = Yazici.SonIsinSayfaSayisi(oncekiIsler)
                 End Sub)
             Assert.True(onizlendi)
             Assert.True(sayfalar.Length > 1)

@@ -2,7 +2,7 @@ Public Class GprsModemTests
     Implements IDisposable
 
     Private ReadOnly yedek As String = Path.Combine(Environment.CurrentDirectory, "backup.txt")
-    Private ReadOnly d As New DilSecimi()
+    Private ReadOnly dil As New DilSecimi()
 
     Public Sub New()
         File.Delete(yedek)
@@ -38,7 +38,7 @@ Public Class GprsModemTests
         g.Text_UrlAddress.Text = "1234"
         g.Buton_Kurulum.PerformClick()
         ' The start-up replies are read first, so that each later reply comes alone.
-        Assert.True(modem.Bekle("AT" & vbCrLf & ""), modem.Log() & "|" & g.Text)
+        Assert.True(modem.Bekle("AT" & vbCrLf), modem.Log() & "|" & g.Text)
         Bekle(1000)
     End Sub
 
@@ -53,7 +53,7 @@ Public Class GprsModemTests
                sonuc = {g.AnaMenu1.Text, g.Modem1.Text, g.Label247.Text, g.cmdDisConnect.Text, g.COMPortu.Text,
                         g.KisiListesi.Rows(0).Cells(0).Value, g.KisiListesi.Rows(1).Cells(15).Value, g.KisiListesi.Rows(1).Cells(7).Value}
            End Sub)
-        Assert.Equal(New Object() {d.Yazi68, d.Yazi69, d.Yazi1, d.Yazi18, "COM1", "d1", "d30", Nothing}, sonuc)
+        Assert.Equal(New Object() {dil.Yazi68, dil.Yazi69, dil.Yazi1, dil.Yazi18, "COM1", "d1", "d30", Nothing}, sonuc)
     End Sub
 
     <Fact>
@@ -102,8 +102,8 @@ Public Class GprsModemTests
             Ac(Sub(g)
                    Baglan(g, modem)
                    ' Each reply and the message it brings; the last three go on after their keyword.
-                   For Each yanit In {("TWU.", d.Msg16), ("SEQ", d.Msg21), ("\x15", d.Msg24), (cerceve, d.Msg11),
-                                      ("ANSWER 1\r\n", d.Msg22), ("ATDISCONNECT\r\n", d.Msg8), ("FMT ok\r\n", d.Msg10)}
+                   For Each yanit In {("TWU.", dil.Msg16), ("SEQ", dil.Msg21), ("\x15", dil.Msg24), (cerceve, dil.Msg11),
+                                      ("ANSWER 1\r\n", dil.Msg22), ("ATDISCONNECT\r\n", dil.Msg8), ("FMT ok\r\n", dil.Msg10)}
                        modem.Gonder(yanit.Item1)
                        Assert.True(kutular.Bekle(yanit.Item2), yanit.Item1)
                    Next
@@ -172,7 +172,7 @@ Public Class GprsModemTests
                    Assert.False(g.GprsGonder.Enabled)
                    Assert.True(modem.Bekle("AT+CMGS=""""" & vbCr))
                End Sub)
-            Assert.Equal(d.Hata3, kodHatasi)
+            Assert.Equal(dil.Hata3, kodHatasi)
             ' Clearing the amount box is no error.
             Assert.Null(miktarHatasi)
             Assert.Equal("ATS0=2" & vbCrLf & "AT+CFUN=1""superline2g""90555000000036304AT+CGDCONT=1,IP," & vbCrLf &
@@ -219,7 +219,7 @@ Public Class GprsModemTests
                    g.TabMenu.SelectedTab = g.TabEthernet
                    g.txtAddr.Text = "12"
                    g.cmdDisConnect.PerformClick()
-                   Assert.True(kutular.Bekle(d.Msg7))
+                   Assert.True(kutular.Bekle(dil.Msg7))
                    Dim adresHatasi = g.HataMesaj.GetError(g.txtAddr)
                    g.txtAddr.Text = "1234"
                    g.txtClientGwIP.Text = "1"
@@ -228,7 +228,7 @@ Public Class GprsModemTests
                    hatalar = {adresHatasi, g.HataMesaj.GetError(g.txtAddr), g.HataMesaj.GetError(g.txtClientGwIP),
                               g.HataMesaj.GetError(g.txtNetMask), g.HataMesaj.GetError(g.txtClientIp), g.HataMesaj.GetError(g.txtModemIp)}
                End Sub)
-            Assert.Equal({CStr(d.Hata2), "", "", CStr(d.Hata1), CStr(d.Hata1), CStr(d.Hata1)}, hatalar)
+            Assert.Equal({CStr(dil.Hata2), "", "", CStr(dil.Hata1), CStr(dil.Hata1), CStr(dil.Hata1)}, hatalar)
             ' "exit" for the leading command goes out before the check; nothing else does.
         End Using
     End Sub

@@ -39,7 +39,7 @@ Public NotInheritable Class ModemCihaz
 
     ''' <summary>Everything the stand-in received so far, joined and unescaped.</summary>
     Public Function Alinan() As String
-        Return String.Concat(Log().Split(ChrW(10)).Where(Function(s) s.StartsWith("< ")).Select(Function(s) Sunucu.Coz(s.Substring(2))))
+        Return String.Concat(Log().Split(ControlChars.Lf).Where(Function(s) s.StartsWith("< ")).Select(Function(s) Sunucu.Coz(s.Substring(2))))
     End Function
 
     ''' <summary>Pumps messages until the stand-in has received the text, or the time is up.</summary>

@@ -17,10 +17,10 @@ Public Module Yazici
     End Function
 
     ''' <summary>Waits for a job the queue writes after the given ones and returns its page count.</summary>
-    Public Function SonIsinSayfaSayisi(ByVal once As String()) As Integer
+    Public Function SonIsinSayfaSayisi(ByVal oncekiIsler As String()) As Integer
         Dim bitis = Environment.TickCount + 15000
         While Environment.TickCount < bitis
-            For Each yeni In Isler().Except(once)
+            For Each yeni In Isler().Except(oncekiIsler)
                 Dim metin = File.ReadAllText(yeni)
                 If metin.Contains("%%EOF") Then Return Integer.Parse(Text.RegularExpressions.Regex.Match(metin, "%%Pages: (\d+)").Groups(1).Value)
             Next
