@@ -17,14 +17,14 @@ Partial Public NotInheritable Class AnaSayfa
 	''' Oku holds readings as strings in six-entry groups, ending with the FFF sentinel.
 	''' </summary>
 	Private Oku(1000005) As String
-	Private Son As String
+	Private ToplamBayt As String
 	Private Bilgi As String
 	Private DosyaYolu As String
 
 
 #Region "DURAK"
 	''' <summary>
-	''' Resetting i makes the next transfer write Oku from index 0. Son is not reset here.
+	''' Resetting i makes the next transfer write Oku from index 0. ToplamBayt is not reset here.
 	''' </summary>
 	Private Sub ButtonDurak_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ButtonSonlandir.Enabled = True
@@ -63,13 +63,13 @@ Partial Public NotInheritable Class AnaSayfa
 		Dim k As Integer
 		Try
 			OkunanKarakterSayisi = BaglantiAyarOku.InBufferCount.ToString
-			' Son keeps a running byte total across clicks. Val treats an empty Son as 0.
-			Son = Val(Son) + Val(OkunanKarakterSayisi)
+			' ToplamBayt keeps a running byte total across clicks. Val treats an empty ToplamBayt as 0.
+			ToplamBayt = Val(ToplamBayt) + Val(OkunanKarakterSayisi)
 
 			' ProgressBar throws when Value is outside its range. The empty Catch leaves the bar
 			' unchanged in that case.
 			Try
-				ProgressBarOkuma.Value = CInt(Son)
+				ProgressBarOkuma.Value = CInt(ToplamBayt)
 			Catch ex As Exception
 			End Try
 
@@ -203,8 +203,8 @@ Partial Public NotInheritable Class AnaSayfa
         Dim FileSource As String
         Dim md As String
         Dim HwRev As String
-        Dim all As String
-        Dim TimeAgain As String
+        Dim kayitDosyasi As String
+        Dim tarihRakamlari As String
 
 
 		'Dosyamıza seri numarasına göre dosya ismi verme islemi
@@ -212,23 +212,23 @@ Partial Public NotInheritable Class AnaSayfa
 		HwRev = TextBoxHWRev.Text
 
         ' The separators are dropped: characters 1-2, 4-5 and 7-8 of "12.05.23" give "120523".
-        TimeAgain = Mid(MaskedTextBoxDate.Text, 1, 2) + Mid(MaskedTextBoxDate.Text, 4, 2) + Mid(MaskedTextBoxDate.Text, 7, 2)
+        tarihRakamlari = Mid(MaskedTextBoxDate.Text, 1, 2) + Mid(MaskedTextBoxDate.Text, 4, 2) + Mid(MaskedTextBoxDate.Text, 7, 2)
 
 		' This lookup runs outside the Try. If it fails, the exception reaches the caller's
 		' handler, which shows the port error message.
 		FileSource = elem.Elements(My.Resources.languages).Elements(LCase(elem.Elements(My.Resources.language).Elements(My.Resources.selected).Value.ToString)).Elements(My.Resources.name).ElementAtOrDefault(1).Value.ToString
-		all = (FileSource & My.Resources.ng1 & TextBoxPrName.Text & TextBoxHWRev.Text & My.Resources.ng2 & TimeAgain & My.Resources.txt)
+		kayitDosyasi = (FileSource & My.Resources.ng1 & TextBoxPrName.Text & TextBoxHWRev.Text & My.Resources.ng2 & tarihRakamlari & My.Resources.txt)
 
         Try
             'Datayı dosyaya aktar
-            Dim MyStream As New FileStream(all, FileMode.Create, FileAccess.Write)
+            Dim MyStream As New FileStream(kayitDosyasi, FileMode.Create, FileAccess.Write)
 
             Dim MyStreamWriter As New StreamWriter(MyStream, Encoding.UTF8)
 
             Try
                 Dim x As Integer = 0
 
-                MyStreamWriter.WriteLine(elem.Elements(My.Resources.languages).Elements(LCase(elem.Elements(My.Resources.language).Elements(My.Resources.selected).Value.ToString)).Elements(My.Resources.name).ElementAtOrDefault(1).Value.ToString & My.Resources.ng1 & TextBoxPrName.Text & TextBoxHWRev.Text & My.Resources.ng2 & TimeAgain & My.Resources.txtBilgi)
+                MyStreamWriter.WriteLine(elem.Elements(My.Resources.languages).Elements(LCase(elem.Elements(My.Resources.language).Elements(My.Resources.selected).Value.ToString)).Elements(My.Resources.name).ElementAtOrDefault(1).Value.ToString & My.Resources.ng1 & TextBoxPrName.Text & TextBoxHWRev.Text & My.Resources.ng2 & tarihRakamlari & My.Resources.txtBilgi)
                 MyStreamWriter.WriteLine(TextBoxDeviceNo.Text)
                 MyStreamWriter.WriteLine(TextBoxOwner.Text)
                 MyStreamWriter.WriteLine(TextBoxPrName.Text)
@@ -299,11 +299,11 @@ Partial Public NotInheritable Class AnaSayfa
             MyStream.Close()
             ' Opens the saved file with the program associated with its extension, where there is one.
             Try
-                Dim yol As Process = Process.Start(all)
+                Dim yol As Process = Process.Start(kayitDosyasi)
             Catch ex As Exception
             End Try
             LabelSonuc.Visible = True
-			LabelDurum.Text = all
+			LabelDurum.Text = kayitDosyasi
             LabelDurum.Visible = True
 
         Catch ex As Exception
