@@ -136,11 +136,11 @@ Partial Public NotInheritable Class AnaSayfa
 
     Private Sub UrunListesiToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
         Dim toplam As Integer
-        Dim newfilelocation As String
+        Dim silmeHataMesaji As String
 
         ' The message text comes from the language section named by the Localisation setting,
         ' lowercased.
-        newfilelocation = _rm.Elements("Language").Elements((LCase(_rm.Elements("Localisation").Elements("Language").Value.ToString()))).Elements("Report")(138).Value
+        silmeHataMesaji = _rm.Elements("Language").Elements((LCase(_rm.Elements("Localisation").Elements("Language").Value.ToString()))).Elements("Report")(138).Value
         Dim i As Integer
 
 
@@ -150,7 +150,7 @@ Partial Public NotInheritable Class AnaSayfa
             ' language file is shown.
             DataGridView.Rows.RemoveAt(tahsil_id)
         Catch ex As Exception
-            MsgBox(newfilelocation, MsgBoxStyle.Information, Nothing)
+            MsgBox(silmeHataMesaji, MsgBoxStyle.Information, Nothing)
         End Try
 
         toplam = DataGridView.Rows.Count

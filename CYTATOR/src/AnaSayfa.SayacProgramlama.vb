@@ -7,7 +7,7 @@ Partial Public NotInheritable Class AnaSayfa
 
     Private xAyarlar As XElement
     Private dil As DilSecimi
-    Private iKontrol123 As Integer
+    Private iMesajTuru As Integer
     Private iKontrol456 As Integer
     Private bFaz As Boolean
     Private bTcF As Boolean
@@ -208,7 +208,7 @@ Partial Public NotInheritable Class AnaSayfa
 
     Private Sub cmbxMesajTuru_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
         ' The text is converted implicitly to Integer, so a non-numeric selection throws.
-        iKontrol123 = cmbxMesajTuru.Text
+        iMesajTuru = cmbxMesajTuru.Text
     End Sub
 
     ''' <summary>
