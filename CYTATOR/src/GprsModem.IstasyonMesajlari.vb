@@ -81,8 +81,8 @@ Partial Public NotInheritable Class GprsModem
                 End If
 
                 Dim data As String
-                Dim tgl_mulai As String
-                Dim hour_mulai As String
+                Dim kod As String
+                Dim saat As String
                 Dim vo As Integer
                 Dim baca As Integer
                 Dim p As Integer
@@ -95,8 +95,8 @@ Partial Public NotInheritable Class GprsModem
                 baca = 0
                 ' Message layout: chars 3-5, 6-8 and 9-11 form the station key, chars 12-19 the
                 ' station time, and readings start at char 20, each ending with "*".
-                tgl_mulai = Mid(a, 3, 3)
-                hour_mulai = Mid(a, 6, 3)
+                kod = Mid(a, 3, 3)
+                saat = Mid(a, 6, 3)
                 data = Mid(a, 9, 3)
 
 
@@ -109,7 +109,7 @@ Partial Public NotInheritable Class GprsModem
                     vo = vo - 1
                     For q = 0 To vo Step 1
 
-                        If DataGridView1.Rows(q).Cells(_kode).Value = tgl_mulai And DataGridView1.Rows(q).Cells(_hour).Value = hour_mulai And DataGridView1.Rows(q).Cells(_data).Value = data Then
+                        If DataGridView1.Rows(q).Cells(_kode).Value = kod And DataGridView1.Rows(q).Cells(_hour).Value = saat And DataGridView1.Rows(q).Cells(_data).Value = data Then
                             baca = p
                             r = 0
                             ' Collects chars up to the next "*" and leaves p just past it for the
@@ -166,8 +166,8 @@ Partial Public NotInheritable Class GprsModem
 
                 vo = DataGridView1.Rows.Count - 2
 
-                DataGridView1.Rows(q).Cells(_kode).Value = tgl_mulai
-                DataGridView1.Rows(q).Cells(_hour).Value = hour_mulai
+                DataGridView1.Rows(q).Cells(_kode).Value = kod
+                DataGridView1.Rows(q).Cells(_hour).Value = saat
                 DataGridView1.Rows(q).Cells(_data).Value = data
                 DataGridView1.Rows(q).Cells(_datetime).Value = Mid(a, 12, 8)
 
