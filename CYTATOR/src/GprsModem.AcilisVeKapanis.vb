@@ -206,15 +206,15 @@ Partial Public NotInheritable Class GprsModem
                         Dim patientAltFirm As String = oku.ReadLine
 
 
-                        Dim c1, c2, c3, c4, c5, c6 As String
-                        c1 = oku.ReadLine
-                        c2 = oku.ReadLine
-                        c3 = oku.ReadLine
-                        c4 = oku.ReadLine
-                        c5 = oku.ReadLine
-                        c6 = oku.ReadLine
+                        Dim ek1, ek2, ek3, ek4, ek5, ek6 As String
+                        ek1 = oku.ReadLine
+                        ek2 = oku.ReadLine
+                        ek3 = oku.ReadLine
+                        ek4 = oku.ReadLine
+                        ek5 = oku.ReadLine
+                        ek6 = oku.ReadLine
 
-                        Dim rowArray As Object() = {patientName, patientSurname, patientNo, patientEmail, patientAdress, iletiIcindekiler, iletiState, iletiTipi, patientFirm, patientAltFirm, c1, c2, c3, c4, c5, c6}
+                        Dim rowArray As Object() = {patientName, patientSurname, patientNo, patientEmail, patientAdress, iletiIcindekiler, iletiState, iletiTipi, patientFirm, patientAltFirm, ek1, ek2, ek3, ek4, ek5, ek6}
                         KisiListesi.Rows.Add(rowArray)
                     Next
                     KisiListesi.DefaultCellStyle.BackColor = Color.Empty
