@@ -57,19 +57,19 @@ Partial Public NotInheritable Class GprsModem
                 sw.WriteLine(Format2.Text)
                 sw.WriteLine(Format1.Text)
                 sw.WriteLine(Format3.Text)
-                Dim ttt As String = 0
+                Dim sonIsaret As String = 0
                 ' Scans from index 1 for the first end marker, giving up at 1000000; index 0 is
                 ' never checked.
                 Do
-                    ttt += 1
-                Loop Until _dosyadeger(ttt) = "Ýÿÿÿÿÿÿÿÿÿÿÿ" Or ttt = 1000000
+                    sonIsaret += 1
+                Loop Until _dosyadeger(sonIsaret) = "Ýÿÿÿÿÿÿÿÿÿÿÿ" Or sonIsaret = 1000000
                 ' Without an end marker only the header lines are written and the record loop is
                 ' skipped.
-                If ttt = 1000000 Then
+                If sonIsaret = 1000000 Then
                 Else
                     ' Writes the first five fields of the six-field record just before the end
                     ' marker.
-                    sw.WriteLine(_dosyadeger(ttt - 6) & " " & _dosyadeger(ttt - 5) & " " & _dosyadeger(ttt - 4) & "  " & _dosyadeger(ttt - 3) & " " & _dosyadeger(ttt - 2))
+                    sw.WriteLine(_dosyadeger(sonIsaret - 6) & " " & _dosyadeger(sonIsaret - 5) & " " & _dosyadeger(sonIsaret - 4) & "  " & _dosyadeger(sonIsaret - 3) & " " & _dosyadeger(sonIsaret - 2))
                     sw.WriteLine(_secilenkisiiadı)
                     sw.WriteLine("0,0,")
                     sw.WriteLine(_dilsecimi.Yazi59)
@@ -156,7 +156,7 @@ Partial Public NotInheritable Class GprsModem
         GprsGonder.Enabled = False
         GprsTab.SelectedTab = _mesajgonder
         ' AT+CMGF=1 puts the modem in text mode; msg and Msg are one field.
-        Msg = System.Text.Encoding.ASCII.GetBytes("AT+CMGF=1" & vbCr)
+        msg = System.Text.Encoding.ASCII.GetBytes("AT+CMGF=1" & vbCr)
         Gonder()
         ' The pause gives the modem time for the first command before AT+CMGS.
         Thread.Sleep(200)
