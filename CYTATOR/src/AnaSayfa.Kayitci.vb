@@ -11,7 +11,7 @@ Partial Public NotInheritable Class AnaSayfa
     Friend Durum(12005), Yazi(12005) As String
     Private BaglantiAyarOku As Rs232
     Private OkunanStr As String
-    Private i As Integer
+    Private okuSirasi As Integer
     Private bayi As Boolean
 	''' <summary>
 	''' Oku holds readings as strings in six-entry groups, ending with the FFF sentinel.
@@ -24,7 +24,7 @@ Partial Public NotInheritable Class AnaSayfa
 
 #Region "DURAK"
 	''' <summary>
-	''' Resetting i makes the next transfer write Oku from index 0. ToplamBayt is not reset here.
+	''' Resetting okuSirasi makes the next transfer write Oku from index 0. ToplamBayt is not reset here.
 	''' </summary>
 	Private Sub ButtonDurak_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ButtonSonlandir.Enabled = True
@@ -32,7 +32,7 @@ Partial Public NotInheritable Class AnaSayfa
         ButtonStart.Enabled = False
         bayi = False
         ProgressBarOkuma.Value = 0
-        i = 0
+        okuSirasi = 0
         LabelSonuc.Visible = False
         LabelDurum.Visible = False
     End Sub
@@ -77,11 +77,11 @@ Partial Public NotInheritable Class AnaSayfa
 			OkunanStr = BaglantiAyarOku.InputStreamString
 
 			' A reply starting with the SDL marker ends the transfer. The FFF sentinel stored at
-			' Oku(i) is what DosyaOl searches for to find the end of the data.
+			' Oku(okuSirasi) is what DosyaOl searches for to find the end of the data.
 			If Mid(OkunanStr, 1, 5) = My.Resources.SDL Then
-				Oku(i) = My.Resources.FFF
+				Oku(okuSirasi) = My.Resources.FFF
 				ProgressBarOkuma.Value = ProgressBarOkuma.Maximum
-				i = 0
+				okuSirasi = 0
 				DosyaOl()
 				ButtonSonlandir.Enabled = True
 				ButtonDurak.Visible = False
@@ -95,13 +95,13 @@ Partial Public NotInheritable Class AnaSayfa
                 k = 0
                 ' Each pass consumes six bytes, so one click reads up to 2001 groups (12006
                 ' bytes), and no more whole groups than arrived. k restarts at 0 on every click,
-                ' while i carries on from the previous click.
+                ' while okuSirasi carries on from the previous click.
                 For j = 0 To Math.Min(2000, OkunanBytes.Length \ 6 - 1) Step 1
                     Durum(k) = CDec(OkunanBytes(k).ToString)
                     Yazi(k) = OkunanBytes(k).ToString(My.Resources.FFF)
 
                     ' Only the first byte of a group is checked for 124. On a match the port is
-                    ' purged, HH1 is sent and the method returns without writing a file. Oku and i
+                    ' purged, HH1 is sent and the method returns without writing a file. Oku and okuSirasi
                     ' keep what was already stored.
                     If Durum(k) = 124 Then
                         BaglantiAyarOku.PurgeBuffer(Rs232.PurgeBuffers.RXClear Or Rs232.PurgeBuffers.TxClear)
@@ -117,10 +117,10 @@ Partial Public NotInheritable Class AnaSayfa
                     If Len(Yazi(k)) = 1 Then
                         BosluklarlaString = My.Resources.AA + Yazi(k)
                     End If
-                    Oku(i) = BosluklarlaString
+                    Oku(okuSirasi) = BosluklarlaString
 
                     k = k + 1
-                    i = i + 1
+                    okuSirasi = okuSirasi + 1
                     '2. Bayt
                     Durum(k) = CDec(OkunanBytes(k).ToString)
                     Yazi(k) = OkunanBytes(k).ToString(My.Resources.FFF)
@@ -128,10 +128,10 @@ Partial Public NotInheritable Class AnaSayfa
                     If Len(Yazi(k)) = 1 Then
                         BosluklarlaString = My.Resources.AA + Yazi(k)
                     End If
-                    Oku(i) = BosluklarlaString
+                    Oku(okuSirasi) = BosluklarlaString
 
                     k = k + 1
-                    i = i + 1
+                    okuSirasi = okuSirasi + 1
                     '3. Bayt
                     Durum(k) = CDec(OkunanBytes(k).ToString)
                     Yazi(k) = OkunanBytes(k).ToString(My.Resources.FFF)
@@ -139,10 +139,10 @@ Partial Public NotInheritable Class AnaSayfa
                     If Len(Yazi(k)) = 1 Then
                         BosluklarlaString = My.Resources.AA + Yazi(k)
                     End If
-                    Oku(i) = BosluklarlaString
+                    Oku(okuSirasi) = BosluklarlaString
 
                     k = k + 1
-                    i = i + 1
+                    okuSirasi = okuSirasi + 1
                     '4. Bayt
                     Durum(k) = CDec(OkunanBytes(k).ToString)
                     Yazi(k) = OkunanBytes(k).ToString(My.Resources.FFF)
@@ -150,10 +150,10 @@ Partial Public NotInheritable Class AnaSayfa
                     If Len(Yazi(k)) = 1 Then
                         BosluklarlaString = My.Resources.AA + Yazi(k)
                     End If
-                    Oku(i) = BosluklarlaString
+                    Oku(okuSirasi) = BosluklarlaString
 
                     k = k + 1
-                    i = i + 1
+                    okuSirasi = okuSirasi + 1
                     '5. Bayt
                     Durum(k) = CDec(OkunanBytes(k).ToString)
                     Yazi(k) = OkunanBytes(k).ToString(My.Resources.FFF)
@@ -161,10 +161,10 @@ Partial Public NotInheritable Class AnaSayfa
                     If Len(Yazi(k)) = 1 Then
                         BosluklarlaString = My.Resources.AA + Yazi(k)
                     End If
-                    Oku(i) = BosluklarlaString
+                    Oku(okuSirasi) = BosluklarlaString
 
                     k = k + 1
-                    i = i + 1
+                    okuSirasi = okuSirasi + 1
                     '6. Bayt
                     Durum(k) = CDec(OkunanBytes(k).ToString)
                     Yazi(k) = OkunanBytes(k).ToString(My.Resources.FFF)
@@ -177,10 +177,10 @@ Partial Public NotInheritable Class AnaSayfa
                     ' example, Val("12") * Val("4") gives 48. Non-numeric text in either box makes
                     ' Val return 0, so the field becomes 0.
                     BosluklarlaString = Val(BosluklarlaString) * Val(TextBoxPolesayisi.Text)
-                    Oku(i) = BosluklarlaString
+                    Oku(okuSirasi) = BosluklarlaString
 
                     k = k + 1
-                    i = i + 1
+                    okuSirasi = okuSirasi + 1
                 Next
 
                 ' Reaching this point means neither the end marker nor 124 arrived. Oku keeps the
