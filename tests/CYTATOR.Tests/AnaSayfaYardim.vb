@@ -9,7 +9,7 @@ Public NotInheritable Class AnaSayfaYardim
 
     ''' <summary>Types the text into the box, one character message (WM_CHAR) a character.</summary>
     Public Shared Sub Yaz(ByVal kutu As TextBox, ByVal metin As String)
-        Dim wndProc = GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim wndProc = GetType(TextBox).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
         For Each c In metin
             wndProc.Invoke(kutu, {Message.Create(kutu.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
         Next

@@ -9,7 +9,7 @@ Public Class AnaSayfaYmbTests
     Private Const No As Integer = 7
 
     ''' <summary>Brings up the page of calibration, label printing and the analysis grid.</summary>
-    Private Shared Sub AnalizSayfasi(ByVal f As CYTATOR.AnaSayfa)
+    Private Shared Sub AnalizSayfasi(ByVal f As AnaSayfa)
         f.Table_Para.SelectedTab = f.Table_Para.TabPages("sayfaEtiket")
         f.Tabs.SelectedTab = f.Tabs.TabPages("TpEtiket")
     End Sub
@@ -126,7 +126,7 @@ Public Class AnaSayfaYmbTests
             Dim onizlendi As Boolean
             Dim sayfalar As Drawing.Image() = Nothing
             Dim isSayfasi As Integer
-            Dim doldur = Sub(f As CYTATOR.AnaSayfa)
+            Dim doldur = Sub(f As AnaSayfa)
                              AnalizSayfasi(f)
                              f.PgsAnaliz1.AllowUserToAddRows = False
                              f.PgsAnaliz1.Columns.Add("No", "No")

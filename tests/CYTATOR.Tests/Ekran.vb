@@ -45,7 +45,7 @@ Public Module Ekran
 
     ''' <summary>The text of a message box window.</summary>
     Public Function MesajMetni(ByVal f As Form) As String
-        Return CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f))
+        Return CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
     End Function
 
     ''' <summary>Pumps the message loop for a while, so that timers and shown events run.</summary>

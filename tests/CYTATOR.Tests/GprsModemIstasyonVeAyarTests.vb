@@ -11,7 +11,7 @@ Public Class GprsModemIstasyonVeAyarTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        CYTATOR.My.MyProject.Forms.GprsModem = Nothing
+        MyProject.Forms.GprsModem = Nothing
         Environment.CurrentDirectory = eskiKlasor
         Try
             Directory.Delete(klasor, True)
