@@ -22,7 +22,7 @@ Namespace C1.C1Preview
     End Enum
 
     Public Class Unit
-        Public Shared ReadOnly Auto As New Unit(CStr(Nothing))
+        Public Shared ReadOnly Auto As New Unit(Nothing)
         Friend ReadOnly IsAuto As Boolean
         Friend ReadOnly Twips As Double
 
@@ -315,8 +315,7 @@ Namespace C1.C1Preview
                 ' The spacer-style columns (those with their own lines) are drawn last, so their lines lie on top.
                 For Each c In Enumerable.Range(0, cols).OrderBy(Function(i) _cols.ContainsKey(i))
                     Dim cell As New RectangleF(left + c * colW, top, colW, h)
-                    Dim content = If(_cells.ContainsKey(New Point(c, r)), _cells(New Point(c, r)).RenderObject, Nothing)
-                    Dim t = TryCast(content, RenderText)
+                    Dim t = TryCast(If(_cells.ContainsKey(New Point(c, r)), _cells(New Point(c, r)).RenderObject, Nothing), RenderText)
                     Dim leftLine = SideLine(c, If(_cols.ContainsKey(c), _cols(c).Style.GridLines.Left, Nothing))
                     Dim rightLine = SideLine(c, If(_cols.ContainsKey(c), _cols(c).Style.GridLines.Right, Nothing))
                     Dim horzLine = SideLine(c, Nothing)

@@ -78,12 +78,10 @@ Public Class ExcellGunTopTests
     <Fact>
     Public Sub Yazdir_sayfayi_bolmede_butun_gosterir()
         Dim goruntu As Bitmap = Nothing
-        Dim belge As Object = Nothing
         Ac(0, Sub(g)
                   g.Exc_Btn2.PerformClick()
                   g.Exc_Btn1.PerformClick()
-                  belge = g.C1Pane.Document
-                  Assert.Same(g.C1D, belge)
+                  Assert.Same(g.C1D, g.C1Pane.Document)
                   goruntu = New Bitmap(g.C1Pane.Width, g.C1Pane.Height)
                   g.C1Pane.DrawToBitmap(goruntu, New Rectangle(Point.Empty, g.C1Pane.Size))
               End Sub)
