@@ -30,7 +30,7 @@ Partial Public Class Excell
         Dim imgHead As XLPictureShape
         Dim gi As Integer
         Dim sheet As XLSheet
-        Dim sheetIdx, comma, dataIdx As Integer
+        Dim sheetIdx, satir, dataIdx As Integer
         Dim chart As New C1Chart
         Dim series As New ChartDataSeries
 
@@ -308,7 +308,7 @@ Partial Public Class Excell
         Call pgsBarCustom(10)
         'First Sheet
         book.Sheets.Add(xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(4).Value)
-        comma = 1
+        satir = 1
         girisSayisi = 0
         sumCol = 0
         sumRow = 0
@@ -339,51 +339,51 @@ Partial Public Class Excell
         sheet.Columns(13).Width = 825
         ' Row 1 holds the title across columns 1 to 10. Columns 11 to 13 of rows 1 to 4 are merged
         ' to hold the logo picture.
-        Dim key1 As XLCellRange = sheet.MergedCells.Add(comma, 1, 1, 10)
-        Dim key1b As XLCellRange = sheet.MergedCells.Add(comma, 11, 4, 3)
-        Dim key2 As XLCellRange = sheet.MergedCells.Add(comma + 1, 1, 1, 3)
-        Dim key3 As XLCellRange = sheet.MergedCells.Add(comma + 2, 1, 1, 3)
-        Dim key4 As XLCellRange = sheet.MergedCells.Add(comma + 1, 4, 1, 7)
-        Dim key5 As XLCellRange = sheet.MergedCells.Add(comma + 2, 4, 1, 7)
+        Dim key1 As XLCellRange = sheet.MergedCells.Add(satir, 1, 1, 10)
+        Dim key1b As XLCellRange = sheet.MergedCells.Add(satir, 11, 4, 3)
+        Dim key2 As XLCellRange = sheet.MergedCells.Add(satir + 1, 1, 1, 3)
+        Dim key3 As XLCellRange = sheet.MergedCells.Add(satir + 2, 1, 1, 3)
+        Dim key4 As XLCellRange = sheet.MergedCells.Add(satir + 1, 4, 1, 7)
+        Dim key5 As XLCellRange = sheet.MergedCells.Add(satir + 2, 4, 1, 7)
         ' The column header cell spans two rows, which matches the two header rows styled s7 over
         ' s8.
-        Dim key6 As XLCellRange = sheet.MergedCells.Add(comma + 5, 1, 2, 3)
-        sheet(comma, 1).Style = s2
-        sheet(comma + 1, 1).Style = s1
-        sheet(comma + 2, 1).Style = s1
-        sheet(comma + 3, 1).Style = s1
-        sheet(comma + 5, 1).Style = s7
-        sheet(comma + 6, 1).Style = s8
-        sheet(comma + 5, 2).Style = s7
-        sheet(comma + 6, 2).Style = s8
-        sheet(comma + 5, 3).Style = s10
-        sheet(comma + 6, 3).Style = s10
-        sheet(comma, 11).Value = imgHead
+        Dim key6 As XLCellRange = sheet.MergedCells.Add(satir + 5, 1, 2, 3)
+        sheet(satir, 1).Style = s2
+        sheet(satir + 1, 1).Style = s1
+        sheet(satir + 2, 1).Style = s1
+        sheet(satir + 3, 1).Style = s1
+        sheet(satir + 5, 1).Style = s7
+        sheet(satir + 6, 1).Style = s8
+        sheet(satir + 5, 2).Style = s7
+        sheet(satir + 6, 2).Style = s8
+        sheet(satir + 5, 3).Style = s10
+        sheet(satir + 6, 3).Style = s10
+        sheet(satir, 11).Value = imgHead
         ' With no lines this loop does nothing and no total label row is made. The grand total of
         ' 0 below is still written to row 8.
         For ie = 0 To hesapVerisi.Elements("lines").Elements("line").Count - 1
 
-            Dim key7 As XLCellRange = sheet.MergedCells.Add(comma + ie + 7, 2, 1, 2)
-            sheet(comma + ie + 7, 1).Style = s3
-            sheet(comma + ie + 7, 2).Style = s9
-            sheet(comma + ie + 7, 3).Style = s10
-            sheet(comma + ie + 7, 1).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(ie).Value 'name
+            Dim key7 As XLCellRange = sheet.MergedCells.Add(satir + ie + 7, 2, 1, 2)
+            sheet(satir + ie + 7, 1).Style = s3
+            sheet(satir + ie + 7, 2).Style = s9
+            sheet(satir + ie + 7, 3).Style = s10
+            sheet(satir + ie + 7, 1).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(ie).Value 'name
             ' The total label goes in the row after the last name, and only once, when the last
             ' line is reached.
             If ie = hesapVerisi.Elements("lines").Elements("line").Count - 1 Then
-                Dim key8 As XLCellRange = sheet.MergedCells.Add(comma + ie + 8, 2, 1, 2)
-                sheet(comma + ie + 8, 1).Style = s3
-                sheet(comma + ie + 8, 2).Style = s9
-                sheet(comma + ie + 8, 3).Style = s10
-                sheet(comma + ie + 8, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(5).Value 'total
+                Dim key8 As XLCellRange = sheet.MergedCells.Add(satir + ie + 8, 2, 1, 2)
+                sheet(satir + ie + 8, 1).Style = s3
+                sheet(satir + ie + 8, 2).Style = s9
+                sheet(satir + ie + 8, 3).Style = s10
+                sheet(satir + ie + 8, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(5).Value 'total
             End If
         Next
-        sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(30).Value
-        sheet(comma + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
-        sheet(comma + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
-        sheet(comma + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
-        sheet(comma + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
-        sheet(comma + 5, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
+        sheet(satir, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(30).Value
+        sheet(satir + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
+        sheet(satir + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
+        sheet(satir + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
+        sheet(satir + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
+        sheet(satir + 5, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
         For lineIdx = 0 To hesapVerisi.Elements("lines").Elements("line").Count - 1
             For mnth = 1 To 12
                 For dy = 1 To 31
@@ -414,17 +414,17 @@ Partial Public Class Excell
                 sumPeriod = sumPeriod + sumRow
                 sumRow = 0
             Next
-            ' comma goes up by one per line, so line i's yearly total lands in row 8 + i, beside
-            ' its name written at comma + ie + 7 with comma = 1.
-            sheet(comma + 7, 2).Value = sumPeriod
+            ' satir goes up by one per line, so line i's yearly total lands in row 8 + i, beside
+            ' its name written at satir + ie + 7 with satir = 1.
+            sheet(satir + 7, 2).Value = sumPeriod
             sumall = sumall + sumPeriod
             sumPeriod = 0
-            comma = comma + 1
+            satir = satir + 1
         Next
-        ' After the loop, comma is 1 plus the number of lines, so the grand total lands in the row
+        ' After the loop, satir is 1 plus the number of lines, so the grand total lands in the row
         ' the loop styled and labelled as the total row. For example, with 3 lines, the names and
         ' totals fill rows 8 to 10 and the grand total fills row 11.
-        sheet(comma + 7, 2).Value = sumall
+        sheet(satir + 7, 2).Value = sumall
         Call pgsBarCustom(15)
 
         ' The account list is taken from xmlParameter, but the data for account sheetIdx is read
@@ -436,7 +436,7 @@ Partial Public Class Excell
             ' 59.
             Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 1 / 5)))
             book.Sheets.Add(xmlParameter.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value.ToString & "_" & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(3).Value)
-            comma = 1
+            satir = 1
             girisSayisi = 0
             sumCol = 0
             sumRow = 0
@@ -465,68 +465,68 @@ Partial Public Class Excell
 
             ' The header layout matches the summary sheet, with a third label row for the account
             ' name.
-            Dim key1x As XLCellRange = sheet.MergedCells.Add(comma, 1, 1, 10)
-            Dim key1bx As XLCellRange = sheet.MergedCells.Add(comma, 11, 4, 3)
-            Dim key2x As XLCellRange = sheet.MergedCells.Add(comma + 1, 1, 1, 3)
-            Dim key3x As XLCellRange = sheet.MergedCells.Add(comma + 2, 1, 1, 3)
-            Dim key4x As XLCellRange = sheet.MergedCells.Add(comma + 3, 1, 1, 3)
-            Dim key5x As XLCellRange = sheet.MergedCells.Add(comma + 1, 4, 1, 7)
-            Dim key6x As XLCellRange = sheet.MergedCells.Add(comma + 2, 4, 1, 7)
-            Dim key7x As XLCellRange = sheet.MergedCells.Add(comma + 3, 4, 1, 7)
+            Dim key1x As XLCellRange = sheet.MergedCells.Add(satir, 1, 1, 10)
+            Dim key1bx As XLCellRange = sheet.MergedCells.Add(satir, 11, 4, 3)
+            Dim key2x As XLCellRange = sheet.MergedCells.Add(satir + 1, 1, 1, 3)
+            Dim key3x As XLCellRange = sheet.MergedCells.Add(satir + 2, 1, 1, 3)
+            Dim key4x As XLCellRange = sheet.MergedCells.Add(satir + 3, 1, 1, 3)
+            Dim key5x As XLCellRange = sheet.MergedCells.Add(satir + 1, 4, 1, 7)
+            Dim key6x As XLCellRange = sheet.MergedCells.Add(satir + 2, 4, 1, 7)
+            Dim key7x As XLCellRange = sheet.MergedCells.Add(satir + 3, 4, 1, 7)
 
             ' The row header spans the two header rows, and the month header spans columns 2 to 13
             ' above the month numbers.
-            Dim key6d As XLCellRange = sheet.MergedCells.Add(comma + 5, 1, 2, 1)
-            Dim key7d As XLCellRange = sheet.MergedCells.Add(comma + 5, 2, 1, 12)
+            Dim key6d As XLCellRange = sheet.MergedCells.Add(satir + 5, 1, 2, 1)
+            Dim key7d As XLCellRange = sheet.MergedCells.Add(satir + 5, 2, 1, 12)
 
             ' These cells hold the yearly total label and amount, two rows below the monthly
             ' totals row.
-            Dim key6l As XLCellRange = sheet.MergedCells.Add(comma + 41, 1, 1, 3)
-            Dim key7l As XLCellRange = sheet.MergedCells.Add(comma + 41, 4, 1, 2)
-            Dim key7t As XLCellRange = sheet.MergedCells.Add(comma + 43, 1, 1, 13)
-            sheet(comma, 1).Style = s2
-            sheet(comma + 1, 1).Style = s1
-            sheet(comma + 2, 1).Style = s1
-            sheet(comma + 3, 1).Style = s1
-            sheet(comma + 5, 1).Style = s7
-            sheet(comma + 6, 1).Style = s8
-            sheet(comma + 5, 2).Style = s9
-            sheet(comma + 5, 2).Style = s9
-            sheet(comma + 5, 13).Style = s10
-            sheet(comma, 11).Value = imgHead
+            Dim key6l As XLCellRange = sheet.MergedCells.Add(satir + 41, 1, 1, 3)
+            Dim key7l As XLCellRange = sheet.MergedCells.Add(satir + 41, 4, 1, 2)
+            Dim key7t As XLCellRange = sheet.MergedCells.Add(satir + 43, 1, 1, 13)
+            sheet(satir, 1).Style = s2
+            sheet(satir + 1, 1).Style = s1
+            sheet(satir + 2, 1).Style = s1
+            sheet(satir + 3, 1).Style = s1
+            sheet(satir + 5, 1).Style = s7
+            sheet(satir + 6, 1).Style = s8
+            sheet(satir + 5, 2).Style = s9
+            sheet(satir + 5, 2).Style = s9
+            sheet(satir + 5, 13).Style = s10
+            sheet(satir, 11).Value = imgHead
 
             For ie = 3 To 12
-                sheet(comma + 5, ie).Style = s11
+                sheet(satir + 5, ie).Style = s11
             Next
             For ie = 2 To 13
-                sheet(comma + 6, ie).Style = s3
+                sheet(satir + 6, ie).Style = s3
                 ' Months 1 to 12 are written to columns 2 to 13, so month mnth is always in column
                 ' mnth + 1.
-                sheet(comma + 6, ie).Value = ie - 1
+                sheet(satir + 6, ie).Value = ie - 1
             Next
             For ie = 7 To 37
                 For col = 1 To 13
-                    sheet(comma + ie, col).Style = s3
-                    ' Days 1 to 31 are written to rows comma + 7 to comma + 37, so day dy is in
-                    ' row comma + 6 + dy, as used when the daily sums are written.
-                    If col = 1 Then sheet(comma + ie, col).Value = ie - 6
+                    sheet(satir + ie, col).Style = s3
+                    ' Days 1 to 31 are written to rows satir + 7 to satir + 37, so day dy is in
+                    ' row satir + 6 + dy, as used when the daily sums are written.
+                    If col = 1 Then sheet(satir + ie, col).Value = ie - 6
                 Next
             Next
             For ie = 1 To 13
-                sheet(comma + 39, ie).Style = s3
+                sheet(satir + 39, ie).Style = s3
             Next
-            sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(31).Value
-            sheet(comma + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
-            sheet(comma + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
-            sheet(comma + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
-            sheet(comma + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
-            sheet(comma + 3, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
-            sheet(comma + 5, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(19).Value 'columnheader
-            sheet(comma + 5, 2).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(20).Value 'column header
-            sheet(comma + 39, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(3).Value
-            sheet(comma + 41, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(4).Value & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(5).Value & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(21).Value
-            sheet(comma + 3, 4).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
-            sheet(comma + 43, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(17).Value & ": " & txtPeriod.Text & " " & txtPeriod.Text & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(18).Value
+            sheet(satir, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(31).Value
+            sheet(satir + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
+            sheet(satir + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
+            sheet(satir + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
+            sheet(satir + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
+            sheet(satir + 3, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
+            sheet(satir + 5, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(19).Value 'columnheader
+            sheet(satir + 5, 2).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(20).Value 'column header
+            sheet(satir + 39, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(3).Value
+            sheet(satir + 41, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(4).Value & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(5).Value & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(21).Value
+            sheet(satir + 3, 4).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
+            sheet(satir + 43, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(17).Value & ": " & txtPeriod.Text & " " & txtPeriod.Text & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(18).Value
             For mnth = 1 To 12
                 For dy = 1 To 31
                     girisSayisi = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").Count
@@ -538,7 +538,7 @@ Partial Public Class Excell
                             Next
                             ' Only days that have entries get a value; other cells in the matrix
                             ' stay empty but keep their border style.
-                            sheet(comma + 6 + dy, mnth + 1).Value = sumCol
+                            sheet(satir + 6 + dy, mnth + 1).Value = sumCol
                             sumRow = sumRow + sumCol
                             sumCol = 0
                         Catch ex As Exception
@@ -552,15 +552,15 @@ Partial Public Class Excell
                 ' this sheet must be filled before the chart is built.
                 monthIndex(mnth - 1) = mnth
                 monthTotal(mnth - 1) = sumRow
-                ' Monthly totals go in row comma + 39, below the day rows, in the same column as
+                ' Monthly totals go in row satir + 39, below the day rows, in the same column as
                 ' that month.
-                sheet(comma + 39, mnth + 1).Value = sumRow
+                sheet(satir + 39, mnth + 1).Value = sumRow
                 sumPeriod = sumPeriod + sumRow
                 sumRow = 0
             Next
             ' The yearly total for this account goes in the merged cell next to the label in row
-            ' comma + 41.
-            sheet(comma + 41, 4).Value = sumPeriod
+            ' satir + 41.
+            sheet(satir + 41, 4).Value = sumPeriod
 
             Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 2 / 5)))
             book.Sheets.Add(xmlParameter.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value.ToString & "_" & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(1).Value)
@@ -580,19 +580,19 @@ Partial Public Class Excell
             ' The entry list starts at row 3. Each day with entries uses a header row, one row per
             ' entry, a subtotal row and one blank row. For example, a day with 3 entries starting
             ' at row 3 puts its subtotal in row 7, and the next day starts at row 9.
-            comma = 3
+            satir = 3
             For mnth = 1 To 12
                 For dy = 1 To 31
                     girisSayisi = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").Count
                     If girisSayisi = 0 Then
                     Else
-                        sheet(comma, 1).Style = s15
-                        sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(8).Value
-                        sheet(comma, 2).Style = s12
-                        sheet(comma, 2).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(9).Value
-                        sheet(comma, 3).Style = s16
-                        sheet(comma, 3).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(10).Value
-                        comma = comma + 1
+                        sheet(satir, 1).Style = s15
+                        sheet(satir, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(8).Value
+                        sheet(satir, 2).Style = s12
+                        sheet(satir, 2).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(9).Value
+                        sheet(satir, 3).Style = s16
+                        sheet(satir, 3).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(10).Value
+                        satir = satir + 1
                         For idx = 0 To girisSayisi - 1
                             Try
                                 ' Select Case takes the first matching case, so a day with one
@@ -600,49 +600,49 @@ Partial Public Class Excell
                                 ' the bottom-edge styles.
                                 Select Case idx
                                     Case 0
-                                        sheet(comma, 1).Style = s14
-                                        sheet(comma, 2).Style = s17w
-                                        sheet(comma, 3).Style = s17o
+                                        sheet(satir, 1).Style = s14
+                                        sheet(satir, 2).Style = s17w
+                                        sheet(satir, 3).Style = s17o
                                     Case girisSayisi - 1
-                                        sheet(comma, 1).Style = s17h
-                                        sheet(comma, 2).Style = s17v
-                                        sheet(comma, 3).Style = s17q
+                                        sheet(satir, 1).Style = s17h
+                                        sheet(satir, 2).Style = s17v
+                                        sheet(satir, 3).Style = s17q
                                     Case Else
-                                        sheet(comma, 1).Style = s18
-                                        sheet(comma, 2).Style = s13
-                                        sheet(comma, 3).Style = s19
+                                        sheet(satir, 1).Style = s18
+                                        sheet(satir, 2).Style = s13
+                                        sheet(satir, 3).Style = s19
                                 End Select
                                 ' The date label is built as day, dot, month, dot, then the line
                                 ' text, with no zero padding. For example, day 5 of month 3 gives
                                 ' 5.3. followed by the line text.
-                                sheet(comma, 1).Value = dy & "." & mnth & "." & hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
-                                sheet(comma, 2).Value = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").ElementAtOrDefault(idx).Value
-                                sheet(comma, 3).Value = CDec(Replace(hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
+                                sheet(satir, 1).Value = dy & "." & mnth & "." & hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
+                                sheet(satir, 2).Value = hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("name").ElementAtOrDefault(idx).Value
+                                sheet(satir, 3).Value = CDec(Replace(hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
                                 sumCol = sumCol + CDec(Replace(hesapVerisi.Elements("rows").Elements("line").ElementAtOrDefault(sheetIdx).Elements("row").ElementAtOrDefault(mnth).Elements("column").ElementAtOrDefault(dy).Elements("value").ElementAtOrDefault(idx).Value, ".", ""))
-                                comma = comma + 1
+                                satir = satir + 1
                             Catch ex As Exception
                                 MsgBox(ex.Message)
                             End Try
                         Next
                         ' The subtotal label spans columns 1 and 2 so the amount lines up under
                         ' the value column.
-                        Dim keyTotal As XLCellRange = sheet.MergedCells.Add(comma, 1, 1, 2)
-                        sheet(comma, 1).Style = s17h
-                        sheet(comma, 2).Style = s17v
-                        sheet(comma, 3).Style = s17q
-                        sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(2).Value & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(5).Value
-                        sheet(comma, 3).Value = sumCol
-                        comma = comma + 1
+                        Dim keyTotal As XLCellRange = sheet.MergedCells.Add(satir, 1, 1, 2)
+                        sheet(satir, 1).Style = s17h
+                        sheet(satir, 2).Style = s17v
+                        sheet(satir, 3).Style = s17q
+                        sheet(satir, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(2).Value & ": " & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(5).Value
+                        sheet(satir, 3).Value = sumCol
+                        satir = satir + 1
                         sumCol = 0
                         ' The second increment leaves the blank row between day blocks.
-                        comma = comma + 1
+                        satir = satir + 1
                     End If
                 Next
             Next
 
             Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 3 / 5)))
             book.Sheets.Add(xmlParameter.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value.ToString & "_" & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(6).Value)
-            comma = 1
+            satir = 1
             ' New grids are made for every account so that top entries from one account never mix
             ' with another's. Indexes 1 to 14 are used; slot 0 of the array stays empty.
             For gi = 1 To 14
@@ -679,55 +679,55 @@ Partial Public Class Excell
             sheet.Columns(11).Width = 825
             sheet.Columns(12).Width = 825
             sheet.Columns(13).Width = 825
-            Dim key1r As XLCellRange = sheet.MergedCells.Add(comma, 1, 1, 10)
-            Dim key1br As XLCellRange = sheet.MergedCells.Add(comma, 11, 4, 3)
-            Dim key2r As XLCellRange = sheet.MergedCells.Add(comma + 1, 1, 1, 3)
-            Dim key3r As XLCellRange = sheet.MergedCells.Add(comma + 2, 1, 1, 3)
-            Dim key4r As XLCellRange = sheet.MergedCells.Add(comma + 3, 1, 1, 3)
-            Dim key5r As XLCellRange = sheet.MergedCells.Add(comma + 1, 4, 1, 7)
-            Dim key6r As XLCellRange = sheet.MergedCells.Add(comma + 2, 4, 1, 7)
-            Dim key7r As XLCellRange = sheet.MergedCells.Add(comma + 3, 4, 1, 7)
+            Dim key1r As XLCellRange = sheet.MergedCells.Add(satir, 1, 1, 10)
+            Dim key1br As XLCellRange = sheet.MergedCells.Add(satir, 11, 4, 3)
+            Dim key2r As XLCellRange = sheet.MergedCells.Add(satir + 1, 1, 1, 3)
+            Dim key3r As XLCellRange = sheet.MergedCells.Add(satir + 2, 1, 1, 3)
+            Dim key4r As XLCellRange = sheet.MergedCells.Add(satir + 3, 1, 1, 3)
+            Dim key5r As XLCellRange = sheet.MergedCells.Add(satir + 1, 4, 1, 7)
+            Dim key6r As XLCellRange = sheet.MergedCells.Add(satir + 2, 4, 1, 7)
+            Dim key7r As XLCellRange = sheet.MergedCells.Add(satir + 3, 4, 1, 7)
             ' Rows 6 and 7 form a two-row header. The columns for group, amount and date/name sum
             ' up the top entry of each group.
-            Dim key8r As XLCellRange = sheet.MergedCells.Add(comma + 5, 1, 2, 2)
-            Dim key9r As XLCellRange = sheet.MergedCells.Add(comma + 5, 3, 2, 1)
-            Dim key10r As XLCellRange = sheet.MergedCells.Add(comma + 5, 4, 1, 2)
-            sheet(comma, 11).Value = imgHead
-            sheet(comma, 1).Style = s2
-            sheet(comma + 1, 1).Style = s1
-            sheet(comma + 2, 1).Style = s1
-            sheet(comma + 3, 1).Style = s1
-            sheet(comma + 5, 1).Style = s7
-            sheet(comma + 6, 1).Style = s8
-            sheet(comma + 5, 2).Style = s7
-            sheet(comma + 6, 2).Style = s8
-            sheet(comma + 5, 3).Style = s7
-            sheet(comma + 6, 3).Style = s8
-            sheet(comma + 5, 4).Style = s9
-            sheet(comma + 5, 5).Style = s10
-            sheet(comma + 6, 4).Style = s7
-            sheet(comma + 6, 5).Style = s8
-            sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(33).Value
-            sheet(comma + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
-            sheet(comma + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
-            sheet(comma + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
-            sheet(comma + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
-            sheet(comma + 3, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
-            sheet(comma + 3, 4).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
-            sheet(comma + 5, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(23).Value
-            sheet(comma + 5, 3).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(24).Value
-            sheet(comma + 5, 4).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(26).Value
-            sheet(comma + 6, 4).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(8).Value
-            sheet(comma + 6, 5).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(9).Value
+            Dim key8r As XLCellRange = sheet.MergedCells.Add(satir + 5, 1, 2, 2)
+            Dim key9r As XLCellRange = sheet.MergedCells.Add(satir + 5, 3, 2, 1)
+            Dim key10r As XLCellRange = sheet.MergedCells.Add(satir + 5, 4, 1, 2)
+            sheet(satir, 11).Value = imgHead
+            sheet(satir, 1).Style = s2
+            sheet(satir + 1, 1).Style = s1
+            sheet(satir + 2, 1).Style = s1
+            sheet(satir + 3, 1).Style = s1
+            sheet(satir + 5, 1).Style = s7
+            sheet(satir + 6, 1).Style = s8
+            sheet(satir + 5, 2).Style = s7
+            sheet(satir + 6, 2).Style = s8
+            sheet(satir + 5, 3).Style = s7
+            sheet(satir + 6, 3).Style = s8
+            sheet(satir + 5, 4).Style = s9
+            sheet(satir + 5, 5).Style = s10
+            sheet(satir + 6, 4).Style = s7
+            sheet(satir + 6, 5).Style = s8
+            sheet(satir, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(33).Value
+            sheet(satir + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
+            sheet(satir + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
+            sheet(satir + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
+            sheet(satir + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
+            sheet(satir + 3, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
+            sheet(satir + 3, 4).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
+            sheet(satir + 5, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(23).Value
+            sheet(satir + 5, 3).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(24).Value
+            sheet(satir + 5, 4).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(26).Value
+            sheet(satir + 6, 4).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(8).Value
+            sheet(satir + 6, 5).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(9).Value
             ' One bordered row is styled for each of the 14 groups, with the group label spanning
             ' columns 1 and 2.
             For ie = 1 To 14
-                Dim keyRow As XLCellRange = sheet.MergedCells.Add(comma + 6 + ie, 1, 1, 2)
-                sheet(comma + 6 + ie, 1).Style = s3
-                sheet(comma + 6 + ie, 2).Style = s3
-                sheet(comma + 6 + ie, 3).Style = s3
-                sheet(comma + 6 + ie, 4).Style = s3
-                sheet(comma + 6 + ie, 5).Style = s3
+                Dim keyRow As XLCellRange = sheet.MergedCells.Add(satir + 6 + ie, 1, 1, 2)
+                sheet(satir + 6 + ie, 1).Style = s3
+                sheet(satir + 6 + ie, 2).Style = s3
+                sheet(satir + 6 + ie, 3).Style = s3
+                sheet(satir + 6 + ie, 4).Style = s3
+                sheet(satir + 6 + ie, 5).Style = s3
             Next
             For mnth = 1 To 12
                 For dy = 1 To 31
@@ -800,7 +800,7 @@ Partial Public Class Excell
                 grids(gi).Sort(SortFlags.UseColSort, 0)
             Next
             ' Sheet rows 8 to 21 hold groups 1 to 14 (row minus 7). These are the rows styled
-            ' above at comma + 6 + ie with comma = 1. The amount goes in column 3, the date label
+            ' above at satir + 6 + ie with satir = 1. The amount goes in column 3, the date label
             ' in column 4 and the name in column 5.
             For gi = 8 To 21
                 ' The row label uses the same GetGroupLimit value that set the grouping for this
@@ -813,7 +813,7 @@ Partial Public Class Excell
 
             Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 4 / 5)))
             book.Sheets.Add(xmlParameter.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value.ToString & "_" & xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(28).Value)
-            comma = 1
+            satir = 1
             girisSayisi = 0
             sumCol = 0
             sumRow = 0
@@ -839,29 +839,29 @@ Partial Public Class Excell
             sheet.Columns(11).Width = 825
             sheet.Columns(12).Width = 825
             sheet.Columns(13).Width = 825
-            Dim key1c As XLCellRange = sheet.MergedCells.Add(comma, 1, 1, 10)
-            Dim key1bc As XLCellRange = sheet.MergedCells.Add(comma, 11, 4, 3)
-            Dim key2c As XLCellRange = sheet.MergedCells.Add(comma + 1, 1, 1, 3)
-            Dim key3c As XLCellRange = sheet.MergedCells.Add(comma + 2, 1, 1, 3)
-            Dim key4c As XLCellRange = sheet.MergedCells.Add(comma + 3, 1, 1, 3)
-            Dim key5c As XLCellRange = sheet.MergedCells.Add(comma + 1, 4, 1, 7)
-            Dim key6c As XLCellRange = sheet.MergedCells.Add(comma + 2, 4, 1, 7)
-            Dim key7c As XLCellRange = sheet.MergedCells.Add(comma + 3, 4, 1, 7)
+            Dim key1c As XLCellRange = sheet.MergedCells.Add(satir, 1, 1, 10)
+            Dim key1bc As XLCellRange = sheet.MergedCells.Add(satir, 11, 4, 3)
+            Dim key2c As XLCellRange = sheet.MergedCells.Add(satir + 1, 1, 1, 3)
+            Dim key3c As XLCellRange = sheet.MergedCells.Add(satir + 2, 1, 1, 3)
+            Dim key4c As XLCellRange = sheet.MergedCells.Add(satir + 3, 1, 1, 3)
+            Dim key5c As XLCellRange = sheet.MergedCells.Add(satir + 1, 4, 1, 7)
+            Dim key6c As XLCellRange = sheet.MergedCells.Add(satir + 2, 4, 1, 7)
+            Dim key7c As XLCellRange = sheet.MergedCells.Add(satir + 3, 4, 1, 7)
             ' This merged 31 by 13 block holds the chart picture placed at its top-left cell
             ' below.
-            Dim key8c As XLCellRange = sheet.MergedCells.Add(comma + 5, 1, 31, 13)
-            sheet(comma, 1).Style = s2
-            sheet(comma + 1, 1).Style = s1
-            sheet(comma + 2, 1).Style = s1
-            sheet(comma + 3, 1).Style = s1
-            sheet(comma, 11).Value = imgHead
-            sheet(comma, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(34).Value
-            sheet(comma + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
-            sheet(comma + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
-            sheet(comma + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
-            sheet(comma + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
-            sheet(comma + 3, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
-            sheet(comma + 3, 4).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
+            Dim key8c As XLCellRange = sheet.MergedCells.Add(satir + 5, 1, 31, 13)
+            sheet(satir, 1).Style = s2
+            sheet(satir + 1, 1).Style = s1
+            sheet(satir + 2, 1).Style = s1
+            sheet(satir + 3, 1).Style = s1
+            sheet(satir, 11).Value = imgHead
+            sheet(satir, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(34).Value
+            sheet(satir + 1, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(12).Value
+            sheet(satir + 2, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(11).Value
+            sheet(satir + 1, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyCode").Value
+            sheet(satir + 2, 4).Value = hesapVerisi.Elements("Monthly").Elements("CurrencyName").Value & " " & hesapVerisi.Elements("Monthly").Elements("ConvertName").Value & " " & hesapVerisi.Elements("Monthly").Elements("Monthly").Value
+            sheet(satir + 3, 1).Value = xmlLang.Elements("header").Elements(LCase(xmlLang.Elements("setting").Elements("language").Value.ToString)).Elements("data").ElementAtOrDefault(16).Value
+            sheet(satir + 3, 4).Value = hesapVerisi.Elements("lines").Elements("line").ElementAtOrDefault(sheetIdx).Value
             ' The same chart and series objects are used for every account, so the series list is
             ' cleared before the current account's series is added.
             chart.ChartGroups.ChartGroupsCollection(0).ChartData.SeriesList.Clear()
@@ -922,7 +922,7 @@ Partial Public Class Excell
             ' is used. So ms is kept and not closed before the book is saved.
             imgMk = Image.FromStream(ms)
             imgChart = New XLPictureShape(imgMk, 7, 1, 10725, 7877)
-            sheet(comma + 5, 1).Value = imgChart
+            sheet(satir + 5, 1).Value = imgChart
             Call pgsBarCustom(CInt(15 + 80 / xmlParameter.Elements("lines").Elements("line").Count * (sheetIdx + 5 / 5)))
         Next
 
