@@ -210,11 +210,11 @@ Partial Public NotInheritable Class GprsModem
     ''' This sets Enabled on the Telcek4 check box, not ReadOnly; the Tel4 field's ReadOnly is set
     ''' by Tel4ReadOnly1Setter below.
     ''' </summary>
-    Private Sub Tel4ReadonlySetter(ByVal [text] As String)
+    Private Sub Telcek4EnabledSetter(ByVal [text] As String)
         If Me.Telcek4.InvokeRequired Then
             ' Tel4ReadCallback serves both Tel4 setters, which works because the delegate only has
             ' to match a single String parameter.
-            Dim d As New Tel4ReadCallback(AddressOf Tel4ReadonlySetter)
+            Dim d As New Tel4ReadCallback(AddressOf Telcek4EnabledSetter)
             Me.Invoke(d, New Object() {[text]})
         Else
             Me.Telcek4.Enabled = [text]
@@ -232,19 +232,19 @@ Partial Public NotInheritable Class GprsModem
         End If
     End Sub
     ''' <summary>
-    ''' Like Tel4ReadonlySetter, this sets Enabled on the Telcek3 check box; the Tel3 field's
+    ''' Like Telcek4EnabledSetter, this sets Enabled on the Telcek3 check box; the Tel3 field's
     ''' ReadOnly is set by Tel3ReadonlySetter1.
     ''' </summary>
-    Private Sub Tel3ReadonlySetter(ByVal [text] As String)
+    Private Sub Telcek3EnabledSetter(ByVal [text] As String)
         If Me.Telcek3.InvokeRequired Then
-            Dim d As New Tel3ReadCallback(AddressOf Tel3ReadonlySetter)
+            Dim d As New Tel3ReadCallback(AddressOf Telcek3EnabledSetter)
             Me.Invoke(d, New Object() {[text]})
         Else
             Me.Telcek3.Enabled = [text]
         End If
     End Sub
     ''' <summary>
-    ''' Shares Tel3ReadCallback with Tel3ReadonlySetter; both take one String.
+    ''' Shares Tel3ReadCallback with Telcek3EnabledSetter; both take one String.
     ''' </summary>
     Private Sub Tel3ReadonlySetter1(ByVal [text] As String)
         If Me.Tel3.InvokeRequired Then
