@@ -1952,7 +1952,7 @@ Partial Class AnaSayfa
         akis_sayfaKayitci.Controls.Add(cift)
         Me.MaskedTextBoxDate = New System.Windows.Forms.MaskedTextBox()
         Me.MaskedTextBoxDate.Name = "MaskedTextBoxDate"
-        Me.MaskedTextBoxDate.Mask = "00.00.00"
+        Me.MaskedTextBoxDate.Mask = "00\.00\.00"
         cift = New System.Windows.Forms.FlowLayoutPanel With {.AutoSize = True, .WrapContents = False}
         cift.Controls.Add(New System.Windows.Forms.Label With {.Text = "MaskedTextBoxDate", .AutoSize = True, .UseMnemonic = False})
         cift.Controls.Add(Me.MaskedTextBoxDate)

@@ -1,7 +1,18 @@
-''' <summary>AnaSayfa: the logger download, the parking terminal and the two pickers.</summary>
+''' <summary>AnaSayfa: the logger download, the parking terminal and the two pickers, in the Turkish
+''' culture the program starts in (there LCase("I") is a dotless "ı").</summary>
 Public Class AnaSayfaKayitciVeParkTests
+    Implements IDisposable
 
     Private Const No As Integer = 6
+    Private ReadOnly ilkKultur As CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("tr-TR")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = ilkKultur
+    End Sub
 
     <Fact>
     Public Sub Kayitci_bloklari_okunur_ve_metin_dosyasina_yazilir()
