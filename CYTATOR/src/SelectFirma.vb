@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The selection dialog of the program: every screen is listed under the SecimYap value that the
-''' screen reads. OK keeps the choice in SecimYap and opens that screen modally.
+''' screen reads. OK keeps the choice in SecimYap and opens that screen modally, a new one each time.
 ''' </summary>
 Public Class SelectFirma
     Inherits Form
@@ -52,6 +52,10 @@ Public Class SelectFirma
     Private Sub Tamam_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tamam.Click
         If Liste.SelectedItem Is Nothing Then Return
         SecimYap = Liste.SelectedItem.ToString()
-        Ekranlar(SecimYap)().ShowDialog()
+        ' A closed dialog is only hidden: it is released here, its timers with it, so that the next
+        ' opening gets a new screen.
+        Using ekran = Ekranlar(SecimYap)()
+            ekran.ShowDialog()
+        End Using
     End Sub
 End Class

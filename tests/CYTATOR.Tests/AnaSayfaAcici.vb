@@ -35,7 +35,6 @@ Public Module AnaSayfaAcici
             End Sub, 30000)
         secici.Tamam.PerformClick()
         secici.Close()
-        MyProject.Forms.AnaSayfa = Nothing
         MyProject.Forms.SelectFirma = Nothing
         kutular.Stop()
         kutular.Dispose()

@@ -12,7 +12,7 @@ Public Class AnaSayfaTests
     Public Sub DataLogger_acilisi_kayitlari_gosterir_ve_portu_9600_ile_acar()
         Dim dosya = Path.Combine(Directory.GetCurrentDirectory(), "veriL.dkd")
         File.WriteAllLines(dosya, {"1"}.Concat(Enumerable.Range(1, 10).Select(Function(i) "a" & i)).Concat(Enumerable.Range(1, 10).Select(Function(i) "b" & i)))
-        Dim sekme = "", baslik = "", portlar = 0, etkin = False, satirlar As New List(Of String), ayar = ""
+        Dim sekme = "", baslik = "", portlar = 0, etkin = False, satirlar As New List(Of String), ayar = "", ikinciSatirlar = 0
         Using cihaz As New SeriCihaz(AnaSayfaYardim.No)
             Dim mesajlar = AnaSayfaAcikken(AnaSayfaYardim.No,
                 Sub(a)
@@ -27,8 +27,11 @@ Public Class AnaSayfaTests
                 End Sub)
             Assert.Equal("ALRMRCV", cihaz.AlinanMetin("RCV"))
             Assert.Empty(mesajlar)
+            ' Opened again from SelectFirma, the screen is a new one: the file's rows are shown once.
+            AnaSayfaAcikken(AnaSayfaYardim.No, Sub(a) ikinciSatirlar = a.DataGridView1520.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         End Using
         File.Delete(dosya)
+        Assert.Equal(2, ikinciSatirlar)
         Assert.Equal("ANLIK2_btn", sekme)
         Assert.Equal("Seri No|Bağlantı", baslik)
         Assert.Equal(2, portlar)
