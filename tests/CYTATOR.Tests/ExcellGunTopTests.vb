@@ -12,7 +12,6 @@ Public Class ExcellGunTopTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        MyProject.Forms.Excell_GunTop = Nothing
         MyProject.Forms.Form1 = Nothing
         File.WriteAllText(dilDosyasi, ilkHali)
         Threading.Thread.CurrentThread.CurrentCulture = ilkKultur
